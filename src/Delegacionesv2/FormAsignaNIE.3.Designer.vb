@@ -1,0 +1,73 @@
+Namespace Delegacionesv2
+Partial Class FormAsignaNIE
+    Inherits Formbase
+
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents CBpartido As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents numeronie As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Numeroant As System.Windows.Forms.Label
+    Friend WithEvents txtfecha As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegistro As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LblPrestaciones As System.Windows.Forms.Label
+    Friend WithEvents ComboPrestaciones As CTSkinet.CTSkinetCombo
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents LblMunicipio As System.Windows.Forms.Label
+    Friend WithEvents LblCodigoINE As System.Windows.Forms.Label
+    Friend WithEvents TXTOtros As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents LblTipoVia As System.Windows.Forms.Label
+    Friend WithEvents ComboTipovia As CTSkinet.CTSkinetCombo
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents violencia As System.Windows.Forms.CheckBox
+    Friend WithEvents tipod As System.Windows.Forms.Label
+    Friend WithEvents REgEco As System.Windows.Forms.ComboBox
+    Friend WithEvents EstCivil As System.Windows.Forms.ComboBox
+    Friend WithEvents niso As System.Windows.Forms.Label
+    Friend WithEvents naciniso As System.Windows.Forms.ComboBox
+    Friend WithEvents combotipodoc As System.Windows.Forms.ComboBox
+    Friend WithEvents btcp As System.Windows.Forms.Button
+    Friend WithEvents txtcp As System.Windows.Forms.TextBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Butpareja As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Btrepre As System.Windows.Forms.Button
+    Friend WithEvents Checkmenor As System.Windows.Forms.CheckBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Checkaut As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtcif As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtemail As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtmovil As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtfijo As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtprovi As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtpobla As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtdomicilio As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblnombre As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtnombre1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtape2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtape1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents FechaG As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents materiac As System.Windows.Forms.ComboBox
+    Friend WithEvents Letrado As System.Windows.Forms.TextBox
+    Friend WithEvents Buttonjuzga As System.Windows.Forms.Button
+End Class
+End Namespace

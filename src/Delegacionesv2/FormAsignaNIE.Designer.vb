@@ -1,0 +1,27 @@
+Namespace Delegacionesv2
+Partial Class FormAsignaNIE
+    Inherits Formbase
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Public dtfamiliares As New DataTable
+    Public dtpareja As New DataTable
+    Public dtrepresentante As New DataTable
+
+
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace Delegacionesv2
+    Partial Class FormAsignaNIEBusqueda
+        Inherits Formbase
+
+        Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+        Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+        Friend WithEvents lbldniper As Label
+        Friend WithEvents lbldeleg As DevExpress.XtraEditors.LabelControl
+        Friend WithEvents BtnNuevoReg As CTSkinet.CTSkinetButton
+        Friend WithEvents BtnDni2 As CTSkinet.CTSkinetButton
+        Friend WithEvents BtnSolicitud As CTSkinet.CTSkinetButton
+        Friend WithEvents BtnOtros As CTSkinet.CTSkinetButton
+        Friend WithEvents BtnSetencia As CTSkinet.CTSkinetButton
+        Friend WithEvents BtnDNI1 As CTSkinet.CTSkinetButton
+        Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+        Friend WithEvents FechaG As TextBox
+        Friend WithEvents Label22 As Label
+        Friend WithEvents materiac As ComboBox
+        Friend WithEvents Letrado As TextBox
+        Friend WithEvents Buttonjuzga As Button
+        Friend WithEvents Tribunal As TextBox
+        Friend WithEvents txtautos As MaskedTextBox
+        Friend WithEvents txtnig As MaskedTextBox
+        Friend WithEvents Label30 As Label
+        Friend WithEvents Label29 As Label
+        Friend WithEvents TextNumproced As TextBox
+        Friend WithEvents Label28 As Label
+        Friend WithEvents Label24 As Label
+        Friend WithEvents TextProced As TextBox
+        Friend WithEvents TextFechaejec As TextBox
+        Friend WithEvents Ejec As CheckBox
+        Friend WithEvents Label27 As Label
+        Friend WithEvents Label26 As Label
+        Friend WithEvents Textletrado As TextBox
+        Friend WithEvents Label25 As Label
+        Friend WithEvents Label23 As Label
+        Friend WithEvents TextSitu As TextBox
+        Friend WithEvents Texttribu As TextBox
+        Friend WithEvents Label1 As Label
+        Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+        Friend WithEvents RadioGroup3 As DevExpress.XtraEditors.RadioGroup
+        Friend WithEvents RadioGroup2 As DevExpress.XtraEditors.RadioGroup
+        Friend WithEvents LblPrestaciones As Label
+        Friend WithEvents ComboPrestaciones As CTSkinet.CTSkinetCombo
+        Friend WithEvents Label38 As Label
+        Friend WithEvents LblMunicipio As Label
+        Friend WithEvents LblCodigoINE As Label
+        Friend WithEvents TXTOtros As TextBox
+        Friend WithEvents Label37 As Label
+        Friend WithEvents LblTipoVia As Label
+        Friend WithEvents ComboTipovia As CTSkinet.CTSkinetCombo
+        Friend WithEvents Label31 As Label
+        Friend WithEvents violencia As CheckBox
+        Friend WithEvents tipod As Label
+        Friend WithEvents REgEco As ComboBox
+        Friend WithEvents EstCivil As ComboBox
+        Friend WithEvents niso As Label
+        Friend WithEvents naciniso As ComboBox
+        Friend WithEvents combotipodoc As ComboBox
+        Friend WithEvents btcp As Button
+        Friend WithEvents txtcp As TextBox
+        Friend WithEvents Button2 As Button
+        Friend WithEvents Butpareja As Button
+        Friend WithEvents Label20 As Label
+        Friend WithEvents Btrepre As Button
+        Friend WithEvents Checkmenor As CheckBox
+        Friend WithEvents Label19 As Label
+        Friend WithEvents Label18 As Label
+        Friend WithEvents Checkaut As CheckBox
+        Friend WithEvents Label17 As Label
+        Friend WithEvents txtcif As TextBox
+        Friend WithEvents Label16 As Label
+    End Class
+End Namespace
