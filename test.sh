@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests (README: "Build and test").
+set -euo pipefail
+cd "$(dirname "$0")"
+. ./scripts/env.sh
+dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
+start_colegio
+start_display
+runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+passed=0; failed=0; rc=0
+for dll in tests/Delegaciones.Tests/bin/Debug/net48/Delegaciones.Tests.dll tests/MelviNex.Tests/bin/Debug/net48/MelviNex.Tests.dll; do
+  [ -f "$dll" ] || continue
+  out=$(cd "$WORKDIR" && mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
+  echo "$out"
+  t=$(grep -oP 'Total: \K[0-9]+' <<<"$out" | tail -1); f=$(grep -oP 'Failed: \K[0-9]+' <<<"$out" | tail -1); e=$(grep -oP 'Errors: \K[0-9]+' <<<"$out" | tail -1)
+  passed=$((passed + ${t:-0} - ${f:-0})); failed=$((failed + ${f:-0} + ${e:-0}))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ] && [ "$rc" = 0 ]
