@@ -6,7 +6,7 @@ using System.Data;
 public class FASIGNAClase
 {
 
-    static string cadenaConexion = "Data Source=203.0.113.10; Initial Catalog=CABOGADOS3; user id=sa; password=YOUR_PASSWORD";
+    static string cadenaConexion = System.Configuration.ConfigurationManager.ConnectionStrings["CABOGADOS3"].ConnectionString;
 
     public static string CadenaSelect =  "SELECT * FROM FASIGNA";
 
