@@ -28,3 +28,11 @@ INSERT INTO EXPTipo (codigoTipo, descripcion, TipoOrigen, borrado, Departamento)
   VALUES ('DEC', 'DECLARACION', 1, 0, '1');
 INSERT INTO EXPTipo (codigoTipo, descripcion, TipoOrigen, borrado, Departamento)
   VALUES ('SEN', 'SENTENCIA', 1, 0, '1');
+INSERT INTO RegistroEntradaFicha (NumeroRegistro, FechaCaptura, OficinaEnt, DepEnt, TipoDocumento,
+  Origen, TipoOrigen, Ncoleg, DNI, NEXPNIE, ApeNom, Fecha, Fichero, Resumen, Anio)
+  VALUES ('E-1/2026', '2026-12-01', 1, 1, 1, 1, 1, 101, '66666666Q', '', 'SANZ LOPEZ, CARLOS',
+  '2026-12-01', 'peticion1.pdf', 'SOLICITUD NIE INTERNET', 2026);
+INSERT INTO RegistroEntradaFicha (NumeroRegistro, FechaCaptura, OficinaEnt, DepEnt, TipoDocumento,
+  Origen, TipoOrigen, Ncoleg, DNI, NEXPNIE, ApeNom, Fecha, Fichero, Resumen, Anio)
+  VALUES ('E-2/2026', '2026-12-03', 1, 1, 1, 1, 1, 103, '77777777B', '', 'VEGA RAMOS, ANA',
+  '2026-12-03', 'peticion2.pdf', 'SOLICITUD NIE INTERNET', 2026);
