@@ -5,8 +5,8 @@
 -- FormDesigna.cs, FormListasGuardias.cs, FormListasLetradosPartido.Designer.cs,
 -- FormListasTrimestre.3.cs, ListasGuardiasTodos.cs, FormNies*.cs, FormPeticionesNIEInternet*.cs,
 -- PeticionesNIEInternet*.cs, Delegacionesv2/FPETICIONNIESINTERNET.vb, AboLockClass.vb,
--- CYROBEXProc.vb, the typed data sets (DataSetBradetor: FABOGADO, FMATERIA; DataSetCabogados:
--- FTRIBUNA, FTIPOVIA, FMATERIA; CAbogadosDataSet: FProcedimientoAbre) and the SOAP services
+-- CYROBEXProc.vb, the typed data sets DataSetBradetor (FABOGADO, FMATERIA), DataSetCabogados
+-- (FTRIBUNA, FTIPOVIA, FMATERIA) and CAbogadosDataSet (FProcedimientoAbre) and the SOAP services
 -- (ActualizaTablas FTRIBUNA/FMPPOB/FTIPOVIA, colegiadosbusca, NombreColegiado, datospeticiones).
 -- An "integer PRIMARY KEY" column is an identity column.
 CREATE TABLE FABOGADO (CLAVEUNICA integer PRIMARY KEY, CODIGO int, NOMBRE varchar(100),
