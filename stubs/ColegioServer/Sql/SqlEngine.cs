@@ -365,6 +365,7 @@ public sealed class SqlEngine
         if (present.All(v => v is long)) return present.All(v => (long)v is >= int.MinValue and <= int.MaxValue) ? typeof(int) : typeof(long);
         if (present.All(v => v is long or double)) return typeof(double);
         if (present.All(v => v is byte[])) return typeof(byte[]);
+        if (present.All(v => v is string s && Regex.IsMatch(s, @"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$"))) return typeof(DateTime);
         return typeof(string);
     }
 

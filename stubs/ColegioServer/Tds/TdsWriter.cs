@@ -83,7 +83,7 @@ public sealed class TdsWriter
         foreach (var c in cols)
         {
             Int(0);
-            int flags = (c.ExtendedProperties["Nullable"] is false ? 0 : 1) | (Prop(c, "ReadOnly") ? 0 : 4) | (Prop(c, "Identity") ? 0x10 : 0);
+            int flags = (c.ExtendedProperties["Nullable"] is false ? 0 : 1) | (Prop(c, "ReadOnly") || Prop(c, "Identity") ? 0 : 8) | (Prop(c, "Identity") ? 0x10 : 0);
             if (browse && Prop(c, "IsKey")) flags |= 0x4000;
             UShort(flags);
             TypeInfo(c);
