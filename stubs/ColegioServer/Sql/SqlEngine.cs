@@ -169,7 +169,11 @@ public sealed class SqlEngine
         var result = new SqlResult();
         Run(session, tsql, parameters, r =>
         {
-            if (r.Table != null) result.Tables.Add(r.Table);
+            if (r.Table != null)
+            {
+                foreach (DataColumn c in r.Table.Columns) c.ExtendedProperties.Clear();
+                result.Tables.Add(r.Table);
+            }
             else if (r.RowsAffected > 0) result.RowsAffected += r.RowsAffected;
         });
         return result;

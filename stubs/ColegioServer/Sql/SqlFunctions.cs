@@ -21,8 +21,8 @@ public static class SqlFunctions
         if (value is DateTime dt) return dt;
         if (value is not string s) return null;
         s = s.Trim();
-        var formats = Iso.Concat(style == 101 ? MonthFirst : DayFirst).ToArray();
-        return DateTime.TryParseExact(s, formats, Inv, DateTimeStyles.None, out var d) ? d : null;
+        var formats = Iso.Concat(style == 101 ? MonthFirst : DayFirst).Concat(MonthFirst).ToArray();
+        return DateTime.TryParseExact(s, formats, Inv, DateTimeStyles.AllowWhiteSpaces, out var d) ? d : null;
     }
 
     static bool Null(object v) => v == null || v is DBNull;
