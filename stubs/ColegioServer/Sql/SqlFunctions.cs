@@ -41,6 +41,8 @@ public static class SqlFunctions
 
     public static void Register(SqliteConnection c)
     {
+        c.CreateCollation("NOCASE", (x, y) => Inv.CompareInfo.Compare(x.TrimEnd(' '), y.TrimEnd(' '), CompareOptions.IgnoreCase));
+        c.CreateFunction("like", (string pattern, object v) => Null(v) || pattern == null ? null : (object)Like(pattern, Text(v)), true);
         c.CreateFunction("tsql_getdate", () => FormatDate(DateTime.Now));
         c.CreateFunction("tsql_date", (object v) => ParseDate(v, 0) is DateTime d ? FormatDate(d) : v, true);
         c.CreateFunction("tsql_len", (object v) => Null(v) ? null : (object)(long)Text(v).TrimEnd(' ').Length, true);
@@ -59,6 +61,19 @@ public static class SqlFunctions
         c.CreateFunction("tsql_datepart", (string part, object v) => ParseDate(v, 0) is DateTime d ? Part(part, d) : (long?)null, true);
         c.CreateFunction("tsql_convert", (object[] a) => Convert((string)a[0], a[1], a.Length > 2 && !Null(a[2]) ? System.Convert.ToInt64(a[2]) : 0), true);
         c.CreateFunction("tsql_add", (object[] a) => Add(a), true);
+    }
+
+    /// <summary>LIKE as on SQL Server: case-insensitive, with % _ and [set] wildcards.</summary>
+    static bool Like(string pattern, string value)
+    {
+        var regex = Regex.Replace(pattern, @"%|_|\[[^\]]+\]|[^%_\[]+|\[", m => m.Value switch
+        {
+            "%" => ".*",
+            "_" => ".",
+            _ when m.Value.Length > 2 && m.Value[0] == '[' => m.Value.Replace("\\", "\\\\"),
+            _ => Regex.Escape(m.Value),
+        });
+        return Regex.IsMatch(value, "^" + regex + "$", RegexOptions.IgnoreCase | RegexOptions.Singleline | RegexOptions.CultureInvariant);
     }
 
     /// <summary>The + operator: joins strings, adds numbers; NULL when any operand is NULL.</summary>
