@@ -67,8 +67,7 @@ public sealed class TdsServer
                 }
             }
         }
-        catch (IOException) { }
-        catch (ObjectDisposedException) { }
+        catch (Exception) { }
         finally { engine.EndSession(session); }
     }
 
@@ -190,15 +189,20 @@ public sealed class TdsServer
         string proc = nameLength == 0xFFFF ? (r.UShort() == 10 ? "sp_executesql" : "?") : r.Chars(nameLength);
         r.UShort();
         var values = new List<(string name, object value)>();
-        while (!r.End && r.Peek() != 0x80 && r.Peek() != 0xFF)
+        string error = null;
+        try
         {
-            string name = r.Chars(r.Byte());
-            r.Byte();
-            values.Add((name, r.TypedValue()));
+            while (!r.End && r.Peek() != 0x80 && r.Peek() != 0xFF)
+            {
+                string name = r.Chars(r.Byte());
+                r.Byte();
+                values.Add((name, r.TypedValue()));
+            }
         }
-        if (!proc.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) || values.Count == 0)
+        catch (NotSupportedException e) { error = $"The incoming RPC has a parameter of an unsupported type ({e.Message})."; }
+        if (!proc.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) || values.Count == 0 || error != null)
         {
-            w.Error(2812, $"Could not find stored procedure '{proc}'.");
+            w.Error(error == null ? 2812 : 8016, error ?? $"Could not find stored procedure '{proc}'.");
             w.Done(0xFD, 2);
             w.Flush();
             return;

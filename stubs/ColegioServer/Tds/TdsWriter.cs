@@ -167,6 +167,8 @@ public sealed class TdsWriter
         if (t == typeof(string) || t == typeof(byte[]))
         {
             byte[] data = isNull ? null : v as byte[] ?? Encoding.Unicode.GetBytes((string)v);
+            int max = t == typeof(string) ? Size(c) * 2 : Size(c);
+            if (!IsMax(c) && data?.Length > max) data = data[..max];
             if (IsMax(c))
             {
                 if (data == null) { Long(-1); return; }
