@@ -84,7 +84,8 @@ public sealed class SqlEngine
     {
         script = Regex.Replace(script, @"CREATE\s+TABLE[^;]*", m => Regex.Replace(m.Value,
             @"\b(n?varchar|n?char|n?text)\b(\s*\(\s*\d+\s*\))?(?!\s*COLLATE)", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase), RegexOptions.IgnoreCase);
-        using var c = Open(path);
+        File.Delete(path + ".new");
+        using var c = Open(path + ".new");
         var triggers = new List<string>();
         Exec(c, script);
         foreach (var table in Tables(c, "main"))
@@ -97,6 +98,8 @@ public sealed class SqlEngine
             triggers.Add($"UPDATE {Quote(table)} SET {set};");
         }
         Exec(c, string.Join("\n", triggers));
+        c.Close();
+        File.Move(path + ".new", path, true);
     }
 
     static SqliteConnection Open(string path)
@@ -340,6 +343,7 @@ public sealed class SqlEngine
         }
         foreach (var values in rows)
             table.Rows.Add(values.Select((v, i) => Value(v, table.Columns[i].DataType)).ToArray());
+        table.AcceptChanges();
         return table;
     }
 
