@@ -389,6 +389,6 @@ public sealed class SqlEngine
             if (type == typeof(Guid)) return Guid.Parse(v.ToString());
             return Convert.ChangeType(v, type, System.Globalization.CultureInfo.InvariantCulture);
         }
-        catch (FormatException) { return DBNull.Value; }
+        catch (Exception e) when (e is FormatException or OverflowException or InvalidCastException) { return DBNull.Value; }
     }
 }
