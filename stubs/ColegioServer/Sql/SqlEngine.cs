@@ -258,7 +258,7 @@ public sealed class SqlEngine
                         break;
                     default:
                         string sql = TSqlTranslator.Translate(statement, Map, dateColumns);
-                        if (first is "SELECT" or "WITH" && !words.Any(w => w.Is("INTO")))
+                        if (first == "SELECT")
                             output(new StatementResult { Table = Query(session, sql, statement, parameters, !session.FmtOnly) });
                         else if (!session.FmtOnly)
                         {

@@ -26,7 +26,7 @@ public static class TSqlTranslator
         RegexOptions.Singleline | RegexOptions.Compiled);
 
     static readonly HashSet<string> StatementWords = new(StringComparer.OrdinalIgnoreCase)
-        { "SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "EXEC", "EXECUTE", "BEGIN", "COMMIT", "ROLLBACK", "USE", "PRINT", "WITH" };
+        { "SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "EXEC", "EXECUTE", "BEGIN", "COMMIT", "ROLLBACK", "USE", "PRINT" };
 
     static readonly HashSet<string> NotFunctions = new(StringComparer.OrdinalIgnoreCase)
         { "IN", "AND", "OR", "NOT", "ON", "WHERE", "SELECT", "FROM", "VALUES", "WHEN", "THEN", "ELSE", "AS", "JOIN", "EXISTS", "INTO", "SET", "BY", "IS", "LIKE", "BETWEEN", "RETURN" };
@@ -67,15 +67,10 @@ public static class TSqlTranslator
     {
         var words = current.Where(x => x.Kind != TokenKind.Space).ToList();
         if (words.Count == 0) return false;
-        var first = words[0];
-        var previous = words[^1];
         if (t.Is("SELECT"))
-            return !(previous.Is("UNION") || previous.Is("ALL") || previous.Is("EXCEPT") || previous.Is("INTERSECT") || previous.Is(")") && first.Is("WITH")
-                || first.Is("INSERT") && !words.Any(w => w.Is("VALUES") || w.Is("SELECT")) || first.Is("WITH") && !words.Any(w => w.Is("SELECT")));
-        if (t.Is("SET")) return !(first.Is("UPDATE") && !words.Any(w => w.Is("SET")));
-        if (t.Is("WITH")) return !previous.Is(")") && !previous.IsName;
-        if (t.Is("BEGIN") || t.Is("COMMIT") || t.Is("ROLLBACK")) return !first.Is("BEGIN") && !first.Is("COMMIT") && !first.Is("ROLLBACK");
-        if (t.Is("INSERT") || t.Is("UPDATE") || t.Is("DELETE")) return !(first.Is("WITH") && !words.Any(w => w.Is("SELECT")));
+            return !(words[^1].Is("UNION") || words[^1].Is("ALL") || words[^1].Is("EXCEPT") || words[^1].Is("INTERSECT")
+                || words[0].Is("INSERT") && !words.Any(w => w.Is("VALUES") || w.Is("SELECT")));
+        if (t.Is("SET")) return !(words[0].Is("UPDATE") && !words.Any(w => w.Is("SET")));
         return true;
     }
 
@@ -361,8 +356,10 @@ public static class TSqlTranslator
         var rest = t.Skip(Next(t, tableEnd)).Take(end - Next(t, tableEnd)).ToList();
         var condition = new List<Token>();
         int r0 = 0;
-        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("JOIN"))) r0++;
-        if (table != Next(t, from) || r0 == 0 && rest.Count > 0 && !rest[0].Is(",")) return;
+        bool joined = false;
+        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("JOIN") || rest[r0].Is(",")))
+            joined |= rest[r0++].Kind != TokenKind.Space;
+        if (table != Next(t, from) || !joined) return;
         var sources = new List<Token>();
         depth = 0;
         int on = -1, next = rest.Count;
