@@ -1,6 +1,8 @@
 // Part of the SQL Server stand-in: runs the T-SQL the programs send on SQLite files, one per
 // database, created from the schema scripts. Shared by the TDS listener and the SOAP services.
 using System.Data;
+using System.Globalization;
+using System.Text;
 using System.Text.RegularExpressions;
 using Microsoft.Data.Sqlite;
 
@@ -24,6 +26,19 @@ public sealed class SqlError : Exception
 {
     public int Number { get; }
     public SqlError(int number, string message) : base(message) { Number = number; }
+
+    /// <summary>The error SQL Server would report for a failure of SQLite.</summary>
+    public static SqlError From(SqliteException e)
+    {
+        string m = Regex.Replace(e.Message, @"^SQLite Error \d+: '(.*)'\.$", "$1", RegexOptions.Singleline);
+        var match = Regex.Match(m, @"no such (table|column): ([^'\s]+)");
+        if (match.Success) return match.Groups[1].Value == "table" ? new(208, $"Invalid object name '{match.Groups[2].Value}'.") : new(207, $"Invalid column name '{match.Groups[2].Value}'.");
+        match = Regex.Match(m, @"near ""([^""]*)"": syntax error|(incomplete input)");
+        if (match.Success) return new(102, $"Incorrect syntax near '{(match.Groups[1].Success ? match.Groups[1].Value : "end of batch")}'.");
+        if (m.Contains("UNIQUE constraint")) return new(2627, "Violation of PRIMARY KEY constraint. Cannot insert duplicate key. " + m);
+        if (m.Contains("NOT NULL constraint")) return new(515, "Cannot insert the value NULL into column. " + m);
+        return new(102, m);
+    }
 }
 
 /// <summary>What SQL Server keeps per connection: database, SET options, variables.</summary>
@@ -194,81 +209,87 @@ public sealed class SqlEngine
     {
         lock (gate)
         {
-            foreach (var statement in TSqlTranslator.Split(tsql))
+            try { RunStatements(session, tsql, parameters, output); }
+            catch (SqliteException e) { throw SqlError.From(e); }
+        }
+    }
+
+    void RunStatements(SqlSession session, string tsql, IDictionary<string, object> parameters, Action<StatementResult> output)
+    {
+        foreach (var statement in TSqlTranslator.Split(tsql))
+        {
+            var words = statement.Where(t => t.Kind != TokenKind.Space).ToList();
+            string first = words[0].Text.ToUpperInvariant();
+            string store = Store(session.Database);
+            string Map(string db) => db == "" || Store(db) == store && store != null ? "main" : Store(db) ?? db;
+            object Eval(IEnumerable<Token> expression)
             {
-                var words = statement.Where(t => t.Kind != TokenKind.Space).ToList();
-                string first = words[0].Text.ToUpperInvariant();
-                string store = Store(session.Database);
-                string Map(string db) => db == "" || Store(db) == store && store != null ? "main" : Store(db) ?? db;
-                object Eval(IEnumerable<Token> expression)
-                {
-                    var select = new List<Token> { new(TokenKind.Word, "SELECT ") };
-                    select.AddRange(expression);
-                    var table = Query(session, TSqlTranslator.Translate(select, Map, dateColumns), select, parameters, true);
-                    return table.Rows.Count > 0 ? table.Rows[0][0] : null;
-                }
-                switch (first)
-                {
-                    case "SET" when words.Count > 1 && words[1].Kind == TokenKind.Variable:
-                        session.Variables[words[1].Text] = Eval(words.Skip(3));
-                        break;
-                    case "SET":
-                        bool on = words[^1].Is("ON");
-                        foreach (var w in words.Skip(1))
-                        {
-                            if (w.Is("FMTONLY")) session.FmtOnly = on;
-                            else if (w.Is("NO_BROWSETABLE")) session.Browse = on;
-                            else if (w.Is("NOCOUNT")) session.NoCount = on;
-                        }
-                        break;
-                    case "DECLARE":
-                        for (int i = 1; i < words.Count; i++)
-                        {
-                            if (words[i].Kind != TokenKind.Variable) continue;
-                            int end = i + 1, depth = 0;
-                            while (end < words.Count && !(depth == 0 && words[end].Is(","))) { depth += words[end].Is("(") ? 1 : words[end].Is(")") ? -1 : 0; end++; }
-                            int eq = words.FindIndex(i, end - i, w => w.Is("="));
-                            session.Variables[words[i].Text] = eq < 0 ? null : Eval(words.Skip(eq + 1).Take(end - eq - 1));
-                            i = end;
-                        }
-                        break;
-                    case "EXEC" or "EXECUTE":
-                        int p = 1;
-                        string target = words.Count > 3 && words[1].Kind == TokenKind.Variable && words[2].Is("=") ? words[1].Text : null;
-                        if (target != null) p = 3;
-                        string proc = words[p].Name.Split('.')[^1];
-                        string resource = words.Skip(p + 1).FirstOrDefault(w => w.Kind == TokenKind.String)?.StringValue ?? "";
-                        long status;
-                        if (proc.Equals("sp_getapplock", StringComparison.OrdinalIgnoreCase))
-                        {
-                            bool free = !locks.TryGetValue(resource, out var owner) || owner == session;
-                            if (free) locks[resource] = session;
-                            status = free ? 0 : -1;
-                        }
-                        else if (proc.Equals("sp_releaseapplock", StringComparison.OrdinalIgnoreCase))
-                            status = locks.Remove(resource) ? 0 : -999;
-                        else throw new SqlError(2812, $"Could not find stored procedure '{proc}'.");
-                        if (target != null) session.Variables[target] = status;
-                        break;
-                    case "USE":
-                        if (!HasDatabase(words[1].Name)) throw new SqlError(911, $"Database '{words[1].Name}' does not exist.");
-                        session.Database = words[1].Name;
-                        break;
-                    case "BEGIN" or "COMMIT" or "ROLLBACK" or "PRINT":
-                        break;
-                    default:
-                        string sql = TSqlTranslator.Translate(statement, Map, dateColumns);
-                        if (first == "SELECT")
-                            output(new StatementResult { Table = Query(session, sql, statement, parameters, !session.FmtOnly) });
-                        else if (!session.FmtOnly)
-                        {
-                            using var cmd = Command(session, sql, statement, parameters);
-                            int n = cmd.ExecuteNonQuery();
-                            if (first is "CREATE" or "ALTER" or "DROP") columns.Clear();
-                            output(new StatementResult { RowsAffected = n, Command = first switch { "INSERT" => 0xC3, "DELETE" => 0xC4, "UPDATE" => 0xC5, _ => 0 } });
-                        }
-                        break;
-                }
+                var select = new List<Token> { new(TokenKind.Word, "SELECT ") };
+                select.AddRange(expression);
+                var table = Query(session, TSqlTranslator.Translate(select, Map, dateColumns), select, parameters, true);
+                return table.Rows.Count > 0 ? table.Rows[0][0] : null;
+            }
+            switch (first)
+            {
+                case "SET" when words.Count > 1 && words[1].Kind == TokenKind.Variable:
+                    session.Variables[words[1].Text] = Eval(words.Skip(3));
+                    break;
+                case "SET":
+                    bool on = words[^1].Is("ON");
+                    foreach (var w in words.Skip(1))
+                    {
+                        if (w.Is("FMTONLY")) session.FmtOnly = on;
+                        else if (w.Is("NO_BROWSETABLE")) session.Browse = on;
+                        else if (w.Is("NOCOUNT")) session.NoCount = on;
+                    }
+                    break;
+                case "DECLARE":
+                    for (int i = 1; i < words.Count; i++)
+                    {
+                        if (words[i].Kind != TokenKind.Variable) continue;
+                        int end = i + 1, depth = 0;
+                        while (end < words.Count && !(depth == 0 && words[end].Is(","))) { depth += words[end].Is("(") ? 1 : words[end].Is(")") ? -1 : 0; end++; }
+                        int eq = words.FindIndex(i, end - i, w => w.Is("="));
+                        session.Variables[words[i].Text] = eq < 0 ? null : Eval(words.Skip(eq + 1).Take(end - eq - 1));
+                        i = end;
+                    }
+                    break;
+                case "EXEC" or "EXECUTE":
+                    int p = 1;
+                    string target = words.Count > 3 && words[1].Kind == TokenKind.Variable && words[2].Is("=") ? words[1].Text : null;
+                    if (target != null) p = 3;
+                    string proc = words[p].Name.Split('.')[^1];
+                    string resource = words.Skip(p + 1).FirstOrDefault(w => w.Kind == TokenKind.String)?.StringValue ?? "";
+                    long status;
+                    if (proc.Equals("sp_getapplock", StringComparison.OrdinalIgnoreCase))
+                    {
+                        bool free = !locks.TryGetValue(resource, out var owner) || owner == session;
+                        if (free) locks[resource] = session;
+                        status = free ? 0 : -1;
+                    }
+                    else if (proc.Equals("sp_releaseapplock", StringComparison.OrdinalIgnoreCase))
+                        status = locks.Remove(resource) ? 0 : -999;
+                    else throw new SqlError(2812, $"Could not find stored procedure '{proc}'.");
+                    if (target != null) session.Variables[target] = status;
+                    break;
+                case "USE":
+                    if (!HasDatabase(words[1].Name)) throw new SqlError(911, $"Database '{words[1].Name}' does not exist.");
+                    session.Database = words[1].Name;
+                    break;
+                case "BEGIN" or "COMMIT" or "ROLLBACK" or "PRINT":
+                    break;
+                default:
+                    string sql = TSqlTranslator.Translate(statement, Map, dateColumns);
+                    if (first == "SELECT")
+                        output(new StatementResult { Table = Query(session, sql, statement, parameters, !session.FmtOnly) });
+                    else if (!session.FmtOnly)
+                    {
+                        using var cmd = Command(session, sql, statement, parameters);
+                        int n = cmd.ExecuteNonQuery();
+                        if (first is "CREATE" or "ALTER" or "DROP") columns.Clear();
+                        output(new StatementResult { RowsAffected = n, Command = first switch { "INSERT" => 0xC3, "DELETE" => 0xC4, "UPDATE" => 0xC5, _ => 0 } });
+                    }
+                    break;
             }
         }
     }
@@ -384,10 +405,10 @@ public sealed class SqlEngine
         {
             if (type == typeof(DateTime)) return SqlFunctions.ParseDate(v, 0) is DateTime d ? d : DBNull.Value;
             if (type == typeof(bool)) return v is string s ? s == "1" || s.Equals("true", StringComparison.OrdinalIgnoreCase) : Convert.ToInt64(v) != 0;
-            if (type == typeof(string)) return v is double x ? x.ToString(System.Globalization.CultureInfo.InvariantCulture) : Convert.ToString(v, System.Globalization.CultureInfo.InvariantCulture);
-            if (type == typeof(byte[])) return v as byte[] ?? System.Text.Encoding.UTF8.GetBytes(v.ToString());
+            if (type == typeof(string)) return v is double x ? x.ToString(CultureInfo.InvariantCulture) : Convert.ToString(v, CultureInfo.InvariantCulture);
+            if (type == typeof(byte[])) return v as byte[] ?? Encoding.UTF8.GetBytes(v.ToString());
             if (type == typeof(Guid)) return Guid.Parse(v.ToString());
-            return Convert.ChangeType(v, type, System.Globalization.CultureInfo.InvariantCulture);
+            return Convert.ChangeType(v, type, CultureInfo.InvariantCulture);
         }
         catch (Exception e) when (e is FormatException or OverflowException or InvalidCastException) { return DBNull.Value; }
     }

@@ -1,7 +1,6 @@
 // Part of the SQL Server stand-in: turns the T-SQL the programs send into SQLite SQL (multi-part
 // names, [brackets], TOP, CONVERT/CAST, T-SQL functions, + on strings, UPDATE .. FROM .. JOIN,
 // INFORMATION_SCHEMA.COLUMNS) and splits a batch into statements.
-using System.Globalization;
 using System.Text;
 using System.Text.RegularExpressions;
 

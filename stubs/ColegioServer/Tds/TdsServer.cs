@@ -160,26 +160,11 @@ public sealed class TdsServer
         }
         catch (Exception e) when (e is not IOException)
         {
-            var (number, message) = Describe(e);
-            w.Error(number, message);
+            w.Error(e is SqlError se ? se.Number : 50000, e.Message);
             if (inProc) { w.ReturnStatus(-6); w.Done(0xFE, 2); }
             else w.Done(0xFD, 2);
         }
         w.Flush();
-    }
-
-    /// <summary>The SQL Server error number and text for a failure.</summary>
-    static (int, string) Describe(Exception e)
-    {
-        if (e is SqlError se) return (se.Number, se.Message);
-        string m = (e as Microsoft.Data.Sqlite.SqliteException)?.Message ?? e.Message;
-        var match = System.Text.RegularExpressions.Regex.Match(m, @"no such (table|column): ([^'\s]+)");
-        if (match.Success) return match.Groups[1].Value == "table" ? (208, $"Invalid object name '{match.Groups[2].Value}'.") : (207, $"Invalid column name '{match.Groups[2].Value}'.");
-        match = System.Text.RegularExpressions.Regex.Match(m, @"near ""([^""]*)"": syntax error|(incomplete input)");
-        if (match.Success) return (102, $"Incorrect syntax near '{(match.Groups[1].Success ? match.Groups[1].Value : "end of batch")}'.");
-        if (m.Contains("UNIQUE constraint")) return (2627, "Violation of PRIMARY KEY constraint. Cannot insert duplicate key. " + m);
-        if (m.Contains("NOT NULL constraint")) return (515, "Cannot insert the value NULL into column. " + m);
-        return (e is Microsoft.Data.Sqlite.SqliteException ? 102 : 50000, m);
     }
 
     void Rpc(TdsWriter w, SqlSession session, byte[] data)
