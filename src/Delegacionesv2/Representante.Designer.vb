@@ -1,6 +1,6 @@
 Namespace Delegacionesv2
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Representante
+Partial Class PedirDatos
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.

@@ -1,5 +1,5 @@
 Namespace Delegacionesv2
-Public Class Representante
+Public Class PedirDatos
     Public dt As New DataTable()
     Public tipo As String
 
