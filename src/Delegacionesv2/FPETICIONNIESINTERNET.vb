@@ -644,7 +644,7 @@ Public Class FPETICIONNIESINTERNET
     End Sub
 
     'Definición de cadena de conexión y sentencia de consulta
-    Private Shared cadenaConexion As String = "Data Source=dbserver.example; Initial Catalog=CABOGADOS; user id=sa; password=<password>"
+    Private Shared cadenaConexion As String = Global.System.Configuration.ConfigurationManager.ConnectionStrings("CABOGADOS").ConnectionString
     Public Shared CadenaSelect As String = "SELECT * FROM FPETICIONNIESINTERNET"
 
     ' Propiedades por defecto sobrecargadas para la clase

@@ -90,6 +90,8 @@ Public Class FormInicio
     End Sub
 
     Private Sub BtnBusquedaNIE_Click(sender As Object, e As EventArgs) Handles BtnBusquedaNIE.Click
+        My.Forms.FormbusquedaNIE.lbldniper.Text = DelegacionesUSer.DNIUsusaio
+        My.Forms.FormbusquedaNIE.lbldeleg.Text = DelegacionesUSer.NumDelegacion
         My.Forms.FormbusquedaNIE.Show()
     End Sub
 
@@ -106,6 +108,7 @@ Public Class FormInicio
     End Sub
 
     Private Sub BtnActualizaTablas_Click(sender As Object, e As EventArgs) Handles BtnActualizaTablas.Click
+        My.Forms.FormActualizaTablas.lbldniper.Text = DelegacionesUSer.DNIUsusaio
         My.Forms.FormActualizaTablas.Show()
     End Sub
 End Class
