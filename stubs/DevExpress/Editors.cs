@@ -1,0 +1,950 @@
+// Stands in for DevExpress.XtraEditors (DevExpress WinForms): forms, labels, buttons, panels and
+// editors done with the System.Windows.Forms control each one resembles.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.Globalization;
+using System.Linq;
+using System.Windows.Forms;
+using DevExpress.LookAndFeel;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraEditors
+{
+    public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
+    public enum ImageLocation { Default, TopCenter, TopLeft, TopRight, MiddleCenter, MiddleLeft, MiddleRight, BottomCenter, BottomLeft, BottomRight }
+    public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
+    public enum PagerOrientation { Horizontal, Vertical }
+    public enum NavigatorButtonsTextLocation { None, Center, Begin, End }
+
+    public class XtraForm : Form
+    {
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public FormIconOptions IconOptions { get; } = new FormIconOptions();
+        public AppearanceObject Appearance { get; }
+        public XtraForm() { Appearance = new AppearanceObject(this); }
+    }
+
+    public class FormIconOptions
+    {
+        public Icon Icon { get; set; }
+        public Image Image { get; set; }
+        public bool ShowIcon { get; set; } = true;
+    }
+
+    public class XtraUserControl : UserControl
+    {
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+    }
+
+    public static class XtraMessageBox
+    {
+        public static DialogResult Show(string text) => MessageBox.Show(text);
+        public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton defaultButton) => MessageBox.Show(text, caption, buttons, icon, defaultButton);
+        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
+        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
+    }
+
+    /// <summary>Image settings of a button or page: the image goes to the WinForms control.</summary>
+    public class ImageOptions
+    {
+        readonly Action<ImageOptions> changed;
+        Image image; ImageLocation location;
+        public ImageOptions() { }
+        public ImageOptions(Action<ImageOptions> changed) { this.changed = changed; }
+        public Image Image { get => image; set { image = value; changed?.Invoke(this); } }
+        public ImageLocation Location { get => location; set { location = value; changed?.Invoke(this); } }
+        public ImageAlignToText ImageToTextAlignment { get; set; }
+        public int ImageToTextIndent { get; set; }
+        public int ImageIndex { get; set; } = -1;
+        public object ImageList { get; set; }
+        public object SvgImage { get; set; }
+        public Size SvgImageSize { get; set; }
+    }
+
+    public class LabelControl : Label
+    {
+        LabelAutoSizeMode autoSizeMode;
+        public LabelControl() { AutoSize = true; Appearance = new AppearanceObject(this); }
+        public AppearanceObject Appearance { get; }
+        public ImageOptions ImageOptions { get; } = new ImageOptions();
+        public bool AllowHtmlString { get; set; }
+        public LabelAutoSizeMode AutoSizeMode
+        {
+            get => autoSizeMode;
+            set { autoSizeMode = value; AutoSize = value == LabelAutoSizeMode.Default || value == LabelAutoSizeMode.Horizontal; }
+        }
+        public new BorderStyles BorderStyle
+        {
+            get => base.BorderStyle == System.Windows.Forms.BorderStyle.None ? BorderStyles.NoBorder : BorderStyles.Simple;
+            set => base.BorderStyle = value == BorderStyles.NoBorder || value == BorderStyles.Default ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle;
+        }
+    }
+
+    public class SimpleButton : Button
+    {
+        public SimpleButton()
+        {
+            Appearance = new AppearanceObject(this);
+            ImageOptions = new ImageOptions(o =>
+            {
+                Image = o.Image;
+                ImageAlign = o.Location == ImageLocation.TopCenter ? ContentAlignment.TopCenter
+                    : o.Location == ImageLocation.MiddleCenter ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft;
+                TextImageRelation = o.Location == ImageLocation.MiddleCenter ? TextImageRelation.Overlay
+                    : o.Location == ImageLocation.TopCenter ? TextImageRelation.ImageAboveText : TextImageRelation.ImageBeforeText;
+            });
+        }
+        public new AppearanceObject Appearance { get; }
+        public ImageOptions ImageOptions { get; }
+        public bool AllowFocus { get => TabStop; set => TabStop = value; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool AutoWidthInLayoutControl { get; set; }
+    }
+
+    public class PanelControl : Panel, ISupportInitialize
+    {
+        public PanelControl() { Appearance = new AppearanceObject(this); }
+        public AppearanceObject Appearance { get; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public new BorderStyles BorderStyle
+        {
+            get => base.BorderStyle == System.Windows.Forms.BorderStyle.None ? BorderStyles.NoBorder : BorderStyles.Default;
+            set => base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle;
+        }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class GroupControl : GroupBox, ISupportInitialize
+    {
+        bool showCaption = true; string caption = "";
+        public GroupControl() { Appearance = new AppearanceObject(this); }
+        public AppearanceObject Appearance { get; }
+        public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
+        public Locations CaptionLocation { get; set; }
+        public GroupStyle GroupStyle { get; set; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public override string Text { get => caption; set { caption = value ?? ""; base.Text = showCaption ? caption : ""; } }
+        public bool ShowCaption { get => showCaption; set { showCaption = value; base.Text = value ? caption : ""; } }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class SplitGroupPanel : Panel, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>Two panels side by side (or one above the other) with a splitter between them.</summary>
+    public class SplitContainerControl : Panel, ISupportInitialize
+    {
+        readonly Splitter splitter = new Splitter();
+        bool horizontal = true;
+        public SplitContainerControl()
+        {
+            Panel1 = new SplitGroupPanel { Name = "Panel1" };
+            Panel2 = new SplitGroupPanel { Name = "Panel2", Dock = DockStyle.Fill };
+            Controls.Add(Panel2);
+            Controls.Add(splitter);
+            Controls.Add(Panel1);
+            Arrange();
+        }
+        public SplitGroupPanel Panel1 { get; }
+        public SplitGroupPanel Panel2 { get; }
+        public bool Horizontal { get => horizontal; set { horizontal = value; Arrange(); } }
+        public int SplitterPosition
+        {
+            get => horizontal ? Panel1.Width : Panel1.Height;
+            set { if (horizontal) Panel1.Width = value; else Panel1.Height = value; }
+        }
+        void Arrange()
+        {
+            Panel1.Dock = horizontal ? DockStyle.Left : DockStyle.Top;
+            splitter.Dock = Panel1.Dock;
+        }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class ListBoxControl : ListBox, ISupportInitialize
+    {
+        public AppearanceObject Appearance { get; }
+        public ListBoxControl() { Appearance = new AppearanceObject(this); }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class NavigatorButton
+    {
+        public bool Visible { get; set; } = true;
+        public bool Enabled { get; set; } = true;
+        public string Hint { get; set; }
+    }
+
+    public class NavigatorButtons
+    {
+        public NavigatorButton First { get; } = new NavigatorButton();
+        public NavigatorButton Prev { get; } = new NavigatorButton();
+        public NavigatorButton Next { get; } = new NavigatorButton();
+        public NavigatorButton Last { get; } = new NavigatorButton();
+        public NavigatorButton Append { get; } = new NavigatorButton();
+        public NavigatorButton Remove { get; } = new NavigatorButton();
+        public NavigatorButton Edit { get; } = new NavigatorButton();
+        public NavigatorButton EndEdit { get; } = new NavigatorButton();
+        public NavigatorButton CancelEdit { get; } = new NavigatorButton();
+    }
+
+    /// <summary>Record navigator: moves the position of the control it navigates (a grid, or any bound control).</summary>
+    public class ControlNavigator : FlowLayoutPanel, ISupportInitialize
+    {
+        public ControlNavigator()
+        {
+            foreach (var (text, step) in new[] { ("|<", int.MinValue), ("<", -1), (">", 1), (">|", int.MaxValue) })
+            {
+                var b = new Button { Text = text, Width = 32, Height = 22, Margin = new Padding(1) };
+                b.Click += (s, e) => Move(step);
+                Controls.Add(b);
+            }
+        }
+        public NavigatorButtons Buttons { get; } = new NavigatorButtons();
+        public BorderStyles ButtonStyle { get; set; }
+        public NavigatorButtonsTextLocation TextLocation { get; set; }
+        public Control NavigatableControl { get; set; }
+        public bool ShowToolTips { get; set; }
+        void Move(int step)
+        {
+            if (NavigatableControl is XtraGrid.GridControl grid && grid.MainView is XtraGrid.Views.Grid.GridView view)
+            {
+                int n = view.RowCount, h = view.FocusedRowHandle;
+                if (n == 0) return;
+                h = step == int.MinValue ? 0 : step == int.MaxValue ? n - 1 : Math.Max(0, Math.Min(n - 1, h + step));
+                view.FocusedRowHandle = h;
+            }
+        }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    static class EditHelper
+    {
+        internal static void EnterMovesNext(Control c, KeyEventArgs e, bool enterMoveNext)
+        {
+            if (enterMoveNext && e.KeyCode == Keys.Enter && !e.Handled && c.Parent != null)
+            {
+                c.Parent.SelectNextControl(c, true, true, true, true);
+                e.Handled = e.SuppressKeyPress = true;
+            }
+        }
+
+        internal static bool SameValue(object a, object b)
+        {
+            if (a == null || a is DBNull) return b == null || b is DBNull;
+            if (b == null || b is DBNull) return false;
+            return a.Equals(b) || string.Equals(Convert.ToString(a, CultureInfo.InvariantCulture), Convert.ToString(b, CultureInfo.InvariantCulture), StringComparison.Ordinal);
+        }
+    }
+
+    /// <summary>A text box editor: EditValue is what was set or typed, OldEditValue what it held before.</summary>
+    public class BaseEdit : TextBox, ISupportInitialize
+    {
+        object editValue, oldEditValue;
+        bool setting;
+        RepositoryItem properties;
+
+        public BaseEdit() { }
+
+        protected RepositoryItem BaseProperties => properties ?? (properties = CreateProperties());
+        protected virtual RepositoryItem CreateProperties() => new RepositoryItemTextEdit(this);
+
+        public event EventHandler EditValueChanged;
+        public event ChangingEventHandler EditValueChanging;
+
+        public object OldEditValue => oldEditValue;
+        public bool EnterMoveNextControl { get; set; }
+        public bool IsModified { get => Modified; set => Modified = value; }
+        public AppearanceObject Appearance => BaseProperties.Appearance;
+
+        public virtual object EditValue
+        {
+            get => editValue;
+            set
+            {
+                if (EditHelper.SameValue(editValue, value) && editValue?.GetType() == value?.GetType()) return;
+                var ce = new ChangingEventArgs(editValue, value);
+                EditValueChanging?.Invoke(this, ce);
+                if (ce.Cancel) return;
+                oldEditValue = editValue;
+                editValue = value;
+                setting = true;
+                try { base.Text = FormatValue(value); }
+                finally { setting = false; }
+                OnEditValueChanged(EventArgs.Empty);
+            }
+        }
+
+        protected virtual string FormatValue(object value) =>
+            value == null || value is DBNull ? "" : BaseProperties is RepositoryItemTextEdit t && t.DisplayFormat.FormatType != FormatType.None ? t.DisplayFormat.Format(value) : Convert.ToString(value);
+
+        public override string Text { get => base.Text; set => EditValue = value; }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            if (setting) return;
+            oldEditValue = editValue;
+            editValue = ParseText(base.Text);
+            OnEditValueChanged(EventArgs.Empty);
+        }
+
+        protected virtual object ParseText(string text) => text;
+        protected virtual void OnEditValueChanged(EventArgs e) => EditValueChanged?.Invoke(this, e);
+
+        protected override void OnEnter(EventArgs e)
+        {
+            oldEditValue = editValue;
+            base.OnEnter(e);
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            EditHelper.EnterMovesNext(this, e, EnterMoveNextControl);
+        }
+
+        internal void SetEditing(object old) => SetEditing(old, old);
+        internal void SetEditing(object old, object current) { oldEditValue = old; editValue = current; }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class TextEdit : BaseEdit
+    {
+        public RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)BaseProperties;
+    }
+
+    public class ButtonEdit : TextEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemButtonEdit(this);
+        public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)BaseProperties;
+        public event ButtonPressedEventHandler ButtonClick;
+        protected override void OnDoubleClick(EventArgs e)
+        {
+            base.OnDoubleClick(e);
+            if (Properties.Buttons.Count > 0) ButtonClick?.Invoke(this, new ButtonPressedEventArgs(Properties.Buttons[0]));
+        }
+    }
+
+    public class MemoEdit : TextEdit
+    {
+        public MemoEdit() { Multiline = true; ScrollBars = ScrollBars.Vertical; AcceptsReturn = true; }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemMemoEdit(this);
+        public new RepositoryItemMemoEdit Properties => (RepositoryItemMemoEdit)BaseProperties;
+    }
+
+    /// <summary>Date editor over a text box: typed text is parsed as a date; EditValue is a DateTime or null.</summary>
+    public class DateEdit : TextEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemDateEdit(this);
+        public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)BaseProperties;
+
+        public DateTime DateTime
+        {
+            get => EditValue is DateTime d ? d : DateTime.MinValue;
+            set => EditValue = value;
+        }
+
+        protected override object ParseText(string text)
+        {
+            if (string.IsNullOrWhiteSpace(text)) return null;
+            if (DateTime.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, out var d)) return d;
+            if (DateTime.TryParseExact(text.Trim(), new[] { "dd/MM/yyyy", "d/M/yyyy", "dd/MM/yyyy HH:mm:ss", "ddMMyyyy" }, CultureInfo.InvariantCulture, DateTimeStyles.None, out d)) return d;
+            return null;
+        }
+
+        protected override string FormatValue(object value)
+        {
+            if (value is string s) value = ParseText(s) ?? (object)s;
+            if (value is DateTime d)
+                return Properties.DisplayFormat.FormatType != FormatType.None ? Properties.DisplayFormat.Format(d) : d.ToShortDateString();
+            return base.FormatValue(value);
+        }
+
+        public override object EditValue
+        {
+            get => base.EditValue;
+            set => base.EditValue = value is string s && ParseText(s) is DateTime d ? d : value;
+        }
+    }
+
+    /// <summary>Drop-down list of Properties.Items over a ComboBox; EditValue is the chosen item or the typed text.</summary>
+    public class ComboBoxEdit : ComboBox, ISupportInitialize
+    {
+        RepositoryItemComboBox properties;
+        object oldEditValue;
+        public ComboBoxEdit() { FormattingEnabled = true; }
+        public RepositoryItemComboBox Properties => properties ?? (properties = new RepositoryItemComboBox(this));
+        public event EventHandler EditValueChanged;
+        public bool EnterMoveNextControl { get; set; }
+        public object OldEditValue => oldEditValue;
+        public object EditValue
+        {
+            get => SelectedIndex >= 0 ? SelectedItem : string.IsNullOrEmpty(Text) ? null : Text;
+            set
+            {
+                int i = value == null ? -1 : Items.Cast<object>().ToList().FindIndex(o => EditHelper.SameValue(o, value));
+                if (i >= 0 || value == null) SelectedIndex = i;
+                if (i < 0) Text = value == null ? "" : value.ToString();
+            }
+        }
+        protected override void OnEnter(EventArgs e) { oldEditValue = EditValue; base.OnEnter(e); }
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); EditValueChanged?.Invoke(this, e); }
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>Look-up over a ComboBox: lists DataSource's rows by DisplayMember, EditValue is the row's ValueMember.</summary>
+    public class LookUpEditBase : ComboBox, ISupportInitialize
+    {
+        object pending, oldEditValue;
+        bool binding;
+        RepositoryItemLookUpEditBase properties;
+
+        public LookUpEditBase() { DropDownStyle = ComboBoxStyle.DropDownList; FormattingEnabled = true; }
+
+        protected virtual RepositoryItemLookUpEditBase CreateProperties() => new RepositoryItemLookUpEdit(this);
+        protected RepositoryItemLookUpEditBase BaseProperties => properties ?? (properties = CreateProperties());
+
+        public event EventHandler EditValueChanged;
+        public bool EnterMoveNextControl { get; set; }
+        public object OldEditValue => oldEditValue;
+
+        internal void Rebind()
+        {
+            var p = BaseProperties;
+            binding = true;
+            try
+            {
+                object keep = pending;
+                DataSource = null;
+                DisplayMember = p.DisplayMember ?? "";
+                ValueMember = "";
+                if (p.DataSource != null) DataSource = p.DataSource;
+                SelectedIndex = -1;
+                pending = keep;
+                Select(keep);
+            }
+            finally { binding = false; }
+        }
+
+        object ValueOf(object item)
+        {
+            var vm = BaseProperties.ValueMember;
+            return string.IsNullOrEmpty(vm) ? item : FilterItemOnProperty(item, vm);
+        }
+
+        void Select(object value)
+        {
+            int index = -1;
+            if (value != null && !(value is DBNull))
+                for (int i = 0; i < Items.Count; i++)
+                    if (EditHelper.SameValue(ValueOf(Items[i]), value)) { index = i; break; }
+            if (SelectedIndex != index) SelectedIndex = index;
+        }
+
+        public object EditValue
+        {
+            get => SelectedIndex >= 0 ? ValueOf(SelectedItem) : pending;
+            set
+            {
+                oldEditValue = EditValue;
+                pending = value;
+                bool was = binding;
+                binding = true;
+                try { Select(value); } finally { binding = was; }
+                if (!EditHelper.SameValue(oldEditValue, value)) EditValueChanged?.Invoke(this, EventArgs.Empty);
+            }
+        }
+
+        public object GetSelectedDataRow() => SelectedIndex >= 0 ? SelectedItem : null;
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            if (binding) return;
+            pending = SelectedIndex >= 0 ? ValueOf(SelectedItem) : null;
+            EditValueChanged?.Invoke(this, e);
+        }
+
+        protected override void OnEnter(EventArgs e) { oldEditValue = EditValue; base.OnEnter(e); }
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class LookUpEdit : LookUpEditBase
+    {
+        public RepositoryItemLookUpEdit Properties => (RepositoryItemLookUpEdit)BaseProperties;
+    }
+
+    public class GridLookUpEdit : LookUpEditBase
+    {
+        protected override RepositoryItemLookUpEditBase CreateProperties() => new RepositoryItemGridLookUpEdit(this);
+        public RepositoryItemGridLookUpEdit Properties => (RepositoryItemGridLookUpEdit)BaseProperties;
+    }
+
+    /// <summary>Check box; EditValue is Properties.ValueChecked or ValueUnchecked.</summary>
+    public class CheckEdit : CheckBox, ISupportInitialize
+    {
+        RepositoryItemCheckEdit properties;
+        object oldEditValue;
+        public RepositoryItemCheckEdit Properties => properties ?? (properties = new RepositoryItemCheckEdit(this));
+        public event EventHandler EditValueChanged;
+        public bool EnterMoveNextControl { get; set; }
+        public object OldEditValue => oldEditValue;
+        public object EditValue
+        {
+            get => Checked ? Properties.ValueChecked : Properties.ValueUnchecked;
+            set => Checked = EditHelper.SameValue(value, Properties.ValueChecked);
+        }
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            oldEditValue = Checked ? Properties.ValueUnchecked : Properties.ValueChecked;
+            base.OnCheckedChanged(e);
+            EditValueChanged?.Invoke(this, e);
+        }
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>Radio buttons built from Properties.Items; EditValue is the chosen item's Value, Text its Description.</summary>
+    public class RadioGroup : Panel, ISupportInitialize
+    {
+        RepositoryItemRadioGroup properties;
+        readonly List<RadioButton> buttons = new List<RadioButton>();
+        int selectedIndex = -1;
+        object oldEditValue;
+        bool readOnly;
+
+        public RadioGroup() { TabStop = true; }
+        public RepositoryItemRadioGroup Properties => properties ?? (properties = new RepositoryItemRadioGroup(this));
+        public event EventHandler SelectedIndexChanged;
+        public event EventHandler EditValueChanged;
+        public bool EnterMoveNextControl { get; set; }
+        public object OldEditValue => oldEditValue;
+        public bool ReadOnly { get => readOnly; set { readOnly = value; foreach (var b in buttons) b.AutoCheck = !value; } }
+
+        internal void Rebuild()
+        {
+            SuspendLayout();
+            foreach (var b in buttons) { Controls.Remove(b); b.Dispose(); }
+            buttons.Clear();
+            for (int i = 0; i < Properties.Items.Count; i++)
+            {
+                int index = i;
+                var item = Properties.Items[i];
+                var b = new RadioButton { Text = item.Description, AutoSize = false, Enabled = item.Enabled, AutoCheck = !readOnly, Checked = i == selectedIndex };
+                b.CheckedChanged += (s, e) => { if (b.Checked) SelectedIndex = index; };
+                b.KeyDown += (s, e) => { OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); };
+                buttons.Add(b);
+                Controls.Add(b);
+            }
+            ResumeLayout(false);
+            ArrangeButtons();
+        }
+
+        void ArrangeButtons()
+        {
+            int n = buttons.Count;
+            if (n == 0) return;
+            int cols = Properties.Columns > 0 ? Properties.Columns : Math.Max(1, (int)Math.Ceiling(n / (double)Math.Max(1, ClientSize.Height / 22)));
+            int rows = (int)Math.Ceiling(n / (double)cols);
+            int w = Math.Max(20, ClientSize.Width / cols), h = Math.Max(18, ClientSize.Height / rows);
+            for (int i = 0; i < n; i++)
+                buttons[i].Bounds = new Rectangle(i % cols * w + 2, i / cols * h, w - 4, Math.Min(h, 24));
+        }
+
+        protected override void OnResize(EventArgs e) { base.OnResize(e); ArrangeButtons(); }
+
+        public int SelectedIndex
+        {
+            get => selectedIndex;
+            set
+            {
+                if (value < -1 || value >= Properties.Items.Count || value == selectedIndex) return;
+                oldEditValue = EditValue;
+                selectedIndex = value;
+                for (int i = 0; i < buttons.Count; i++) buttons[i].Checked = i == value;
+                SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
+                EditValueChanged?.Invoke(this, EventArgs.Empty);
+            }
+        }
+
+        public object EditValue
+        {
+            get => selectedIndex >= 0 ? Properties.Items[selectedIndex].Value : null;
+            set
+            {
+                int i = -1;
+                for (int k = 0; k < Properties.Items.Count; k++)
+                    if (EditHelper.SameValue(Properties.Items[k].Value, value)) { i = k; break; }
+                SelectedIndex = i;
+            }
+        }
+
+        public override string Text
+        {
+            get => selectedIndex >= 0 ? Properties.Items[selectedIndex].Description : "";
+            set { }
+        }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}
+
+namespace DevExpress.XtraEditors.Controls
+{
+    using System.Collections.ObjectModel;
+
+    public enum BorderStyles { Default, NoBorder, Simple, Flat, HotFlat, UltraFlat, Style3D, Office2003 }
+    public enum ButtonPredefines { Glyph, Close, Right, Left, Up, Down, Ellipsis, Combo, OK, Plus, Minus, Redo, Undo, Delete, Search, Clear, DropDown }
+    public enum TextEditStyles { Standard, DisableTextEditor, HideTextEditor }
+
+    public class EditorButton
+    {
+        public EditorButton() { }
+        public EditorButton(ButtonPredefines kind) { Kind = kind; }
+        public ButtonPredefines Kind { get; set; }
+        public string Caption { get; set; }
+        public bool Visible { get; set; } = true;
+        public bool Enabled { get; set; } = true;
+        public object Tag { get; set; }
+    }
+
+    public class EditorButtonCollection : List<EditorButton>
+    {
+    }
+
+    public class RadioGroupItem
+    {
+        public RadioGroupItem() { }
+        public RadioGroupItem(object value, string description) { Value = value; Description = description; }
+        public RadioGroupItem(object value, string description, bool enabled) : this(value, description) { Enabled = enabled; }
+        public RadioGroupItem(object value, string description, bool enabled, object tag) : this(value, description, enabled) { Tag = tag; }
+        public object Value { get; set; }
+        public string Description { get; set; }
+        public bool Enabled { get; set; } = true;
+        public object Tag { get; set; }
+        public override string ToString() => Description;
+    }
+
+    public class RadioGroupItemCollection : Collection<RadioGroupItem>
+    {
+        readonly Action changed;
+        public RadioGroupItemCollection(Action changed) { this.changed = changed; }
+        public void AddRange(RadioGroupItem[] items) { foreach (var i in items) Items.Add(i); changed(); }
+        protected override void InsertItem(int index, RadioGroupItem item) { base.InsertItem(index, item); changed(); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); changed(); }
+        protected override void ClearItems() { base.ClearItems(); changed(); }
+        protected override void SetItem(int index, RadioGroupItem item) { base.SetItem(index, item); changed(); }
+    }
+
+    public class ChangingEventArgs : CancelEventArgs
+    {
+        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
+        public object OldValue { get; }
+        public object NewValue { get; set; }
+    }
+    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
+
+    public class ButtonPressedEventArgs : EventArgs
+    {
+        public ButtonPressedEventArgs(EditorButton button) { Button = button; }
+        public EditorButton Button { get; }
+    }
+    public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
+
+    public class BaseContainerValidateEditorEventArgs : EventArgs
+    {
+        public BaseContainerValidateEditorEventArgs(object value) { Value = value; }
+        public object Value { get; set; }
+        public bool Valid { get; set; } = true;
+        public string ErrorText { get; set; }
+    }
+    public delegate void BaseContainerValidateEditorEventHandler(object sender, BaseContainerValidateEditorEventArgs e);
+
+    public class LookUpColumnInfo
+    {
+        public LookUpColumnInfo() { }
+        public LookUpColumnInfo(string fieldName, string caption = null) { FieldName = fieldName; Caption = caption ?? fieldName; }
+        public string FieldName { get; set; }
+        public string Caption { get; set; }
+        public int Width { get; set; }
+        public bool Visible { get; set; } = true;
+    }
+
+    public class LookUpColumnInfoCollection : List<LookUpColumnInfo>
+    {
+    }
+}
+
+namespace DevExpress.XtraEditors.Mask
+{
+    public enum MaskType { None, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom }
+
+    public class MaskProperties
+    {
+        public string EditMask { get; set; } = "";
+        public MaskType MaskType { get; set; }
+        public bool SaveLiteral { get; set; } = true;
+        public bool UseMaskAsDisplayFormat { get; set; }
+        public bool ShowPlaceHolders { get; set; } = true;
+        public char PlaceHolder { get; set; } = '_';
+        public bool IgnoreMaskBlank { get; set; } = true;
+        public bool BeepOnError { get; set; }
+        public AutoCompleteType AutoComplete { get; set; }
+    }
+
+    public enum AutoCompleteType { Default, None, Strong, Optimistic }
+
+    public class MaskSettings
+    {
+        readonly Dictionary<string, object> values = new Dictionary<string, object>();
+        public void Set(string name, object value) => values[name] = value;
+        public object Get(string name) => values.TryGetValue(name, out var v) ? v : null;
+        public string MaskExpression { get => Get("mask") as string; set => Set("mask", value); }
+    }
+}
+
+namespace DevExpress.XtraEditors.DXErrorProvider
+{
+    public enum ErrorType { None, Default, Information, Warning, Critical, User1, User2, User3, User4, User5, User6, User7, User8, User9 }
+
+    public class DXErrorProvider : ErrorProvider
+    {
+        public DXErrorProvider() { }
+        public DXErrorProvider(IContainer container) : base(container) { }
+        public void SetError(Control control, string errorText, ErrorType errorType) => SetError(control, errorText);
+        public bool HasErrors { get; private set; }
+        public void ClearErrors() { }
+    }
+}
+
+namespace DevExpress.XtraEditors.Repository
+{
+    using DevExpress.XtraEditors.Mask;
+
+    /// <summary>Editor settings; those that a WinForms control has are passed on to the owning control.</summary>
+    public class RepositoryItem : Component, ISupportInitialize
+    {
+        bool readOnly;
+        public RepositoryItem() : this(null) { }
+        public RepositoryItem(Control owner)
+        {
+            OwnerEdit = owner;
+            Appearance = new AppearanceObject(owner);
+        }
+        public Control OwnerEdit { get; }
+        public string Name { get; set; }
+        public bool AutoHeight { get; set; } = true;
+        public AppearanceObject Appearance { get; }
+        public AppearanceObject AppearanceReadOnly { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
+        public Controls.BorderStyles BorderStyle { get; set; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public virtual bool ReadOnly
+        {
+            get => readOnly;
+            set
+            {
+                readOnly = value;
+                if (OwnerEdit is TextBoxBase t) t.ReadOnly = value;
+                else if (OwnerEdit is ComboBox c) c.Enabled = !value;
+                else if (OwnerEdit is CheckBox k) k.AutoCheck = !value;
+                else if (OwnerEdit is RadioGroup r) r.ReadOnly = value;
+            }
+        }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class RepositoryItemTextEdit : RepositoryItem
+    {
+        string nullText = "";
+        public RepositoryItemTextEdit() { }
+        public RepositoryItemTextEdit(Control owner) : base(owner) { }
+        TextBoxBase Box => OwnerEdit as TextBoxBase;
+        int maxLength;
+        CharacterCasing casing;
+        public int MaxLength { get => Box?.MaxLength ?? maxLength; set { maxLength = value; if (Box != null) Box.MaxLength = value == 0 ? 32767 : value; } }
+        public CharacterCasing CharacterCasing { get => (Box as TextBox)?.CharacterCasing ?? casing; set { casing = value; if (Box is TextBox t) t.CharacterCasing = value; } }
+        public string NullText { get => nullText; set => nullText = value ?? ""; }
+        public string NullValuePrompt { get; set; }
+        public MaskProperties Mask { get; } = new MaskProperties();
+        public MaskSettings MaskSettings { get; } = new MaskSettings();
+        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public FormatInfo EditFormat { get; } = new FormatInfo();
+        public bool UseSystemPasswordChar { get => (Box as TextBox)?.UseSystemPasswordChar ?? false; set { if (Box is TextBox t) t.UseSystemPasswordChar = value; } }
+        public char PasswordChar { get => (Box as TextBox)?.PasswordChar ?? '\0'; set { if (Box is TextBox t) t.PasswordChar = value; } }
+        public bool AllowNullInput { get; set; }
+    }
+
+    public class RepositoryItemButtonEdit : RepositoryItemTextEdit
+    {
+        public RepositoryItemButtonEdit() { }
+        public RepositoryItemButtonEdit(Control owner) : base(owner) { }
+        public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
+        public TextEditStyles TextEditStyle { get; set; }
+    }
+
+    public class RepositoryItemMemoEdit : RepositoryItemTextEdit
+    {
+        public RepositoryItemMemoEdit() { }
+        public RepositoryItemMemoEdit(Control owner) : base(owner) { }
+        public ScrollBars ScrollBars { get; set; }
+        public bool WordWrap { get; set; } = true;
+    }
+
+    public class RepositoryItemDateEdit : RepositoryItemButtonEdit
+    {
+        public RepositoryItemDateEdit() { }
+        public RepositoryItemDateEdit(Control owner) : base(owner) { }
+        public RepositoryItemDateEdit CalendarTimeProperties => calendar ?? (calendar = new RepositoryItemDateEdit());
+        RepositoryItemDateEdit calendar;
+        public DateTime MinValue { get; set; }
+        public DateTime MaxValue { get; set; }
+        public object NullDate { get; set; }
+        public bool ShowClear { get; set; }
+    }
+
+    public class RepositoryItemComboBox : RepositoryItem
+    {
+        readonly ComboBox box;
+        TextEditStyles style;
+        readonly ComboBox.ObjectCollection items;
+        public RepositoryItemComboBox() { items = new ComboBox.ObjectCollection(new ComboBox()); }
+        public RepositoryItemComboBox(ComboBox owner) : base(owner) { box = owner; items = owner.Items; }
+        public ComboBox.ObjectCollection Items => items;
+        public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
+        public string NullText { get; set; } = "";
+        public bool PopupSizeable { get; set; }
+        public int DropDownRows { get; set; } = 7;
+        public int MaxLength { get => box?.MaxLength ?? 0; set { if (box != null) box.MaxLength = value; } }
+        public CharacterCasing CharacterCasing { get; set; }
+        public MaskProperties Mask { get; } = new MaskProperties();
+        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public FormatInfo EditFormat { get; } = new FormatInfo();
+        public TextEditStyles TextEditStyle
+        {
+            get => style;
+            set { style = value; if (box != null) box.DropDownStyle = value == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList; }
+        }
+    }
+
+    public class RepositoryItemLookUpEditBase : RepositoryItem
+    {
+        object dataSource; string displayMember = "", valueMember = "";
+        public RepositoryItemLookUpEditBase() { }
+        public RepositoryItemLookUpEditBase(Control owner) : base(owner) { }
+        void Changed() => (OwnerEdit as LookUpEditBase)?.Rebind();
+        public object DataSource { get => dataSource; set { dataSource = value; Changed(); } }
+        public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; Changed(); } }
+        public string ValueMember { get => valueMember; set { valueMember = value ?? ""; Changed(); } }
+        public string NullText { get; set; } = "";
+        public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
+        public TextEditStyles TextEditStyle { get; set; }
+        public bool ShowFooter { get; set; }
+        public bool ShowHeader { get; set; } = true;
+        public int PopupWidth { get; set; }
+        public int DropDownRows { get; set; } = 7;
+        public bool ImmediatePopup { get; set; }
+        public MaskProperties Mask { get; } = new MaskProperties();
+        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public FormatInfo EditFormat { get; } = new FormatInfo();
+        public string GetDisplayText(object value)
+        {
+            if (dataSource == null || string.IsNullOrEmpty(valueMember)) return Convert.ToString(value);
+            var list = ListBindingHelper.GetList(dataSource) as IList;
+            if (list == null) return Convert.ToString(value);
+            foreach (var item in list)
+            {
+                var props = TypeDescriptor.GetProperties(item);
+                if (EditHelperBridge.SameValue(props[valueMember]?.GetValue(item), value))
+                    return Convert.ToString(string.IsNullOrEmpty(displayMember) ? item : props[displayMember]?.GetValue(item));
+            }
+            return "";
+        }
+    }
+
+    static class EditHelperBridge
+    {
+        internal static bool SameValue(object a, object b) =>
+            a == null || a is DBNull ? b == null || b is DBNull : b != null && !(b is DBNull) && (a.Equals(b) || Convert.ToString(a, CultureInfo.InvariantCulture) == Convert.ToString(b, CultureInfo.InvariantCulture));
+    }
+
+    public class RepositoryItemLookUpEdit : RepositoryItemLookUpEditBase
+    {
+        public RepositoryItemLookUpEdit() { }
+        public RepositoryItemLookUpEdit(Control owner) : base(owner) { }
+        public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
+    }
+
+    public class RepositoryItemGridLookUpEdit : RepositoryItemLookUpEditBase
+    {
+        XtraGrid.Views.Grid.GridView view;
+        public RepositoryItemGridLookUpEdit() { }
+        public RepositoryItemGridLookUpEdit(Control owner) : base(owner) { }
+        public XtraGrid.Views.Grid.GridView PopupView { get => view ?? (view = new XtraGrid.Views.Grid.GridView()); set => view = value; }
+        public XtraGrid.Views.Grid.GridView View { get => PopupView; set => PopupView = value; }
+        public Size PopupFormSize { get; set; }
+    }
+
+    public class RepositoryItemCheckEdit : RepositoryItem
+    {
+        readonly CheckBox box;
+        public RepositoryItemCheckEdit() { }
+        public RepositoryItemCheckEdit(CheckBox owner) : base(owner) { box = owner; }
+        string caption = "";
+        public string Caption { get => box?.Text ?? caption; set { caption = value; if (box != null) box.Text = value; } }
+        public object ValueChecked { get; set; } = true;
+        public object ValueUnchecked { get; set; } = false;
+        public object ValueGrayed { get; set; }
+    }
+
+    public class RepositoryItemRadioGroup : RepositoryItem
+    {
+        int columns;
+        public RepositoryItemRadioGroup() { Items = new RadioGroupItemCollection(() => { }); }
+        public RepositoryItemRadioGroup(RadioGroup owner) : base(owner) { Items = new RadioGroupItemCollection(owner.Rebuild); }
+        public RadioGroupItemCollection Items { get; }
+        public int Columns { get => columns; set { columns = value; (OwnerEdit as RadioGroup)?.Rebuild(); } }
+        public bool EnableFocusRect { get; set; }
+        public int ItemsLayout { get; set; }
+    }
+
+    public class RepositoryItemPageNumberEdit : RepositoryItemTextEdit
+    {
+        public string LabelFormat { get; set; } = "";
+        public PagerOrientation Orientation { get; set; }
+    }
+
+    public class RepositoryItemCollection : List<RepositoryItem>
+    {
+    }
+}

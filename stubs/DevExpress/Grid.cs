@@ -1,0 +1,903 @@
+// Stands in for DevExpress.XtraGrid (DevExpress WinForms): GridControl shows its DataSource through
+// the GridColumns of its GridView in a DataGridView; row handles are positions in the bound list.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Collections.ObjectModel;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.XtraEditors;
+using DevExpress.XtraEditors.Controls;
+using DevExpress.XtraEditors.Repository;
+using DevExpress.XtraGrid.Columns;
+using DevExpress.XtraGrid.Views.Base;
+using DevExpress.XtraGrid.Views.Grid;
+
+namespace DevExpress.XtraGrid
+{
+    public class GridControl : Control, ISupportInitialize
+    {
+        public const int InvalidRowHandle = -2147483648;
+        public const int NewItemRowHandle = -2147483647;
+        object dataSource; string dataMember = "";
+        BaseView mainView;
+
+        public GridControl()
+        {
+            Grid = new DataGridView
+            {
+                Dock = DockStyle.Fill, AutoGenerateColumns = false, SelectionMode = DataGridViewSelectionMode.FullRowSelect,
+                MultiSelect = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false, AllowUserToResizeRows = false,
+                RowHeadersWidth = 24, BackgroundColor = SystemColors.Window
+            };
+            Grid.Click += (s, e) => { OnClick(e); (MainView as GridView)?.RaiseClick(e, false); };
+            Grid.DoubleClick += (s, e) => { OnDoubleClick(e); (MainView as GridView)?.RaiseClick(e, true); };
+            Grid.PreviewKeyDown += (s, e) => OnPreviewKeyDown(e);
+            Grid.KeyDown += (s, e) => OnKeyDown(e);
+            Grid.KeyUp += (s, e) => OnKeyUp(e);
+            Grid.KeyPress += (s, e) => OnKeyPress(e);
+            Controls.Add(Grid);
+        }
+
+        /// <summary>The WinForms grid that shows the rows.</summary>
+        public DataGridView Grid { get; }
+        public ViewCollection ViewCollection { get; } = new ViewCollection();
+        public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
+        public EmbeddedNavigator EmbeddedNavigator { get; } = new EmbeddedNavigator();
+        public bool UseEmbeddedNavigator { get; set; }
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+
+        public BaseView MainView
+        {
+            get => mainView;
+            set
+            {
+                mainView = value;
+                if (value != null)
+                {
+                    if (!ViewCollection.Contains(value)) ViewCollection.Add(value);
+                    value.GridControl = this;
+                }
+            }
+        }
+        public BaseView FocusedView { get => mainView; set => MainView = value; }
+        public BaseView DefaultView => mainView;
+
+        public object DataSource { get => dataSource; set { dataSource = value; Bind(); } }
+        public string DataMember { get => dataMember; set { dataMember = value ?? ""; Bind(); } }
+
+        internal void Bind()
+        {
+            string member = dataMember;
+            object source = dataSource;
+            if (source is DataSet ds && member.Length == 0 && ds.Tables.Count > 0) member = ds.Tables[0].TableName;
+            (mainView as GridView)?.BeforeBind(source, member);
+            Grid.DataSource = null;
+            Grid.DataMember = member;
+            Grid.DataSource = source;
+            (mainView as GridView)?.AfterBind();
+        }
+
+        internal IList List
+        {
+            get
+            {
+                if (dataSource == null) return null;
+                string member = dataMember;
+                if (dataSource is DataSet ds && member.Length == 0 && ds.Tables.Count > 0) member = ds.Tables[0].TableName;
+                if (Grid.BindingContext != null && Grid.DataSource != null)
+                    try { return ((CurrencyManager)Grid.BindingContext[dataSource, member]).List; } catch (ArgumentException) { }
+                return ListBindingHelper.GetList(dataSource, member) as IList;
+            }
+        }
+
+        public void RefreshDataSource()
+        {
+            if (Grid.BindingContext != null && Grid.DataSource != null && !(dataSource is IBindingList) && !(dataSource is IListSource) && !(dataSource is BindingSource))
+                Bind();
+            else
+                Grid.Refresh();
+        }
+
+        public void ForceInitialize() { }
+        public void BeginUpdate() => Grid.SuspendLayout();
+        public void EndUpdate() => Grid.ResumeLayout();
+        public void BeginInit() { }
+        public void EndInit() { }
+        public void ShowPrintPreview() { }
+        public void Print() { }
+    }
+
+    public class EmbeddedNavigator
+    {
+        public bool AutoSize { get; set; }
+        public Padding Margin { get; set; }
+        public NavigatorButtons Buttons { get; } = new NavigatorButtons();
+    }
+
+    public class ViewCollection : Collection<BaseView>
+    {
+        public void AddRange(BaseView[] views) { foreach (var v in views) if (!Contains(v)) Add(v); }
+    }
+}
+
+namespace DevExpress.XtraGrid.Columns
+{
+    public class OptionsColumn
+    {
+        public bool AllowEdit { get; set; } = true;
+        public bool ReadOnly { get; set; }
+        public bool AllowFocus { get; set; } = true;
+        public DefaultBoolean AllowSort { get; set; }
+        public bool AllowSize { get; set; } = true;
+        public bool AllowMove { get; set; } = true;
+        public bool FixedWidth { get; set; }
+        public bool ShowCaption { get; set; } = true;
+    }
+
+    public class OptionsColumnFilter
+    {
+        public bool AllowFilter { get; set; } = true;
+        public DefaultBoolean FilterBySortField { get; set; }
+        public bool AllowAutoFilter { get; set; } = true;
+    }
+
+    public class OptionsColumnEditForm
+    {
+        public string Caption { get; set; }
+        public DefaultBoolean Visible { get; set; }
+        public int ColumnSpan { get; set; } = 1;
+        public int RowSpan { get; set; } = 1;
+    }
+
+    /// <summary>A grid column: which field it shows (FieldName), under which caption; ToString gives the caption.</summary>
+    public class GridColumn : Component
+    {
+        string caption = "", fieldName = "";
+        int visibleIndex = -1, width = 75;
+
+        public GridView View { get; internal set; }
+        public string Name { get; set; } = "";
+        public string Caption { get => caption; set { caption = value ?? ""; Changed(); } }
+        public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(); } }
+        public int Width { get => width; set { width = value; Changed(); } }
+        public int MinWidth { get; set; }
+        public int MaxWidth { get; set; }
+        public int VisibleIndex { get => visibleIndex; set { visibleIndex = value; Changed(); } }
+        public bool Visible
+        {
+            get => visibleIndex >= 0;
+            set
+            {
+                if (value == Visible) return;
+                visibleIndex = value ? (View?.Columns.Count(c => c.Visible) ?? 0) : -1;
+                Changed();
+            }
+        }
+        public int AbsoluteIndex => View?.Columns.IndexOf(this) ?? -1;
+        public string ToolTip { get; set; }
+        public object Tag { get; set; }
+        public Type ColumnType => View?.FieldType(fieldName) ?? typeof(object);
+        public UnboundColumnType UnboundType { get; set; }
+        public string UnboundExpression { get; set; }
+        public RepositoryItem ColumnEdit { get; set; }
+        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
+        public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
+        public OptionsColumnEditForm OptionsEditForm { get; } = new OptionsColumnEditForm();
+        public AppearanceObject AppearanceCell { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
+        public ColumnSortOrder SortOrder { get; set; }
+        public int SortIndex { get; set; } = -1;
+        public int GroupIndex { get; set; } = -1;
+
+        void Changed() => View?.LayoutChanged();
+        public string GetCaption() => caption.Length > 0 ? caption : fieldName;
+        public override string ToString() => GetCaption();
+    }
+
+    public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
+    public enum ColumnSortOrder { None, Ascending, Descending }
+
+    public class GridColumnCollection : Collection<GridColumn>
+    {
+        readonly GridView view;
+        public GridColumnCollection(GridView view) { this.view = view; }
+
+        /// <summary>The column that shows the given field.</summary>
+        public GridColumn this[string fieldName] => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
+        public GridColumn ColumnByFieldName(string fieldName) => this[fieldName];
+        public GridColumn ColumnByName(string name) => this.FirstOrDefault(c => c.Name == name);
+
+        public void AddRange(GridColumn[] columns)
+        {
+            foreach (var c in columns) { c.View = view; Items.Add(c); }
+            view.LayoutChanged();
+        }
+
+        public GridColumn AddField(string fieldName) { var c = new GridColumn { FieldName = fieldName }; Add(c); return c; }
+        public GridColumn AddVisible(string fieldName, string caption = null)
+        {
+            var c = new GridColumn { FieldName = fieldName, Caption = caption ?? fieldName };
+            Add(c);
+            c.Visible = true;
+            return c;
+        }
+
+        protected override void InsertItem(int index, GridColumn item) { item.View = view; base.InsertItem(index, item); view.LayoutChanged(); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); view.LayoutChanged(); }
+        protected override void ClearItems() { base.ClearItems(); view.LayoutChanged(); }
+        protected override void SetItem(int index, GridColumn item) { item.View = view; base.SetItem(index, item); view.LayoutChanged(); }
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public enum ScrollVisibility { Never, Auto, Always }
+    public enum ShowFilterPanelMode { Default, ShowAlways, Never }
+
+    public class BaseView : Component, ISupportInitialize
+    {
+        GridControl grid;
+        public GridControl GridControl
+        {
+            get => grid;
+            set
+            {
+                if (grid == value) return;
+                grid = value;
+                if (value != null && value.MainView != this && value.MainView == null) value.MainView = this;
+                OnGridControlChanged();
+            }
+        }
+        protected virtual void OnGridControlChanged() { }
+        public string Name { get; set; } = "";
+        public string ViewCaption { get; set; } = "";
+        public int DetailHeight { get; set; }
+        public object Tag { get; set; }
+        public event EventHandler Click;
+        public event EventHandler DoubleClick;
+        public event KeyEventHandler KeyDown;
+        internal void RaiseClick(EventArgs e, bool twice) { if (twice) DoubleClick?.Invoke(this, e); else Click?.Invoke(this, e); }
+        protected void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+        public void BeginUpdate() { }
+        public void EndUpdate() { }
+        public void BeginDataUpdate() { }
+        public void EndDataUpdate() { }
+    }
+
+    public class ColumnView : BaseView
+    {
+    }
+
+    public class CellValueChangedEventArgs : EventArgs
+    {
+        public CellValueChangedEventArgs(int rowHandle, GridColumn column, object value) { RowHandle = rowHandle; Column = column; Value = value; }
+        public int RowHandle { get; }
+        public GridColumn Column { get; }
+        public object Value { get; }
+    }
+    public delegate void CellValueChangedEventHandler(object sender, CellValueChangedEventArgs e);
+
+    public class FocusedRowChangedEventArgs : EventArgs
+    {
+        public FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
+        public int PrevFocusedRowHandle { get; }
+        public int FocusedRowHandle { get; }
+    }
+    public delegate void FocusedRowChangedEventHandler(object sender, FocusedRowChangedEventArgs e);
+
+    public class RowObjectEventArgs : EventArgs
+    {
+        public RowObjectEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; }
+        public int RowHandle { get; }
+        public object Row { get; }
+    }
+    public delegate void RowObjectEventHandler(object sender, RowObjectEventArgs e);
+
+    public class ValidateRowEventArgs : RowObjectEventArgs
+    {
+        public ValidateRowEventArgs(int rowHandle, object row) : base(rowHandle, row) { }
+        public bool Valid { get; set; } = true;
+        public string ErrorText { get; set; }
+    }
+    public delegate void ValidateRowEventHandler(object sender, ValidateRowEventArgs e);
+
+    public class InvalidRowExceptionEventArgs : EventArgs
+    {
+        public string ErrorText { get; set; }
+        public ExceptionMode ExceptionMode { get; set; }
+    }
+    public enum ExceptionMode { DisplayError, ThrowException, NoAction, Ignore }
+}
+
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public enum DrawFocusRectStyle { None, CellFocus, RowFocus, RowFullFocus }
+    public enum GridMultiSelectMode { RowSelect, CellSelect, CheckBoxRowSelect }
+    public enum GridEditingMode { Default, Inplace, EditForm, EditFormInplace, EditFormInplaceHideCurrentRow }
+    public enum EditFormModifiedAction { Default, Save, Cancel, Nothing }
+    public enum EditFormBindingMode { Default, Direct, Cached }
+    public enum NewItemRowPosition { None, Top, Bottom }
+
+    public class GridOptionsBehavior
+    {
+        public DefaultBoolean AllowAddRows { get; set; }
+        public DefaultBoolean AllowDeleteRows { get; set; }
+        public bool AutoSelectAllInEditor { get; set; } = true;
+        public bool Editable { get; set; } = true;
+        public bool ReadOnly { get; set; }
+        public GridEditingMode EditingMode { get; set; }
+        public EditorShowMode EditorShowMode { get; set; }
+        public bool AutoPopulateColumns { get; set; } = true;
+        public bool AllowIncrementalSearch { get; set; }
+    }
+    public class GridOptionsCustomization
+    {
+        public bool AllowRowSizing { get; set; }
+        public bool AllowColumnMoving { get; set; } = true;
+        public bool AllowFilter { get; set; } = true;
+        public bool AllowGroup { get; set; } = true;
+        public bool AllowSort { get; set; } = true;
+    }
+    public class GridOptionsDetail
+    {
+        public bool AllowOnlyOneMasterRowExpanded { get; set; }
+        public bool EnableMasterViewMode { get; set; } = true;
+    }
+    public class GridOptionsEditForm
+    {
+        public EditFormModifiedAction ActionOnModifiedRowChange { get; set; }
+        public EditFormBindingMode BindingMode { get; set; }
+        public int PopupEditFormWidth { get; set; }
+        public DefaultBoolean ShowOnDoubleClick { get; set; }
+        public DefaultBoolean ShowOnEnterKey { get; set; }
+        public DefaultBoolean ShowOnF2Key { get; set; }
+        public DefaultBoolean ShowUpdateCancelPanel { get; set; }
+    }
+    public class GridOptionsFilter
+    {
+        public bool FilterEditorUseMenuForOperandsAndOperators { get; set; } = true;
+        public bool AllowFilterEditor { get; set; } = true;
+    }
+    public class GridOptionsFind
+    {
+        public bool AlwaysVisible { get; set; }
+        public bool ShowCloseButton { get; set; } = true;
+    }
+    public class GridOptionsLayoutColumns
+    {
+        public bool AddNewColumns { get; set; } = true;
+        public bool RemoveOldColumns { get; set; } = true;
+    }
+    public class GridOptionsLayout
+    {
+        public GridOptionsLayoutColumns Columns { get; } = new GridOptionsLayoutColumns();
+    }
+    public class GridOptionsPrint
+    {
+        public bool PrintFooter { get; set; } = true;
+        public bool PrintGroupFooter { get; set; } = true;
+        public bool PrintHeader { get; set; } = true;
+    }
+    public class GridOptionsSelection
+    {
+        public string CheckBoxSelectorField { get; set; } = "";
+        public bool EnableAppearanceFocusedCell { get; set; } = true;
+        public bool EnableAppearanceFocusedRow { get; set; } = true;
+        public bool MultiSelect { get; set; }
+        public GridMultiSelectMode MultiSelectMode { get; set; }
+        public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; }
+    }
+    public class GridOptionsView
+    {
+        public bool ColumnAutoWidth { get; set; } = true;
+        public bool RowAutoHeight { get; set; }
+        public bool ShowAutoFilterRow { get; set; }
+        public ShowFilterPanelMode ShowFilterPanelMode { get; set; }
+        public bool ShowGroupPanel { get; set; } = true;
+        public bool ShowViewCaption { get; set; }
+        public bool ShowIndicator { get; set; } = true;
+        public bool ShowColumnHeaders { get; set; } = true;
+        public bool ShowFooter { get; set; }
+        public bool EnableAppearanceEvenRow { get; set; }
+        public bool EnableAppearanceOddRow { get; set; }
+        public NewItemRowPosition NewItemRowPosition { get; set; }
+    }
+
+    public class GridViewAppearances
+    {
+        public AppearanceObject Row { get; } = new AppearanceObject();
+        public AppearanceObject FocusedRow { get; } = new AppearanceObject();
+        public AppearanceObject FocusedCell { get; } = new AppearanceObject();
+        public AppearanceObject SelectedRow { get; } = new AppearanceObject();
+        public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
+        public AppearanceObject EvenRow { get; } = new AppearanceObject();
+        public AppearanceObject OddRow { get; } = new AppearanceObject();
+        public AppearanceObject ViewCaption { get; } = new AppearanceObject();
+    }
+
+    /// <summary>The rows of the grid's data source shown through the view's columns; events come from the DataGridView.</summary>
+    public class GridView : ColumnView
+    {
+        DataGridView dgv;
+        bool autoColumns, inEvent, rebuilding;
+        int lastFocused = GridControl.InvalidRowHandle, dirtyRow = -1;
+        TextEdit activeEditor;
+        Control editingControl;
+
+        public GridView() { Columns = new GridColumnCollection(this); }
+        public GridView(GridControl grid) : this() { GridControl = grid; }
+
+        public GridColumnCollection Columns { get; }
+        public GridOptionsBehavior OptionsBehavior { get; } = new GridOptionsBehavior();
+        public GridOptionsCustomization OptionsCustomization { get; } = new GridOptionsCustomization();
+        public GridOptionsDetail OptionsDetail { get; } = new GridOptionsDetail();
+        public GridOptionsEditForm OptionsEditForm { get; } = new GridOptionsEditForm();
+        public GridOptionsFilter OptionsFilter { get; } = new GridOptionsFilter();
+        public GridOptionsFind OptionsFind { get; } = new GridOptionsFind();
+        public GridOptionsLayout OptionsLayout { get; } = new GridOptionsLayout();
+        public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
+        public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
+        public GridOptionsView OptionsView { get; } = new GridOptionsView();
+        public GridViewAppearances Appearance { get; } = new GridViewAppearances();
+        public DrawFocusRectStyle FocusRectStyle { get; set; }
+        public int FixedLineWidth { get; set; }
+        public ScrollVisibility HorzScrollVisibility { get; set; }
+        public ScrollVisibility VertScrollVisibility { get; set; }
+        public int RowHeight { get; set; } = -1;
+        public string ActiveFilterString { get; set; } = "";
+
+        public event CellValueChangedEventHandler CellValueChanged;
+        public event CellValueChangedEventHandler CellValueChanging;
+        public event FocusedRowChangedEventHandler FocusedRowChanged;
+        public event InitNewRowEventHandler InitNewRow;
+        public event RowClickEventHandler RowClick;
+        public event RowCellClickEventHandler RowCellClick;
+        public event DevExpress.Data.SelectionChangedEventHandler SelectionChanged;
+        public event BaseContainerValidateEditorEventHandler ValidatingEditor;
+        public event ValidateRowEventHandler ValidateRow;
+        public event RowObjectEventHandler RowUpdated;
+
+        protected override void OnGridControlChanged()
+        {
+            if (dgv != null || GridControl == null) return;
+            dgv = GridControl.Grid;
+            dgv.CurrentCellChanged += (s, e) => CheckFocusedRow();
+            dgv.SelectionChanged += (s, e) => Raise(() => SelectionChanged?.Invoke(this, new DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, -1)));
+            dgv.CellMouseClick += (s, e) => OnCellMouse(e, 1);
+            dgv.CellMouseDoubleClick += (s, e) => OnCellMouse(e, 2);
+            dgv.CellBeginEdit += OnCellBeginEdit;
+            dgv.EditingControlShowing += OnEditingControlShowing;
+            dgv.CellEndEdit += (s, e) => { if (editingControl != null) editingControl.TextChanged -= OnEditingTextChanged; editingControl = null; activeEditor = null; };
+            dgv.CellValidating += OnCellValidating;
+            dgv.CellValueChanged += (s, e) =>
+            {
+                if (rebuilding || e.RowIndex < 0 || e.ColumnIndex < 0) return;
+                dirtyRow = e.RowIndex;
+                var col = dgv.Columns[e.ColumnIndex].Tag as GridColumn;
+                Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(e.RowIndex, col, dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].Value)));
+            };
+            dgv.UserAddedRow += (s, e) =>
+            {
+                int h = dgv.CurrentCell?.RowIndex ?? e.Row.Index - 1;
+                dirtyRow = h;
+                Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
+            };
+            dgv.UserDeletingRow += (s, e) => { if (OptionsBehavior.AllowDeleteRows == DefaultBoolean.False || !OptionsBehavior.Editable) e.Cancel = true; };
+            dgv.RowValidating += OnRowValidating;
+            dgv.RowValidated += (s, e) =>
+            {
+                if (dirtyRow != e.RowIndex) return;
+                dirtyRow = -1;
+                Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(e.RowIndex, GetRow(e.RowIndex))));
+            };
+            dgv.KeyDown += (s, e) => RaiseKeyDown(e);
+            dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
+        }
+
+        void Raise(Action a)
+        {
+            bool was = inEvent;
+            inEvent = true;
+            try { a(); } finally { inEvent = was; }
+        }
+
+        void CheckFocusedRow()
+        {
+            if (rebuilding) return;
+            int h = FocusedRowHandle;
+            if (h == lastFocused) return;
+            int prev = lastFocused;
+            lastFocused = h;
+            Raise(() => FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, h)));
+        }
+
+        void OnCellMouse(DataGridViewCellMouseEventArgs e, int clicks)
+        {
+            if (e.RowIndex < 0) return;
+            var me = new MouseEventArgs(e.Button, clicks, e.X, e.Y, 0);
+            var col = e.ColumnIndex >= 0 ? dgv.Columns[e.ColumnIndex].Tag as GridColumn : null;
+            Raise(() =>
+            {
+                RowClick?.Invoke(this, new RowClickEventArgs(me, e.RowIndex));
+                if (col != null) RowCellClick?.Invoke(this, new RowCellClickEventArgs(me, e.RowIndex, col, GetRowCellValue(e.RowIndex, col)));
+            });
+        }
+
+        void OnCellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
+        {
+            var col = dgv.Columns[e.ColumnIndex].Tag as GridColumn;
+            if (!OptionsBehavior.Editable || OptionsBehavior.ReadOnly || (col != null && (!col.OptionsColumn.AllowEdit || col.OptionsColumn.ReadOnly)))
+            {
+                e.Cancel = true;
+                return;
+            }
+            activeEditor = new TextEdit();
+            activeEditor.SetEditing(dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].Value);
+        }
+
+        void OnEditingControlShowing(object sender, DataGridViewEditingControlShowingEventArgs e)
+        {
+            if (editingControl != null) editingControl.TextChanged -= OnEditingTextChanged;
+            editingControl = e.Control;
+            editingControl.TextChanged += OnEditingTextChanged;
+        }
+
+        void OnEditingTextChanged(object sender, EventArgs e)
+        {
+            var cell = dgv.CurrentCell;
+            if (cell == null) return;
+            activeEditor?.SetEditing(activeEditor.OldEditValue, editingControl.Text);
+            Raise(() => CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(cell.RowIndex, FocusedColumn, editingControl.Text)));
+        }
+
+        void OnCellValidating(object sender, DataGridViewCellValidatingEventArgs e)
+        {
+            if (ValidatingEditor == null || !dgv.IsCurrentCellInEditMode || !dgv.IsCurrentCellDirty) return;
+            var args = new BaseContainerValidateEditorEventArgs(e.FormattedValue);
+            Raise(() => ValidatingEditor(this, args));
+            dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
+            if (!args.Valid) e.Cancel = true;
+            else if (!Equals(args.Value, e.FormattedValue) && editingControl != null) editingControl.Text = Convert.ToString(args.Value);
+        }
+
+        void OnRowValidating(object sender, DataGridViewCellCancelEventArgs e)
+        {
+            if (ValidateRow == null || dirtyRow != e.RowIndex) return;
+            var args = new ValidateRowEventArgs(e.RowIndex, GetRow(e.RowIndex));
+            Raise(() => ValidateRow(this, args));
+            dgv.Rows[e.RowIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
+            if (!args.Valid) e.Cancel = true;
+        }
+
+        internal Type FieldType(string field)
+        {
+            var list = GridControl?.List;
+            if (list is ITypedList typed) return typed.GetItemProperties(null)?.Find(field, true)?.PropertyType;
+            return list != null && list.Count > 0 ? TypeDescriptor.GetProperties(list[0]).Find(field, true)?.PropertyType : null;
+        }
+
+        internal void BeforeBind(object source, string member)
+        {
+            rebuilding = true;
+            if (Columns.Count == 0 || autoColumns)
+            {
+                var props = ListBindingHelper.GetListItemProperties(source, member, null);
+                var fresh = props.Cast<PropertyDescriptor>().Where(p => !typeof(IList).IsAssignableFrom(p.PropertyType) || p.PropertyType == typeof(byte[]))
+                    .Select((p, i) => new GridColumn { FieldName = p.Name, Caption = p.Name, Name = "col" + p.Name, VisibleIndex = i }).ToArray();
+                if (fresh.Length > 0)
+                {
+                    Columns.Clear();
+                    Columns.AddRange(fresh);
+                    autoColumns = true;
+                }
+            }
+        }
+
+        internal void AfterBind()
+        {
+            rebuilding = false;
+            LayoutChanged();
+            lastFocused = GridControl.InvalidRowHandle;
+            CheckFocusedRow();
+        }
+
+        public void PopulateColumns() { autoColumns = true; GridControl?.Bind(); }
+
+        /// <summary>Makes the DataGridView's columns from the visible GridColumns and applies the options.</summary>
+        internal void LayoutChanged()
+        {
+            if (dgv == null || GridControl.MainView != this) return;
+            bool was = rebuilding;
+            rebuilding = true;
+            try
+            {
+                var visible = Columns.Where(c => c.Visible).OrderBy(c => c.VisibleIndex).ToList();
+                bool same = dgv.Columns.Count == visible.Count && visible.Select((c, i) => dgv.Columns[i].Tag == c).All(b => b);
+                if (!same)
+                {
+                    dgv.Columns.Clear();
+                    foreach (var c in visible)
+                    {
+                        var type = FieldType(c.FieldName);
+                        DataGridViewColumn dc = type == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                        dc.Tag = c;
+                        dc.Name = string.IsNullOrEmpty(c.Name) ? c.FieldName : c.Name;
+                        dc.DataPropertyName = c.FieldName;
+                        dgv.Columns.Add(dc);
+                    }
+                }
+                foreach (DataGridViewColumn dc in dgv.Columns)
+                {
+                    var c = (GridColumn)dc.Tag;
+                    dc.HeaderText = c.GetCaption();
+                    dc.FillWeight = Math.Max(1, c.Width);
+                    dc.Width = Math.Max(5, c.Width);
+                    dc.MinimumWidth = Math.Max(2, c.MinWidth);
+                    dc.ReadOnly = !c.OptionsColumn.AllowEdit || c.OptionsColumn.ReadOnly;
+                    var f = c.DisplayFormat.FormatString;
+                    if (!string.IsNullOrEmpty(f)) dc.DefaultCellStyle.Format = f.StartsWith("{0:") ? f.Substring(3, f.Length - 4) : f.Contains("{") ? "" : f;
+                }
+                dgv.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
+                dgv.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
+                dgv.AllowUserToAddRows = !dgv.ReadOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
+                dgv.AllowUserToDeleteRows = !dgv.ReadOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
+                dgv.MultiSelect = OptionsSelection.MultiSelect;
+                dgv.RowHeadersVisible = OptionsView.ShowIndicator;
+                dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
+                dgv.AutoSizeRowsMode = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+            }
+            finally { rebuilding = was; }
+        }
+
+        IList List => GridControl?.List;
+        bool ValidRow(int h) => h >= 0 && List != null && h < List.Count;
+
+        public int RowCount => List?.Count ?? 0;
+        public int DataRowCount => RowCount;
+        public int SelectedRowsCount => GetSelectedRows().Length;
+        public bool IsEditing => dgv?.IsCurrentCellInEditMode ?? false;
+        public BaseEdit ActiveEditor => activeEditor;
+        public object EditingValue { get => editingControl?.Text; set { if (editingControl != null) editingControl.Text = Convert.ToString(value); } }
+
+        public int FocusedRowHandle
+        {
+            get
+            {
+                var cell = dgv?.CurrentCell;
+                if (cell != null) return dgv.Rows[cell.RowIndex].IsNewRow ? GridControl.NewItemRowHandle : cell.RowIndex;
+                return RowCount > 0 && (dgv == null || dgv.Rows.Count == 0) ? 0 : GridControl.InvalidRowHandle;
+            }
+            set
+            {
+                if (dgv == null || value < 0 || value >= dgv.Rows.Count) return;
+                int col = dgv.CurrentCell?.ColumnIndex ?? dgv.Columns.Cast<DataGridViewColumn>().FirstOrDefault(c => c.Visible)?.Index ?? -1;
+                if (col < 0) return;
+                dgv.CurrentCell = dgv.Rows[value].Cells[col];
+                if (!dgv.MultiSelect) { dgv.ClearSelection(); dgv.Rows[value].Selected = true; }
+                CheckFocusedRow();
+            }
+        }
+
+        public GridColumn FocusedColumn
+        {
+            get => dgv?.CurrentCell != null ? dgv.Columns[dgv.CurrentCell.ColumnIndex].Tag as GridColumn : null;
+            set
+            {
+                if (dgv?.CurrentCell == null || value == null) return;
+                var dc = dgv.Columns.Cast<DataGridViewColumn>().FirstOrDefault(c => c.Tag == value);
+                if (dc != null) dgv.CurrentCell = dgv.Rows[dgv.CurrentCell.RowIndex].Cells[dc.Index];
+            }
+        }
+
+        public object GetRow(int rowHandle) => ValidRow(rowHandle) ? List[rowHandle] : null;
+        public object GetFocusedRow() => GetRow(FocusedRowHandle);
+        public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
+        public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
+
+        public object GetRowCellValue(int rowHandle, string fieldName)
+        {
+            var item = GetRow(rowHandle);
+            if (item == null || string.IsNullOrEmpty(fieldName)) return null;
+            if (item is DataRowView drv)
+                return drv.Row.Table.Columns.Contains(fieldName) ? drv[fieldName] : null;
+            return TypeDescriptor.GetProperties(item).Find(fieldName, true)?.GetValue(item);
+        }
+        public object GetRowCellValue(int rowHandle, GridColumn column) => column == null ? null : GetRowCellValue(rowHandle, column.FieldName);
+        public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
+        public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
+
+        public string GetRowCellDisplayText(int rowHandle, GridColumn column)
+        {
+            if (column == null) return "";
+            object v = GetRowCellValue(rowHandle, column);
+            if (column.ColumnEdit is RepositoryItemLookUpEditBase lookUp) return lookUp.GetDisplayText(v);
+            return column.DisplayFormat.Format(v);
+        }
+        public string GetRowCellDisplayText(int rowHandle, string fieldName) =>
+            Columns[fieldName] is GridColumn c ? GetRowCellDisplayText(rowHandle, c) : new FormatInfo().Format(GetRowCellValue(rowHandle, fieldName));
+        public string GetFocusedRowCellDisplayText(string fieldName) => GetRowCellDisplayText(FocusedRowHandle, fieldName);
+        public string GetFocusedRowCellDisplayText(GridColumn column) => GetRowCellDisplayText(FocusedRowHandle, column);
+
+        /// <summary>Writes the value into the bound row and raises CellValueChanged for the field's column.</summary>
+        public void SetRowCellValue(int rowHandle, string fieldName, object value)
+        {
+            var item = GetRow(rowHandle);
+            if (item == null) return;
+            if (item is DataRowView drv)
+            {
+                if (!drv.Row.Table.Columns.Contains(fieldName)) return;
+                var dc = drv.Row.Table.Columns[fieldName];
+                drv[fieldName] = value == null || (value is string s && s.Length == 0 && dc.DataType != typeof(string)) ? DBNull.Value : value;
+            }
+            else
+            {
+                var p = TypeDescriptor.GetProperties(item).Find(fieldName, true);
+                if (p == null || p.IsReadOnly) return;
+                p.SetValue(item, value);
+            }
+            dirtyRow = rowHandle;
+            if (dgv != null && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle);
+            var col = Columns[fieldName];
+            if (col != null) Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
+        }
+        public void SetRowCellValue(int rowHandle, GridColumn column, object value) { if (column != null) SetRowCellValue(rowHandle, column.FieldName, value); }
+        public void SetFocusedRowCellValue(string fieldName, object value) => SetRowCellValue(FocusedRowHandle, fieldName, value);
+        public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
+
+        public int[] GetSelectedRows()
+        {
+            if (dgv == null) return RowCount > 0 ? new[] { 0 } : new int[0];
+            var rows = dgv.SelectedRows.Cast<DataGridViewRow>().Where(r => !r.IsNewRow).Select(r => r.Index)
+                .Concat(dgv.SelectedCells.Cast<DataGridViewCell>().Select(c => c.RowIndex)).Distinct().Where(ValidRow).OrderBy(i => i).ToArray();
+            if (rows.Length == 0 && ValidRow(FocusedRowHandle)) rows = new[] { FocusedRowHandle };
+            return rows;
+        }
+        public void SelectRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.Rows[rowHandle].Selected = true; }
+        public void UnselectRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.Rows[rowHandle].Selected = false; }
+        public void ClearSelection() => dgv?.ClearSelection();
+        public void SelectAll() => dgv?.SelectAll();
+        public bool IsRowSelected(int rowHandle) => GetSelectedRows().Contains(rowHandle);
+
+        public void DeleteRow(int rowHandle)
+        {
+            var item = GetRow(rowHandle);
+            if (item is DataRowView drv) drv.Delete();
+            else if (item != null && !List.IsFixedSize && !List.IsReadOnly) List.RemoveAt(rowHandle);
+            CheckFocusedRow();
+        }
+        public void DeleteSelectedRows() { foreach (var h in GetSelectedRows().Reverse()) DeleteRow(h); }
+
+        public void AddNewRow()
+        {
+            if (List is IBindingList bl && bl.AllowNew)
+            {
+                bl.AddNew();
+                int h = List.Count - 1;
+                dirtyRow = h;
+                FocusedRowHandle = h;
+                Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
+            }
+        }
+
+        public bool IsNewItemRow(int rowHandle) =>
+            rowHandle == GridControl.NewItemRowHandle
+            || (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count && dgv.Rows[rowHandle].IsNewRow)
+            || (GetRow(rowHandle) as DataRowView)?.IsNew == true;
+        public bool IsValidRowHandle(int rowHandle) => ValidRow(rowHandle);
+        public bool IsDataRow(int rowHandle) => ValidRow(rowHandle);
+
+        public void RefreshRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle); }
+        public void RefreshData() => dgv?.Refresh();
+        public void LayoutChangedPublic() => LayoutChanged();
+
+        public void CloseEditor()
+        {
+            if (dgv != null && !inEvent && dgv.IsCurrentCellInEditMode) dgv.EndEdit();
+        }
+        public bool PostEditor() { CloseEditor(); return true; }
+        public void HideEditor() { if (dgv != null && !inEvent && dgv.IsCurrentCellInEditMode) dgv.CancelEdit(); }
+        public void ShowEditor() { if (dgv != null && !inEvent) dgv.BeginEdit(true); }
+
+        public bool UpdateCurrentRow()
+        {
+            CloseEditor();
+            if (inEvent || GridControl?.DataSource == null || dgv?.BindingContext == null) return true;
+            try
+            {
+                ((CurrencyManager)dgv.BindingContext[dgv.DataSource, dgv.DataMember]).EndCurrentEdit();
+                return true;
+            }
+            catch (Exception) { return false; }
+        }
+        public void CancelUpdateCurrentRow() { if (!inEvent) dgv?.CancelEdit(); }
+
+        public void MoveFirst() => FocusedRowHandle = 0;
+        public void MoveLast() => FocusedRowHandle = RowCount - 1;
+        public void MoveNext() => FocusedRowHandle = FocusedRowHandle + 1;
+        public void MovePrev() => FocusedRowHandle = FocusedRowHandle - 1;
+        public void BestFitColumns() => dgv?.AutoResizeColumns();
+        public void ExpandAllGroups() { }
+        public void CollapseAllGroups() { }
+        public void ShowPrintPreview() { }
+        public void Print() { }
+
+        public ViewInfo.GridHitInfo CalcHitInfo(Point pt)
+        {
+            var info = new ViewInfo.GridHitInfo();
+            if (dgv == null) return info;
+            var hit = dgv.HitTest(pt.X, pt.Y);
+            info.RowHandle = hit.RowIndex >= 0 ? hit.RowIndex : GridControl.InvalidRowHandle;
+            info.Column = hit.ColumnIndex >= 0 ? dgv.Columns[hit.ColumnIndex].Tag as GridColumn : null;
+            info.InRow = hit.RowIndex >= 0;
+            info.InRowCell = hit.Type == DataGridViewHitTestType.Cell;
+            info.InColumn = hit.Type == DataGridViewHitTestType.ColumnHeader;
+            return info;
+        }
+    }
+
+    public class InitNewRowEventArgs : EventArgs
+    {
+        public InitNewRowEventArgs(int rowHandle) { RowHandle = rowHandle; }
+        public int RowHandle { get; }
+    }
+    public delegate void InitNewRowEventHandler(object sender, InitNewRowEventArgs e);
+
+    public class RowClickEventArgs : MouseEventArgs
+    {
+        public RowClickEventArgs(MouseEventArgs me, int rowHandle) : base(me.Button, me.Clicks, me.X, me.Y, me.Delta) { RowHandle = rowHandle; }
+        public int RowHandle { get; }
+        public bool Handled { get; set; }
+        public Point Location => new Point(X, Y);
+    }
+    public delegate void RowClickEventHandler(object sender, RowClickEventArgs e);
+
+    public class RowCellClickEventArgs : MouseEventArgs
+    {
+        public RowCellClickEventArgs(MouseEventArgs me, int rowHandle, GridColumn column, object cellValue) : base(me.Button, me.Clicks, me.X, me.Y, me.Delta)
+        {
+            RowHandle = rowHandle; Column = column; CellValue = cellValue;
+        }
+        public int RowHandle { get; }
+        public GridColumn Column { get; }
+        public object CellValue { get; }
+        public bool Handled { get; set; }
+    }
+    public delegate void RowCellClickEventHandler(object sender, RowCellClickEventArgs e);
+}
+
+namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
+{
+    public class GridHitInfo
+    {
+        public int RowHandle { get; set; } = GridControl.InvalidRowHandle;
+        public GridColumn Column { get; set; }
+        public bool InRow { get; set; }
+        public bool InRowCell { get; set; }
+        public bool InColumn { get; set; }
+        public bool InDataRow => InRow && RowHandle >= 0;
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.Layout
+{
+    public class LayoutView : ColumnView
+    {
+    }
+}
+
+namespace DevExpress.XtraGrid.Appearance
+{
+    public class GridColumnAppearances
+    {
+        public AppearanceObject Header { get; } = new AppearanceObject();
+        public AppearanceObject Cell { get; } = new AppearanceObject();
+    }
+}
