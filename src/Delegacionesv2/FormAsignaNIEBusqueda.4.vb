@@ -297,7 +297,7 @@ Partial Public Class FormAsignaNIEBusqueda
 
                         ' The first two digits of the postal code look up the province row; for
                         ' "11600" the key is "11".
-                        Dim sqlprovi2a As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" & Left(txtcp.Text, 2).Replace("'", "''") & "'"
+                        Dim sqlprovi2a As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" & Strings.Left(txtcp.Text, 2).Replace("'", "''") & "'"
                         Dim datasetpr2a As DataSet
                         datasetpr2a = cone2.createdatasetdeleg(sqlprovi2a)
                         If datasetpr2a.Tables(0).Rows.Count > 0 Then

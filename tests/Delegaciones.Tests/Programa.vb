@@ -1,0 +1,64 @@
+Imports System.IO
+Imports System.Security.Cryptography.X509Certificates
+Imports Delegacionesv2
+
+''' <summary>
+''' Drives the program as its user does: a certificate at the start form (its default instance, as
+''' My.Application opens it), then the screens from there. Needs ColegioServer and a display.
+''' </summary>
+Friend Module Programa
+    ''' <summary>
+    ''' Throwaway self-signed certificates: CN "USUARIO DE PRUEBA - 12345678Z", and CN "PRUEBA
+    ''' USUARIO" with SERIALNUMBER "IDCES-12345678Z".
+    ''' </summary>
+    Public ReadOnly Certificados As String() = {"prueba.cer", "prueba-serialnumber.cer"}
+
+    Public Function Certificado(ByVal fichero As String) As X509Certificate2
+        Return New X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, fichero))
+    End Function
+
+    ''' <summary>
+    ''' Puts the test certificates into CurrentUser/My, opens the start form and accepts the one of
+    ''' the file.
+    ''' </summary>
+    Public Function Entrar(Optional ByVal fichero As String = "prueba.cer") As FormInicio
+        Dim store As New X509Store(StoreName.My, StoreLocation.CurrentUser)
+        store.Open(OpenFlags.ReadWrite)
+        For Each cer As String In Certificados
+            store.Add(Certificado(cer))
+        Next
+        store.Close()
+        Dim inicio As FormInicio = My.Forms.FormInicio
+        inicio.Show()
+        inicio.comboBoxEditCert.SelectedItem = Certificado(fichero).GetNameInfo(X509NameType.SimpleName, False)
+        inicio.BtnAceptar.PerformClick()
+        Return inicio
+    End Function
+
+    ''' <summary>
+    ''' Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir, then
+    ''' closed. Returns the windows in the order they opened.
+    ''' </summary>
+    Public Function ConDialogos(ByVal accion As Action, Optional ByVal alAbrir As Action(Of Form) = Nothing) As List(Of Form)
+        Dim antes As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim abiertos As New List(Of Form)
+        Dim reloj As New Timer With {.Interval = 300}
+        AddHandler reloj.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f.Modal AndAlso Not antes.Contains(f) AndAlso Not abiertos.Contains(f) Then
+                        abiertos.Add(f)
+                        If alAbrir IsNot Nothing Then alAbrir(f)
+                        f.Close()
+                    End If
+                Next
+            End Sub
+        reloj.Start()
+        Try
+            accion()
+        Finally
+            reloj.Stop()
+        End Try
+        Return abiertos
+    End Function
+End Module
