@@ -66,14 +66,6 @@ namespace DevExpress.Utils
         public Color BackColor { get => backColor; set { backColor = value; if (owner != null && !value.IsEmpty) owner.BackColor = value; } }
     }
 
-    public class PointFloat
-    {
-        public PointFloat() { }
-        public PointFloat(float x, float y) { X = x; Y = y; }
-        public float X { get; set; }
-        public float Y { get; set; }
-    }
-
     public class ImageCollection : Component
     {
         public System.Collections.Generic.List<Image> Images { get; } = new System.Collections.Generic.List<Image>();
