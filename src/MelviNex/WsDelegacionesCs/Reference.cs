@@ -1,8 +1,8 @@
 // Client of the C# part's delegation service (document/literal, namespace http://bralenor.es/,
 // SOAPAction = namespace + method name). URL: appSettings key WsDelegacionesCs. Contracts:
-//   seleccionar(strSQL)                  DataSet: the rows of the SELECT
+//   seleccionar(strSQL)                  DataSet: the rows of the SELECT (unprefixed tables: CABOGADOS)
 //   CretedatasetWS(query)                DataSet: the rows of the SELECT
-//   ExecSqlWs(query)                     void: runs the INSERT/UPDATE/DELETE
+//   ExecSqlWs(query)                     void: runs the INSERT/UPDATE/DELETE (unprefixed tables: PROCAC)
 //   EnviarArichivoPdf(clave, tipo)       string: Base64 of the FICHERO file of REGES RegistroEntradaFicha ("E")
 //                                        or RegistroSalidaFicha ("S") with CLAVEUNICA = clave; "" when none
 //   CargaFoto(numero)                    byte[]: the member's photo (image file); empty when none
