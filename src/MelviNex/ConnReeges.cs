@@ -1,4 +1,4 @@
-namespace MelviNex
+namespace MelviNex.Datos_Locales
 {
     using System;
     using System.Data;
@@ -10,7 +10,7 @@ namespace MelviNex
         {
             try
                 {
-                    string strConexion = "Data Source=203.0.113.10;Initial Catalog=Reges;User ID=sa;Password=<password>";
+                    string strConexion = System.Configuration.ConfigurationManager.ConnectionStrings["REGES"].ConnectionString;
                     return strConexion;
                 }
             catch (Exception e)

@@ -1,0 +1,6 @@
+namespace MelviNex
+{
+    public class WaitForm1 : DevExpress.XtraWaitForm.WaitForm
+    {
+    }
+}
