@@ -4,7 +4,6 @@ namespace MelviNex
     using System.Configuration;
     using System.Data;
     using System.Data.SqlClient;
-    using System.Text.RegularExpressions;
 
     // temporal2, certificado and ValidateNif come from the VB part's connabog.
     class ConnAbog : Delegacionesv2.connabog
@@ -49,20 +48,12 @@ namespace MelviNex
         }
 
         // strSQL reads the last FASIGNA row; answers "NIE,NUMERO" of the next one: the number plus
-        // one and the register with its trailing number plus one, keeping its width.
+        // one, and the NIE of eleven characters the screens ask for, the year and that number.
         public string Numero_NIE(string strSQL)
         {
             DataTable tabla = CreateDataSet(strSQL).Tables[0];
-            int numero = 1;
-            string registro = "0";
-            if (tabla.Rows.Count > 0)
-            {
-                numero = Convert.ToInt32(tabla.Rows[0]["NUMERO"]) + 1;
-                registro = tabla.Rows[0]["REGISTRO"].ToString();
-            }
-            string cifras = Regex.Match(registro, @"\d*$").Value;
-            long siguiente = (cifras.Length > 0 ? long.Parse(cifras) : 0) + 1;
-            return registro.Substring(0, registro.Length - cifras.Length) + siguiente.ToString().PadLeft(cifras.Length, '0') + "," + numero;
+            int numero = tabla.Rows.Count > 0 ? Convert.ToInt32(tabla.Rows[0]["NUMERO"]) + 1 : 1;
+            return DateTime.Now.Year + "-" + numero.ToString("D6") + "," + numero;
         }
 
         // The La Linea roster (14PG) of a month, one row per duty and place (Lugar) of its assistances.

@@ -5,21 +5,6 @@ using System.Text;
 using System.Windows.Forms;
 using System.Text.RegularExpressions;
 using DevExpress.XtraEditors;
-using Cabogados3Datos;
-using MelviNex.Modelos_de_Impresion;
-using MelviNex.Datos;
-using Cabogados3Datos.Utilidades;
-using MelviNex.Datos.BBDD;
-using MelviNex.Datos.Service;
-using Cabogados3.Datos.BBDD;
-using Cabogados3Datos.Model;
-using MelviNex.Datos.Domain;
-using MelviNex.Informes;
-using MelviNex.Utilidades;
-using MelviNex.Utilidades.Lanzar_aplicaciones.Abogacia;
-using MelviNex.dEVEXPRESS;
-using MelviNex.Comun;
-using Infraestructura.UnitWork;
 
 namespace MelviNex
 {

@@ -7,7 +7,6 @@ using System.IO;
 using System.Security.Cryptography.X509Certificates;
 using System.Windows.Forms;
 using System.Drawing.Drawing2D;
-using ColeCs;
 using MelviNex.WsDelegacionesCs;
 
 namespace MelviNex

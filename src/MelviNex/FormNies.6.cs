@@ -2,7 +2,6 @@ using MelviNex.WsDelegacionesCs;
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
-using MelviNex.Clases;
 using System.Drawing.Text;
 using System.Web;
 using System.IO;
@@ -11,7 +10,6 @@ using DevExpress.XtraGrid.Views.Grid;
 using iTextSharp.text;
 using System.Net.Sockets;
 using iTextSharp.text.pdf;
-using MelviNex.Resources;
 using System.Data.SqlClient;
 using Aspose.Words;
 namespace MelviNex
