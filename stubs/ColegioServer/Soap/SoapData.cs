@@ -129,11 +129,11 @@ public static class SoapData
     public static string Date(object value) =>
         value is DateTime d ? d.ToString("dd/MM/yyyy") : Convert.ToString(value);
 
-    /// <summary>Dates as the clients send them: in their culture's form, Spanish or invariant.</summary>
+    /// <summary>Dates as the clients send them: in their culture's form, which is this machine's, else Spanish.</summary>
     public static DateTime ParseDate(string text, DateTime fallback)
     {
-        if (DateTime.TryParse(text, CultureInfo.GetCultureInfo("es-ES"), DateTimeStyles.None, out var d)) return d;
-        return DateTime.TryParse(text, CultureInfo.InvariantCulture, DateTimeStyles.None, out d) ? d : fallback;
+        if (DateTime.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, out var d)) return d;
+        return DateTime.TryParse(text, CultureInfo.GetCultureInfo("es-ES"), DateTimeStyles.None, out d) ? d : fallback;
     }
 
     /// <summary>Queues a message as the gateway would send it; returns its outbox number.</summary>
