@@ -1,5 +1,6 @@
 // Stand-in for the MsgBox library's InputBox, which can't be had here: a small dialog that asks for
-// a text (or a choice from a list) and keeps what was typed in ResultValue.
+// a text (or a choice from a list) and keeps what was typed in ResultValue. Compiled into MelviNex
+// only: in a referenced assembly its namespace would hide VB's MsgBox function from the VB part.
 using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
