@@ -49,8 +49,16 @@ namespace DevExpress.XtraSplashScreen
         {
             if (parentForm == null || !typeof(SplashScreen).IsAssignableFrom(splashFormType)) return;
             Open(parentForm, splashFormType);
-            parentForm.Shown += (s, e) => Close();
+            parentForm.Shown += (s, e) =>
+            {
+                var timer = new Timer { Interval = Math.Max(1, ClosingDelay) };
+                timer.Tick += (t, a) => { timer.Dispose(); Close(); };
+                timer.Start();
+            };
+            parentForm.Disposed += (s, e) => Close();
         }
+
+        public int ClosingDelay { get; set; }
 
         public static SplashScreenManager Default { get; private set; }
 
