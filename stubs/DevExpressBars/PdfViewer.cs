@@ -37,6 +37,7 @@ namespace DevExpress.XtraPdfViewer
             area.Resize += (s, e) => ShowPage();
         }
 
+        public event EventHandler CurrentPageChanged;
         public byte[] DocumentBytes { get; private set; }
         public string DocumentFilePath { get; private set; }
         public bool ShowPrintStatusDialog { get; set; } = true;
@@ -155,6 +156,7 @@ namespace DevExpress.XtraPdfViewer
         {
             page.Image = pages.Count == 0 ? null : pages[current];
             status.Text = pages.Count == 0 ? "" : $"{current + 1} / {pages.Count}";
+            CurrentPageChanged?.Invoke(this, EventArgs.Empty);
             if (page.Image == null || zoomMode == PdfZoomMode.FitToVisible || zoomMode == PdfZoomMode.PageLevel)
             {
                 page.Location = Point.Empty;
@@ -220,7 +222,21 @@ namespace DevExpress.XtraPdfViewer.Bars
     public class PdfTextUnderlineBarItem : PdfBarItem { public PdfTextUnderlineBarItem() { Caption = "Subrayar"; } }
     public class PdfImportFormDataBarItem : PdfBarItem { public PdfImportFormDataBarItem() { Caption = "Importar"; } }
     public class PdfExportFormDataBarItem : PdfBarItem { public PdfExportFormDataBarItem() { Caption = "Exportar"; } }
-    public class PdfSetPageNumberBarItem : BarEditItem { }
+    public class PdfSetPageNumberBarItem : BarEditItem
+    {
+        PdfViewer viewer;
+        internal void Attach(PdfViewer v)
+        {
+            if (viewer != null || v == null) return;
+            viewer = v;
+            v.CurrentPageChanged += (s, e) =>
+            {
+                EditValue = v.CurrentPageNumber;
+                Caption = v.PageCount == 0 ? "0" : $"{v.CurrentPageNumber} de {v.PageCount}";
+                Enabled = v.PageCount > 0;
+            };
+        }
+    }
     public class PdfExactZoomListBarSubItem : BarSubItem { public PdfExactZoomListBarSubItem() { Caption = "Zoom"; } }
 
     public class PdfCommandBar : Bar
@@ -232,6 +248,7 @@ namespace DevExpress.XtraPdfViewer.Bars
                 foreach (var link in LinksPersistInfo)
                 {
                     if (link.Item is PdfBarItem item && item.Viewer == null) item.Viewer = Control;
+                    (link.Item as PdfSetPageNumberBarItem)?.Attach(Control);
                     if (link.Item is BarSubItem sub)
                         foreach (var inner in sub.LinksPersistInfo)
                             if (inner.Item is PdfBarItem i2 && i2.Viewer == null) i2.Viewer = Control;
@@ -253,6 +270,7 @@ namespace DevExpress.XtraPdfViewer.Bars
         {
             foreach (var item in BarItems)
                 if (item is PdfBarItem p) p.Viewer = Control;
+                else (item as PdfSetPageNumberBarItem)?.Attach(Control);
         }
     }
 }

@@ -240,8 +240,9 @@ namespace DevExpress.XtraReports.UI
             var order = new[] { typeof(TopMarginBand), typeof(PageHeaderBand), typeof(DetailBand), typeof(BottomMarginBand) };
             foreach (var band in Bands.OrderBy(b => Array.IndexOf(order, b.GetType())))
                 foreach (var row in band is DetailBand ? Rows() : new DataRow[] { null })
-                    DocumentLines.Add(string.Join(" ", band.Controls.Where(c => !(c is XRLine || c is XRPictureBox)).OrderBy(c => c.LocationFloat.Y).ThenBy(c => c.LocationFloat.X)
-                        .Select(c => (c.TextFor(row) ?? "").PadRight((int)(c.SizeF.Width / c.Dpi * 12)))).TrimEnd());
+                    foreach (var line in band.Controls.Where(c => !(c is XRLine || c is XRPictureBox)).GroupBy(c => (int)c.LocationFloat.Y).OrderBy(g => g.Key))
+                        DocumentLines.Add(string.Join(" ", line.OrderBy(c => c.LocationFloat.X)
+                            .Select(c => (c.TextFor(row) ?? "").Replace("\n", " ").PadRight((int)(c.SizeF.Width / c.Dpi * 12)))).TrimEnd());
         }
 
         IEnumerable<DataRow> Rows()
