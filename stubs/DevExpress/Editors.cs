@@ -21,6 +21,7 @@ namespace DevExpress.XtraEditors
     public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
     public enum PagerOrientation { Horizontal, Vertical }
     public enum NavigatorButtonsTextLocation { None, Center, Begin, End }
+    public enum LabelLineOrientation { Default, Horizontal, Vertical }
 
     public class XtraForm : Form
     {
@@ -79,6 +80,8 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; }
         public ImageOptions ImageOptions { get; } = new ImageOptions();
         public bool AllowHtmlString { get; set; }
+        public bool LineVisible { get; set; }
+        public LabelLineOrientation LineOrientation { get; set; }
         public LabelAutoSizeMode AutoSizeMode
         {
             get => autoSizeMode;
@@ -780,6 +783,11 @@ namespace DevExpress.XtraEditors.Repository
                 else if (OwnerEdit is RadioGroup r) r.ReadOnly = value;
             }
         }
+        public event CancelEventHandler Validating
+        {
+            add { if (OwnerEdit != null) OwnerEdit.Validating += value; }
+            remove { if (OwnerEdit != null) OwnerEdit.Validating -= value; }
+        }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -803,6 +811,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool UseSystemPasswordChar { get => (Box as TextBox)?.UseSystemPasswordChar ?? false; set { if (Box is TextBox t) t.UseSystemPasswordChar = value; } }
         public char PasswordChar { get => (Box as TextBox)?.PasswordChar ?? '\0'; set { if (Box is TextBox t) t.PasswordChar = value; } }
         public bool AllowNullInput { get; set; }
+        public bool HideSelection { get => Box?.HideSelection ?? true; set { if (Box != null) Box.HideSelection = value; } }
     }
 
     public class RepositoryItemButtonEdit : RepositoryItemTextEdit
