@@ -426,7 +426,7 @@ namespace DevExpress.XtraEditors
         bool binding;
         RepositoryItemLookUpEditBase properties;
 
-        public LookUpEditBase() { DropDownStyle = ComboBoxStyle.DropDownList; FormattingEnabled = true; }
+        public LookUpEditBase() { DropDownStyle = ComboBoxStyle.DropDownList; FormattingEnabled = true; BindingContext = new BindingContext(); }
 
         protected virtual RepositoryItemLookUpEditBase CreateProperties() => new RepositoryItemLookUpEdit(this);
         protected RepositoryItemLookUpEditBase BaseProperties => properties ?? (properties = CreateProperties());
@@ -464,13 +464,14 @@ namespace DevExpress.XtraEditors
             int index = -1;
             if (value != null && !(value is DBNull))
                 for (int i = 0; i < Items.Count; i++)
-                    if (EditHelper.SameValue(ValueOf(Items[i]), value)) { index = i; break; }
+                    if (!(Items[i] is DataRowView drv && (drv.Row.RowState == DataRowState.Deleted || drv.Row.RowState == DataRowState.Detached))
+                        && EditHelper.SameValue(ValueOf(Items[i]), value)) { index = i; break; }
             if (SelectedIndex != index) SelectedIndex = index;
         }
 
         public object EditValue
         {
-            get => SelectedIndex >= 0 ? ValueOf(SelectedItem) : pending;
+            get => SelectedIndex >= 0 && !(SelectedItem is DataRowView drv && drv.Row.RowState == DataRowState.Detached) ? ValueOf(SelectedItem) : pending;
             set
             {
                 oldEditValue = EditValue;

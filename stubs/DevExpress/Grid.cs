@@ -132,7 +132,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool AllowEdit { get; set; } = true;
         public bool ReadOnly { get; set; }
         public bool AllowFocus { get; set; } = true;
-        public DefaultBoolean AllowSort { get; set; }
+        public DefaultBoolean AllowSort { get; set; } = DefaultBoolean.Default;
         public bool AllowSize { get; set; } = true;
         public bool AllowMove { get; set; } = true;
         public bool FixedWidth { get; set; }
@@ -142,14 +142,14 @@ namespace DevExpress.XtraGrid.Columns
     public class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
-        public DefaultBoolean FilterBySortField { get; set; }
+        public DefaultBoolean FilterBySortField { get; set; } = DefaultBoolean.Default;
         public bool AllowAutoFilter { get; set; } = true;
     }
 
     public class OptionsColumnEditForm
     {
         public string Caption { get; set; }
-        public DefaultBoolean Visible { get; set; }
+        public DefaultBoolean Visible { get; set; } = DefaultBoolean.Default;
         public int ColumnSpan { get; set; } = 1;
         public int RowSpan { get; set; } = 1;
     }
@@ -328,8 +328,8 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class GridOptionsBehavior
     {
-        public DefaultBoolean AllowAddRows { get; set; }
-        public DefaultBoolean AllowDeleteRows { get; set; }
+        public DefaultBoolean AllowAddRows { get; set; } = DefaultBoolean.Default;
+        public DefaultBoolean AllowDeleteRows { get; set; } = DefaultBoolean.Default;
         public bool AutoSelectAllInEditor { get; set; } = true;
         public bool Editable { get; set; } = true;
         public bool ReadOnly { get; set; }
@@ -356,10 +356,10 @@ namespace DevExpress.XtraGrid.Views.Grid
         public EditFormModifiedAction ActionOnModifiedRowChange { get; set; }
         public EditFormBindingMode BindingMode { get; set; }
         public int PopupEditFormWidth { get; set; }
-        public DefaultBoolean ShowOnDoubleClick { get; set; }
-        public DefaultBoolean ShowOnEnterKey { get; set; }
+        public DefaultBoolean ShowOnDoubleClick { get; set; } = DefaultBoolean.Default;
+        public DefaultBoolean ShowOnEnterKey { get; set; } = DefaultBoolean.Default;
         public DefaultBoolean ShowOnF2Key { get; set; }
-        public DefaultBoolean ShowUpdateCancelPanel { get; set; }
+        public DefaultBoolean ShowUpdateCancelPanel { get; set; } = DefaultBoolean.Default;
     }
     public class GridOptionsFilter
     {
@@ -393,7 +393,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableAppearanceFocusedRow { get; set; } = true;
         public bool MultiSelect { get; set; }
         public GridMultiSelectMode MultiSelectMode { get; set; }
-        public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; }
+        public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; } = DefaultBoolean.Default;
     }
     public class GridOptionsView
     {
@@ -499,6 +499,8 @@ namespace DevExpress.XtraGrid.Views.Grid
                 Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(e.RowIndex, GetRow(e.RowIndex))));
             };
             dgv.KeyDown += (s, e) => RaiseKeyDown(e);
+            dgv.DataBindingComplete += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
+            dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
         }
 
@@ -645,16 +647,26 @@ namespace DevExpress.XtraGrid.Views.Grid
                     var f = c.DisplayFormat.FormatString;
                     if (!string.IsNullOrEmpty(f)) dc.DefaultCellStyle.Format = f.StartsWith("{0:") ? f.Substring(3, f.Length - 4) : f.Contains("{") ? "" : f;
                 }
-                dgv.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
-                dgv.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
-                dgv.AllowUserToAddRows = !dgv.ReadOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
-                dgv.AllowUserToDeleteRows = !dgv.ReadOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
-                dgv.MultiSelect = OptionsSelection.MultiSelect;
-                dgv.RowHeadersVisible = OptionsView.ShowIndicator;
-                dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
-                dgv.AutoSizeRowsMode = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+                ApplyOptions();
             }
             finally { rebuilding = was; }
+        }
+
+        void ApplyOptions()
+        {
+            var fill = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
+            if (dgv.AutoSizeColumnsMode != fill) dgv.AutoSizeColumnsMode = fill;
+            bool readOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
+            if (dgv.ReadOnly != readOnly) dgv.ReadOnly = readOnly;
+            bool add = !readOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
+            if (dgv.AllowUserToAddRows != add) dgv.AllowUserToAddRows = add;
+            bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
+            if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
+            if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
+            if (dgv.RowHeadersVisible != OptionsView.ShowIndicator) dgv.RowHeadersVisible = OptionsView.ShowIndicator;
+            if (dgv.ColumnHeadersVisible != OptionsView.ShowColumnHeaders) dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
+            var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+            if (dgv.AutoSizeRowsMode != rows) dgv.AutoSizeRowsMode = rows;
         }
 
         IList List => GridControl?.List;
