@@ -491,13 +491,6 @@ namespace DevExpress.XtraGrid.Views.Grid
                 Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
             };
             dgv.UserDeletingRow += (s, e) => { if (OptionsBehavior.AllowDeleteRows == DefaultBoolean.False || !OptionsBehavior.Editable) e.Cancel = true; };
-            dgv.RowValidating += OnRowValidating;
-            dgv.RowValidated += (s, e) =>
-            {
-                if (dirtyRow != e.RowIndex) return;
-                dirtyRow = -1;
-                Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(e.RowIndex, GetRow(e.RowIndex))));
-            };
             dgv.KeyDown += (s, e) => RaiseKeyDown(e);
             dgv.DataBindingComplete += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
@@ -517,8 +510,26 @@ namespace DevExpress.XtraGrid.Views.Grid
             int h = FocusedRowHandle;
             if (h == lastFocused) return;
             int prev = lastFocused;
+            if (prev >= 0 && prev == dirtyRow && !ValidateDirtyRow()) return;
             lastFocused = h;
             Raise(() => FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, h)));
+        }
+
+        /// <summary>Raises ValidateRow then RowUpdated for the row left after a change; an invalid row takes the focus back.</summary>
+        bool ValidateDirtyRow()
+        {
+            int row = dirtyRow;
+            var args = new ValidateRowEventArgs(row, GetRow(row));
+            Raise(() => ValidateRow?.Invoke(this, args));
+            if (row < dgv.Rows.Count) dgv.Rows[row].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
+            if (!args.Valid)
+            {
+                dgv.BeginInvoke((Action)(() => FocusedRowHandle = row));
+                return false;
+            }
+            dirtyRow = -1;
+            Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(row, GetRow(row))));
+            return true;
         }
 
         void OnCellMouse(DataGridViewCellMouseEventArgs e, int clicks)
@@ -562,21 +573,12 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         void OnCellValidating(object sender, DataGridViewCellValidatingEventArgs e)
         {
-            if (ValidatingEditor == null || !dgv.IsCurrentCellInEditMode || !dgv.IsCurrentCellDirty) return;
+            if (ValidatingEditor == null || activeEditor == null || EditHelperGrid.Same(activeEditor.OldEditValue, e.FormattedValue)) return;
             var args = new BaseContainerValidateEditorEventArgs(e.FormattedValue);
             Raise(() => ValidatingEditor(this, args));
             dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
             if (!args.Valid) e.Cancel = true;
             else if (!Equals(args.Value, e.FormattedValue) && editingControl != null) editingControl.Text = Convert.ToString(args.Value);
-        }
-
-        void OnRowValidating(object sender, DataGridViewCellCancelEventArgs e)
-        {
-            if (ValidateRow == null || dirtyRow != e.RowIndex) return;
-            var args = new ValidateRowEventArgs(e.RowIndex, GetRow(e.RowIndex));
-            Raise(() => ValidateRow(this, args));
-            dgv.Rows[e.RowIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
-            if (!args.Valid) e.Cancel = true;
         }
 
         internal Type FieldType(string field)
@@ -853,6 +855,11 @@ namespace DevExpress.XtraGrid.Views.Grid
             info.InColumn = hit.Type == DataGridViewHitTestType.ColumnHeader;
             return info;
         }
+    }
+
+    static class EditHelperGrid
+    {
+        internal static bool Same(object a, object b) => Convert.ToString(a) == Convert.ToString(b);
     }
 
     public class InitNewRowEventArgs : EventArgs
