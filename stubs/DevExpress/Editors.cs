@@ -540,9 +540,8 @@ namespace DevExpress.XtraEditors
     {
         RepositoryItemRadioGroup properties;
         readonly List<RadioButton> buttons = new List<RadioButton>();
-        int selectedIndex = -1;
-        object oldEditValue;
-        bool readOnly;
+        object editValue, oldEditValue;
+        bool readOnly, updating;
 
         public RadioGroup() { TabStop = true; }
         public RepositoryItemRadioGroup Properties => properties ?? (properties = new RepositoryItemRadioGroup(this));
@@ -557,12 +556,13 @@ namespace DevExpress.XtraEditors
             SuspendLayout();
             foreach (var b in buttons) { Controls.Remove(b); b.Dispose(); }
             buttons.Clear();
+            int selected = SelectedIndex;
             for (int i = 0; i < Properties.Items.Count; i++)
             {
                 int index = i;
                 var item = Properties.Items[i];
-                var b = new RadioButton { Text = item.Description, AutoSize = false, Enabled = item.Enabled, AutoCheck = !readOnly, Checked = i == selectedIndex };
-                b.CheckedChanged += (s, e) => { if (b.Checked) SelectedIndex = index; };
+                var b = new RadioButton { Text = item.Description, AutoSize = false, Enabled = item.Enabled, AutoCheck = !readOnly, Checked = i == selected };
+                b.CheckedChanged += (s, e) => { if (b.Checked && !updating) SelectedIndex = index; };
                 b.KeyDown += (s, e) => { OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); };
                 buttons.Add(b);
                 Controls.Add(b);
@@ -579,40 +579,47 @@ namespace DevExpress.XtraEditors
             int rows = (int)Math.Ceiling(n / (double)cols);
             int w = Math.Max(20, ClientSize.Width / cols), h = Math.Max(18, ClientSize.Height / rows);
             for (int i = 0; i < n; i++)
-                buttons[i].Bounds = new Rectangle(i % cols * w + 2, i / cols * h, w - 4, Math.Min(h, 24));
+                buttons[i].Bounds = new Rectangle(i % cols * w + 2, i / cols * h + Math.Max(0, (h - 22) / 2), w - 4, Math.Min(h, 22));
         }
 
         protected override void OnResize(EventArgs e) { base.OnResize(e); ArrangeButtons(); }
 
         public int SelectedIndex
         {
-            get => selectedIndex;
+            get
+            {
+                for (int i = 0; i < Properties.Items.Count; i++)
+                    if (EditHelper.SameValue(Properties.Items[i].Value, editValue)) return i;
+                return -1;
+            }
             set
             {
-                if (value < -1 || value >= Properties.Items.Count || value == selectedIndex) return;
-                oldEditValue = EditValue;
-                selectedIndex = value;
-                for (int i = 0; i < buttons.Count; i++) buttons[i].Checked = i == value;
+                if (value < -1 || value >= Properties.Items.Count) return;
+                EditValue = value < 0 ? null : Properties.Items[value].Value;
+            }
+        }
+
+        /// <summary>The chosen item's Value; kept even before the items are added.</summary>
+        public object EditValue
+        {
+            get => editValue;
+            set
+            {
+                if (EditHelper.SameValue(editValue, value)) return;
+                oldEditValue = editValue;
+                editValue = value;
+                int selected = SelectedIndex;
+                updating = true;
+                try { for (int i = 0; i < buttons.Count; i++) buttons[i].Checked = i == selected; }
+                finally { updating = false; }
                 SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
                 EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
 
-        public object EditValue
-        {
-            get => selectedIndex >= 0 ? Properties.Items[selectedIndex].Value : null;
-            set
-            {
-                int i = -1;
-                for (int k = 0; k < Properties.Items.Count; k++)
-                    if (EditHelper.SameValue(Properties.Items[k].Value, value)) { i = k; break; }
-                SelectedIndex = i;
-            }
-        }
-
         public override string Text
         {
-            get => selectedIndex >= 0 ? Properties.Items[selectedIndex].Description : "";
+            get => SelectedIndex >= 0 ? Properties.Items[SelectedIndex].Description : "";
             set { }
         }
 
