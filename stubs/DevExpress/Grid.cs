@@ -132,7 +132,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool AllowEdit { get; set; } = true;
         public bool ReadOnly { get; set; }
         public bool AllowFocus { get; set; } = true;
-        public DefaultBoolean AllowSort { get; set; }
+        public DefaultBoolean AllowSort { get; set; } = DefaultBoolean.Default;
         public bool AllowSize { get; set; } = true;
         public bool AllowMove { get; set; } = true;
         public bool FixedWidth { get; set; }
@@ -142,14 +142,14 @@ namespace DevExpress.XtraGrid.Columns
     public class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
-        public DefaultBoolean FilterBySortField { get; set; }
+        public DefaultBoolean FilterBySortField { get; set; } = DefaultBoolean.Default;
         public bool AllowAutoFilter { get; set; } = true;
     }
 
     public class OptionsColumnEditForm
     {
         public string Caption { get; set; }
-        public DefaultBoolean Visible { get; set; }
+        public DefaultBoolean Visible { get; set; } = DefaultBoolean.Default;
         public int ColumnSpan { get; set; } = 1;
         public int RowSpan { get; set; } = 1;
     }
@@ -328,8 +328,8 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class GridOptionsBehavior
     {
-        public DefaultBoolean AllowAddRows { get; set; }
-        public DefaultBoolean AllowDeleteRows { get; set; }
+        public DefaultBoolean AllowAddRows { get; set; } = DefaultBoolean.Default;
+        public DefaultBoolean AllowDeleteRows { get; set; } = DefaultBoolean.Default;
         public bool AutoSelectAllInEditor { get; set; } = true;
         public bool Editable { get; set; } = true;
         public bool ReadOnly { get; set; }
@@ -356,10 +356,10 @@ namespace DevExpress.XtraGrid.Views.Grid
         public EditFormModifiedAction ActionOnModifiedRowChange { get; set; }
         public EditFormBindingMode BindingMode { get; set; }
         public int PopupEditFormWidth { get; set; }
-        public DefaultBoolean ShowOnDoubleClick { get; set; }
-        public DefaultBoolean ShowOnEnterKey { get; set; }
+        public DefaultBoolean ShowOnDoubleClick { get; set; } = DefaultBoolean.Default;
+        public DefaultBoolean ShowOnEnterKey { get; set; } = DefaultBoolean.Default;
         public DefaultBoolean ShowOnF2Key { get; set; }
-        public DefaultBoolean ShowUpdateCancelPanel { get; set; }
+        public DefaultBoolean ShowUpdateCancelPanel { get; set; } = DefaultBoolean.Default;
     }
     public class GridOptionsFilter
     {
@@ -393,7 +393,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableAppearanceFocusedRow { get; set; } = true;
         public bool MultiSelect { get; set; }
         public GridMultiSelectMode MultiSelectMode { get; set; }
-        public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; }
+        public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; } = DefaultBoolean.Default;
     }
     public class GridOptionsView
     {
@@ -491,14 +491,9 @@ namespace DevExpress.XtraGrid.Views.Grid
                 Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
             };
             dgv.UserDeletingRow += (s, e) => { if (OptionsBehavior.AllowDeleteRows == DefaultBoolean.False || !OptionsBehavior.Editable) e.Cancel = true; };
-            dgv.RowValidating += OnRowValidating;
-            dgv.RowValidated += (s, e) =>
-            {
-                if (dirtyRow != e.RowIndex) return;
-                dirtyRow = -1;
-                Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(e.RowIndex, GetRow(e.RowIndex))));
-            };
             dgv.KeyDown += (s, e) => RaiseKeyDown(e);
+            dgv.DataBindingComplete += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
+            dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
         }
 
@@ -515,8 +510,26 @@ namespace DevExpress.XtraGrid.Views.Grid
             int h = FocusedRowHandle;
             if (h == lastFocused) return;
             int prev = lastFocused;
+            if (prev >= 0 && prev == dirtyRow && !ValidateDirtyRow()) return;
             lastFocused = h;
             Raise(() => FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, h)));
+        }
+
+        /// <summary>Raises ValidateRow then RowUpdated for the row left after a change; an invalid row takes the focus back.</summary>
+        bool ValidateDirtyRow()
+        {
+            int row = dirtyRow;
+            var args = new ValidateRowEventArgs(row, GetRow(row));
+            Raise(() => ValidateRow?.Invoke(this, args));
+            if (row < dgv.Rows.Count) dgv.Rows[row].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
+            if (!args.Valid)
+            {
+                dgv.BeginInvoke((Action)(() => FocusedRowHandle = row));
+                return false;
+            }
+            dirtyRow = -1;
+            Raise(() => RowUpdated?.Invoke(this, new RowObjectEventArgs(row, GetRow(row))));
+            return true;
         }
 
         void OnCellMouse(DataGridViewCellMouseEventArgs e, int clicks)
@@ -560,21 +573,12 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         void OnCellValidating(object sender, DataGridViewCellValidatingEventArgs e)
         {
-            if (ValidatingEditor == null || !dgv.IsCurrentCellInEditMode || !dgv.IsCurrentCellDirty) return;
+            if (ValidatingEditor == null || activeEditor == null || EditHelperGrid.Same(activeEditor.OldEditValue, e.FormattedValue)) return;
             var args = new BaseContainerValidateEditorEventArgs(e.FormattedValue);
             Raise(() => ValidatingEditor(this, args));
             dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
             if (!args.Valid) e.Cancel = true;
             else if (!Equals(args.Value, e.FormattedValue) && editingControl != null) editingControl.Text = Convert.ToString(args.Value);
-        }
-
-        void OnRowValidating(object sender, DataGridViewCellCancelEventArgs e)
-        {
-            if (ValidateRow == null || dirtyRow != e.RowIndex) return;
-            var args = new ValidateRowEventArgs(e.RowIndex, GetRow(e.RowIndex));
-            Raise(() => ValidateRow(this, args));
-            dgv.Rows[e.RowIndex].ErrorText = args.Valid ? "" : args.ErrorText ?? "";
-            if (!args.Valid) e.Cancel = true;
         }
 
         internal Type FieldType(string field)
@@ -645,16 +649,26 @@ namespace DevExpress.XtraGrid.Views.Grid
                     var f = c.DisplayFormat.FormatString;
                     if (!string.IsNullOrEmpty(f)) dc.DefaultCellStyle.Format = f.StartsWith("{0:") ? f.Substring(3, f.Length - 4) : f.Contains("{") ? "" : f;
                 }
-                dgv.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
-                dgv.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
-                dgv.AllowUserToAddRows = !dgv.ReadOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
-                dgv.AllowUserToDeleteRows = !dgv.ReadOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
-                dgv.MultiSelect = OptionsSelection.MultiSelect;
-                dgv.RowHeadersVisible = OptionsView.ShowIndicator;
-                dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
-                dgv.AutoSizeRowsMode = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+                ApplyOptions();
             }
             finally { rebuilding = was; }
+        }
+
+        void ApplyOptions()
+        {
+            var fill = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
+            if (dgv.AutoSizeColumnsMode != fill) dgv.AutoSizeColumnsMode = fill;
+            bool readOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
+            if (dgv.ReadOnly != readOnly) dgv.ReadOnly = readOnly;
+            bool add = !readOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
+            if (dgv.AllowUserToAddRows != add) dgv.AllowUserToAddRows = add;
+            bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
+            if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
+            if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
+            if (dgv.RowHeadersVisible != OptionsView.ShowIndicator) dgv.RowHeadersVisible = OptionsView.ShowIndicator;
+            if (dgv.ColumnHeadersVisible != OptionsView.ShowColumnHeaders) dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
+            var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+            if (dgv.AutoSizeRowsMode != rows) dgv.AutoSizeRowsMode = rows;
         }
 
         IList List => GridControl?.List;
@@ -841,6 +855,11 @@ namespace DevExpress.XtraGrid.Views.Grid
             info.InColumn = hit.Type == DataGridViewHitTestType.ColumnHeader;
             return info;
         }
+    }
+
+    static class EditHelperGrid
+    {
+        internal static bool Same(object a, object b) => Convert.ToString(a) == Convert.ToString(b);
     }
 
     public class InitNewRowEventArgs : EventArgs
