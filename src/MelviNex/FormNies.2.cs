@@ -492,7 +492,7 @@ namespace MelviNex
 			fPARTEPROCESALTableAdapter.Fill(dataSetTEMISA.FPARTEPROCESAL);
 			fTIPOVIATableAdapter.Fill(dataSetTEMISA.FTIPOVIA);
 			fPARTEPROCESALTableAdapter.Fill(dataSetTEMISA.FPARTEPROCESAL);
-			fMATERIATableAdapter.Fill(dataSetCabogados.FMATERIA);
+			fMATERIATableAdapter.Fill(dataSetBradetor.FMATERIA);
 			// The judicial district starts as the delegation shown in lbldeleg. A loaded case
 			// overwrites it.
 			texPartido.Text = lbldeleg.Text;

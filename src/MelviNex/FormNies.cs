@@ -306,11 +306,11 @@ namespace MelviNex
 
         private IContainer components = null;
 
-        private DataSetCabogados dataSetCabogados;
+        private DataSetBradetor dataSetBradetor;
 
         private BindingSource fMATERIABindingSource;
 
-        private DataSetCabogadosTableAdapters.FMATERIATableAdapter fMATERIATableAdapter;
+        private DataSetBradetorTableAdapters.FMATERIATableAdapter fMATERIATableAdapter;
 
         private DataSetTEMISA dataSetTEMISA;
 

@@ -1,4 +1,3 @@
-using ABCpdf;
 using MelviNex;
 using System;
 using System.Data;
