@@ -155,7 +155,7 @@ namespace MelviNex
             {
                 GuardiasAsistenciaInfo ga = new GuardiasAsistenciaInfo();
 
-                 ws.ObtenerNIEyNumero(int.Parse(nuevo));
+                 ga = ws.ObtenerNIEyNumero(int.Parse(nuevo));
                 if (ga != null)
                 {
                     niefa = ga.strNIE;

@@ -11,7 +11,8 @@
 //                                        stores it and registers it in REGES RegistroSalidaFicha from ficha
 //   registrardoc(ficha, nie, ficherodoc, palabra)  byte[]: the same for the document file ficherodoc
 //   NiePDF(clave, nie)                   byte[]: the PDF of NIE nie (request CLAVEUNICA clave)
-//   ObtenerNIEyNumero(idGuardiasAsistencias)  GuardiasAsistenciaInfo: a new NIE (strNIE) and FASIGNA number (numero)
+//   ObtenerNIEyNumero(idGuardiasAsistencias)  GuardiasAsistenciaInfo: the NIE (strNIE) and FASIGNA number (numero)
+//                                        already given to the assistance (PROCAC tblGuardiasAsistenciasNIE); null when none
 //   bajarfichero(FilePath)               byte[]: the stored file; empty when none
 //   enviarsmsBrevo(movil, colegiado, nie, texto)  string: the gateway's answer (message to the outbox)
 //   EnviarSMS(texto, colegiado)          string: the gateway's answer (message to the outbox)
