@@ -8,7 +8,6 @@ using System.IO;
 using System.Text;
 using System.Text.RegularExpressions;
 using System.Windows.Forms;
-using TwainScanning;
 
 namespace MelviNex
 {
@@ -156,7 +155,7 @@ namespace MelviNex
             {
                 GuardiasAsistenciaInfo ga = new GuardiasAsistenciaInfo();
 
-                 ws.ObtenerNIEyNumero(int.Parse(nuevo));
+                 ga = ws.ObtenerNIEyNumero(int.Parse(nuevo));
                 if (ga != null)
                 {
                     niefa = ga.strNIE;
