@@ -4,7 +4,7 @@
 -- FormAltaAsist, FormAltaAsistWeb, FormRepresentante, PeticionesNIEInternet.
 CREATE TABLE FTIPOIDENTIFICACION (codigo varchar(5) PRIMARY KEY, descripcion varchar(100),
   GESCOL varchar(2));
-CREATE TABLE FPARTEPROCESAL (codigo varchar(5) PRIMARY KEY, descripcion varchar(100));
+CREATE TABLE FPARTEPROCESAL (codigo int PRIMARY KEY, descripcion varchar(100));
 CREATE TABLE FTIPOVIA (CODIGO varchar(5) PRIMARY KEY, Abreviatura varchar(5), NOMBRE varchar(50));
 CREATE TABLE FPAIS (codigo varchar(5) PRIMARY KEY, descripcion varchar(100));
 CREATE TABLE FNACIONALIDAD (codigo varchar(5) PRIMARY KEY, descripcion varchar(100));
@@ -12,9 +12,9 @@ CREATE TABLE FNACIONALIDAD (codigo varchar(5) PRIMARY KEY, descripcion varchar(1
 INSERT INTO FTIPOIDENTIFICACION (codigo, descripcion, GESCOL) VALUES ('NIF', 'DNI/NIF', '1');
 INSERT INTO FTIPOIDENTIFICACION (codigo, descripcion, GESCOL) VALUES ('NIE', 'NIE', '2');
 INSERT INTO FTIPOIDENTIFICACION (codigo, descripcion, GESCOL) VALUES ('PAS', 'PASAPORTE', '3');
-INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES ('DEM', 'DEMANDANTE');
-INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES ('DDO', 'DEMANDADO');
-INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES ('INV', 'INVESTIGADO');
+INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES (1, 'DEMANDANTE');
+INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES (2, 'DEMANDADO');
+INSERT INTO FPARTEPROCESAL (codigo, descripcion) VALUES (3, 'INVESTIGADO');
 INSERT INTO FTIPOVIA (CODIGO, Abreviatura, NOMBRE) VALUES ('1', 'CL', 'CALLE');
 INSERT INTO FTIPOVIA (CODIGO, Abreviatura, NOMBRE) VALUES ('2', 'AV', 'AVENIDA');
 INSERT INTO FTIPOVIA (CODIGO, Abreviatura, NOMBRE) VALUES ('3', 'PZ', 'PLAZA');
