@@ -65,8 +65,8 @@ namespace MelviNex
             FTIPOIDENTIFICACION = AddTable("FTIPOIDENTIFICACION", "GESCOL", "descripcion");
             FPARTEPROCESAL = AddTable("FPARTEPROCESAL", "codigo:int", "descripcion");
             FTIPOVIA = AddTable("FTIPOVIA", "CODIGO", "NOMBRE");
-            FPAIS = AddTable("FPAIS", "CODIGO", "NOMBRE");
-            FNACIONALIDAD = AddTable("FNACIONALIDAD", "CODIGO", "NOMBRE");
+            FPAIS = AddTable("FPAIS", "codigo", "descripcion");
+            FNACIONALIDAD = AddTable("FNACIONALIDAD", "codigo", "descripcion");
         }
     }
 
@@ -93,7 +93,7 @@ namespace MelviNex
 
         public DataSetBradetor()
         {
-            FABOGADO = AddTable("FABOGADO", "CLAVEUNICA:int", "CODIGO", "NOMBRE", "MOTIVOBAJA");
+            FABOGADO = AddTable("FABOGADO", "CLAVEUNICA:int", "CODIGO:int", "NOMBRE", "MOTIVOBAJA");
             FMATERIA = AddTable("FMATERIA", "CODIGO", "NOMBRE");
         }
     }
@@ -128,7 +128,7 @@ namespace MelviNex
         public CABOGADOS3DataSet()
         {
             FPAIS_ISO = AddTable("FPAIS_ISO", "Codigo", "NombrePais");
-            FTIPOPROCEDIMIENTO = AddTable("FTIPOPROCEDIMIENTO", "Abreviatura", "Nombre");
+            FTIPOPROCEDIMIENTO = AddTable("FTIPOPROCEDIMIENTO", "CODIGO", "NOMBRE");
         }
     }
 
