@@ -1,0 +1,178 @@
+using System;
+using System.Data;
+using System.Diagnostics;
+using System.IO;
+using System.Linq;
+using System.Security.Cryptography.X509Certificates;
+using System.Windows.Forms;
+using DevExpress.XtraEditors;
+using DevExpress.XtraGrid;
+using Xunit;
+
+namespace MelviNex.Tests
+{
+    // Runs the program's forms as FormMenuInicio and FormMenuP open them, on ColegioServer's base data.
+    public class ProgramaTests : IDisposable
+    {
+        public void Dispose()
+        {
+            foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
+                f.Dispose();
+        }
+
+        static T Control<T>(Form f, string nombre) where T : Control
+        {
+            return (T)f.Controls.Find(nombre, true).Single();
+        }
+
+        static int Filas(object origen)
+        {
+            if (origen is BindingSource b) return b.Count;
+            if (origen is DataSet d) return d.Tables[0].Rows.Count;
+            return ((DataTable)origen).Rows.Count;
+        }
+
+        // Opens a menu entry of the delegation whose base data has cases, requests and rosters.
+        static Form Abre(string opcion)
+        {
+            FormMenuP menu = new FormMenuP("12345678Z", "9");
+            menu.Show();
+            menu.Controls.OfType<SimpleButton>().Single(b => b.Text == opcion).PerformClick();
+            return Application.OpenForms[Application.OpenForms.Count - 1];
+        }
+
+        [Fact]
+        public void ElCertificadoDelUsuarioEntraAlMenu()
+        {
+            const string nombre = "PRUEBA PRUEBA USUARIO - 12345678Z";
+            string cer = Path.Combine(Path.GetTempPath(), "melvinex-prueba.cer");
+            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + nombre + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
+            X509Certificate2 certificado = new X509Certificate2(cer);
+            X509Store store = new X509Store(StoreName.My, StoreLocation.CurrentUser);
+            store.Open(OpenFlags.ReadWrite);
+            store.Add(certificado);
+            try
+            {
+                FormMenuInicio inicio = new FormMenuInicio();
+                inicio.Show();
+                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = nombre;
+                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
+                Assert.False(inicio.Visible);
+            }
+            finally
+            {
+                store.Remove(certificado);
+                store.Close();
+            }
+        }
+
+        [Fact]
+        public void AltaDeNieCargaSusListas()
+        {
+            Form f = Abre("Alta de NIE");
+            Assert.NotEqual(0, Filas(Control<LookUpEdit>(f, "comboMateria").Properties.DataSource));
+        }
+
+        [Fact]
+        public void ConsultaDeNieMuestraElExpediente()
+        {
+            Form f = Abre("Consulta de NIE");
+            Control<TextBox>(f, "TextBusNIE").Text = "2026-000001";
+            Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
+            Assert.Equal("1", Control<TextEdit>(f, "TextNumero").Text);
+        }
+
+        [Fact]
+        public void DesignacionesListaLosExpedientesDelPeriodo()
+        {
+            Form f = Abre("Designaciones");
+            Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
+            Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
+            Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 0;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+        }
+
+        [Theory]
+        [InlineData("Listas de guardias")]
+        [InlineData("Listas de guardias (todas)")]
+        [InlineData("Letrados por partido")]
+        public void LasListasCarganLosPartidos(string opcion)
+        {
+            Form f = Abre(opcion);
+            Assert.NotEqual(0, Filas(Control<GridLookUpEdit>(f, "gridLookUpEditPartido").Properties.DataSource));
+        }
+
+        [Fact]
+        public void ListasPorTrimestreBuscaLasGuardias()
+        {
+            Form f = Abre("Listas por trimestre");
+            Control<ComboBoxEdit>(f, "comboBoxEditAno").Text = "2026";
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 3;
+            Control<ComboBoxEdit>(f, "comboPartido").SelectedIndex = 0;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControlLista").DataSource));
+        }
+
+        [Fact]
+        public void ColegiadosMuestraLaFicha()
+        {
+            Form f = Abre("Colegiados");
+            Control<TextEdit>(f, "TextBusCol").Text = "101";
+            Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
+            Assert.Equal("GOMEZ SANCHEZ, ANTONIO", Control<TextEdit>(f, "textEditNomComp").Text);
+        }
+
+        [Fact]
+        public void PeticionesListaLasPendientesDeLaDelegacion()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControlWeb").DataSource));
+        }
+
+        [Theory]
+        [InlineData("12345678Z", true)]
+        [InlineData("12345678A", false)]
+        [InlineData("X1234567L", true)]
+        [InlineData("B12345674", true)]
+        [InlineData("B12345675", false)]
+        [InlineData("", false)]
+        public void ValidaNifCifNie(string documento, bool valido)
+        {
+            Assert.Equal(valido, new ConnAbog().valida_NIFCIFNIE(documento));
+        }
+
+        [Fact]
+        public void NumeroNieDaElSiguienteExpediente()
+        {
+            ConnAbog c = new ConnAbog();
+            int ultimo = Convert.ToInt32(c.CreateDataSet("SELECT MAX(NUMERO) FROM CABOGADOS3.dbo.FASIGNA").Tables[0].Rows[0][0]);
+            string[] nie = c.Numero_NIE("Select top 1 * from Cabogados3.dbo.FASIGNA order by numero desc").Split(',');
+            Assert.Equal((ultimo + 1).ToString(), nie[1]);
+            Assert.Equal(DateTime.Now.Year + "-" + (ultimo + 1).ToString("D6"), nie[0]);
+            Assert.Equal(11, nie[0].Length);
+        }
+
+        [Fact]
+        public void CodigoPostalDaPoblacionYProvincia()
+        {
+            ConnAbog c = new ConnAbog();
+            Assert.Equal("ALGECIRAS", c.pobla("11201"));
+            Assert.Equal("CADIZ", c.PROVI("11201"));
+            Assert.Equal("", c.pobla("99999"));
+        }
+
+        [Fact]
+        public void FasignaSeLeeYSeActualiza()
+        {
+            Assert.NotEqual(0, FASIGNAClase.Tabla().Rows.Count);
+            FASIGNAClase fasigna = FASIGNAClase.Buscar("NUMERO = 1");
+            string observa = "PRUEBA " + Guid.NewGuid().ToString("N").Substring(0, 8);
+            fasigna.OBSERVA = observa;
+            Assert.Equal("Actualizado correctamente", fasigna.Actualizar());
+            Assert.Equal(observa, FASIGNAClase.Buscar("NUMERO = 1").OBSERVA);
+            Assert.Null(FASIGNAClase.Tabla("SELECT * FROM NOEXISTE"));
+        }
+    }
+}
