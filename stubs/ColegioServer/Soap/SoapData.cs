@@ -127,7 +127,8 @@ public static class SoapData
     }
 
     public static string Date(object value) =>
-        value is DateTime d ? d.ToString("dd/MM/yyyy") : Convert.ToString(value);
+        DateTime.TryParse(Convert.ToString(value, CultureInfo.InvariantCulture), CultureInfo.InvariantCulture, DateTimeStyles.None, out var d)
+            ? d.ToString("dd/MM/yyyy") : Convert.ToString(value);
 
     /// <summary>Dates as the clients send them: in their culture's form, which is this machine's, else Spanish.</summary>
     public static DateTime ParseDate(string text, DateTime fallback)
