@@ -351,7 +351,7 @@ public sealed class SqlEngine
                 column.ExtendedProperties["BaseColumn"] = declared.name;
                 column.ExtendedProperties["IsKey"] = declared.key;
                 column.ExtendedProperties["Identity"] = declared.identity;
-                column.ExtendedProperties["Nullable"] = !declared.notNull && !declared.key;
+                column.ExtendedProperties["Nullable"] = !declared.notNull && !declared.key || rows.Any(r => r[i] is null or DBNull);
                 var size = Regex.Match(declared.type, @"\((\d+)(?:\s*,\s*(\d+))?\)");
                 if (size.Success)
                 {
