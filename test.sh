@@ -2,8 +2,12 @@
 # Builds everything and runs all tests (README: "Build and test").
 set -euo pipefail
 cd "$(dirname "$0")"
+export WORKDIR="$(pwd)/run/test"
+rm -rf "$WORKDIR"
 . ./scripts/env.sh
+trap stop_started EXIT
 dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
+stop_colegio
 start_colegio
 start_display
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
