@@ -1729,6 +1729,7 @@ namespace MelviNex
             // 
             this.fMATERIABindingSource.DataMember = "FMATERIA";
             this.fMATERIABindingSource.DataSource = this.dataSetBradetor;
+            this.fMATERIABindingSource.Sort = "NOMBRE";
             // 
             // dataSetBradetor
             // 
@@ -2548,8 +2549,6 @@ namespace MelviNex
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.fMATERIABindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).EndInit();
-            // Mono gives a binding source its list only once it and its data set are initialized.
-            this.fMATERIABindingSource.Sort = "NOMBRE";
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.textFEcha.Properties)).EndInit();
