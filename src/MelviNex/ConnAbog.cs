@@ -8,9 +8,11 @@ namespace MelviNex
     // temporal2, certificado and ValidateNif come from the VB part's connabog.
     class ConnAbog : Delegacionesv2.connabog
     {
+        static string cadenaConexion = ConfigurationManager.ConnectionStrings["CABOGADOS"].ConnectionString;
+
         public string StrConexion()
         {
-            return ConfigurationManager.ConnectionStrings["CABOGADOS"].ConnectionString;
+            return cadenaConexion;
         }
 
         public DataSet CreateDataSet(string strSQL, params SqlParameter[] parametros)

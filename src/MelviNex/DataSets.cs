@@ -29,6 +29,7 @@ namespace MelviNex
     /// </summary>
     public class TableAdapterBase : Component
     {
+        private static readonly ConnectionStringSettingsCollection connectionStrings = ConfigurationManager.ConnectionStrings;
         private readonly string database;
 
         protected TableAdapterBase(string database)
@@ -46,7 +47,7 @@ namespace MelviNex
             for (int i = 0; i < columns.Length; i++)
                 columns[i] = dataTable.Columns[i].ColumnName;
             string select = "SELECT " + string.Join(", ", columns) + " FROM " + dataTable.TableName;
-            using (SqlConnection connection = new SqlConnection(ConfigurationManager.ConnectionStrings[database].ConnectionString))
+            using (SqlConnection connection = new SqlConnection(connectionStrings[database].ConnectionString))
             using (SqlDataAdapter adapter = new SqlDataAdapter(select, connection))
                 return adapter.Fill(dataTable);
         }

@@ -275,7 +275,6 @@ namespace MelviNex
             this.panelControl5.SuspendLayout();
             ((System.ComponentModel.ISupportInitialize)(this.fPARTEPROCESALBindingSource)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)(this.fMATERIABindingSource)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).BeginInit();
@@ -2547,7 +2546,6 @@ namespace MelviNex
             this.panelControl5.PerformLayout();
             ((System.ComponentModel.ISupportInitialize)(this.fPARTEPROCESALBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).EndInit();
-            ((System.ComponentModel.ISupportInitialize)(this.fMATERIABindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).EndInit();

@@ -3,6 +3,7 @@ using System.Data;
 using System.Diagnostics;
 using System.IO;
 using System.Linq;
+using System.Runtime.CompilerServices;
 using System.Security.Cryptography.X509Certificates;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
@@ -14,6 +15,14 @@ namespace MelviNex.Tests
     // Runs the program's forms as FormMenuInicio and FormMenuP open them, on ColegioServer's base data.
     public class ProgramaTests : IDisposable
     {
+        // In the test runner's domain the first SOAP client swaps the configuration for
+        // System.Web's, so the settings are read before.
+        static ProgramaTests()
+        {
+            foreach (Type t in new[] { typeof(ConnAbog), typeof(WsDelegacionesCs.Delegaciones), typeof(FASIGNAClase), typeof(TableAdapterBase) })
+                RuntimeHelpers.RunClassConstructor(t.TypeHandle);
+        }
+
         public void Dispose()
         {
             foreach (Form f in Application.OpenForms.Cast<Form>().ToList())

@@ -33,9 +33,11 @@ namespace MelviNex.WsDelegacionesCs
     {
         private const string Ns = "http://bralenor.es/";
 
+        private static string url = ConfigurationManager.AppSettings["WsDelegacionesCs"];
+
         public Delegaciones()
         {
-            this.Url = ConfigurationManager.AppSettings["WsDelegacionesCs"];
+            this.Url = url;
         }
 
         [SoapDocumentMethod(Ns + "seleccionar", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
