@@ -16,8 +16,8 @@ namespace MelviNex
         public string idpartido;
         public string aniomes;
         public bool paga;
-        private DateEdit dateEditFecha = new DateEdit();
-        private TextEdit textLetrado = new TextEdit();
+        private DateEdit dateEditFecha = new DateEdit { Name = "dateEditFecha" };
+        private TextEdit textLetrado = new TextEdit { Name = "textLetrado" };
 
         public FormAltaGuardia()
         {
@@ -33,7 +33,7 @@ namespace MelviNex
             textLetrado.Location = new Point(120, 60);
             textLetrado.Size = new Size(200, 24);
             Controls.Add(textLetrado);
-            SimpleButton BtnAceptar = new SimpleButton { Text = "Aceptar", Location = new Point(20, 115), Size = new Size(100, 32) };
+            SimpleButton BtnAceptar = new SimpleButton { Name = "BtnAceptar", Text = "Aceptar", Location = new Point(20, 115), Size = new Size(100, 32) };
             BtnAceptar.Click += BtnAceptar_Click;
             Controls.Add(BtnAceptar);
             Controls.Add(new SimpleButton { Text = "Cancelar", DialogResult = DialogResult.Cancel, Location = new Point(220, 115), Size = new Size(100, 32) });

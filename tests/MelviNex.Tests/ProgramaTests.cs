@@ -114,6 +114,22 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void AltaDeGuardiaLaAnadeConElPuestoDelLetradoEnLaLista()
+        {
+            ConnAbog c = new ConnAbog();
+            string guardias = "SELECT idLetrado, intSecuencia FROM PROCAC.dbo.tblGuardias WHERE strPartidoCyrobex = '9' AND strAnoMes = '202611'";
+            int antes = c.CreateDataSet(guardias).Tables[0].Rows.Count;
+            FormAltaGuardia f = new FormAltaGuardia { idpartidostr = "9", idguadiascabecera = "1", idpartido = "1", aniomes = "202611" };
+            f.Show();
+            Control<DateEdit>(f, "dateEditFecha").EditValue = new DateTime(2026, 11, 3);
+            Control<TextEdit>(f, "textLetrado").Text = "102";
+            Control<SimpleButton>(f, "BtnAceptar").PerformClick();
+            DataTable despues = c.CreateDataSet(guardias).Tables[0];
+            Assert.Equal(antes + 1, despues.Rows.Count);
+            Assert.Equal(2, Convert.ToInt32(despues.Rows[despues.Rows.Count - 1]["intSecuencia"]));
+        }
+
+        [Fact]
         public void ListasPorTrimestreBuscaLasGuardias()
         {
             Form f = Abre("Listas por trimestre");
