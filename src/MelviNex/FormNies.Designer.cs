@@ -1728,7 +1728,6 @@ namespace MelviNex
             // 
             this.fMATERIABindingSource.DataMember = "FMATERIA";
             this.fMATERIABindingSource.DataSource = this.dataSetBradetor;
-            this.fMATERIABindingSource.Sort = "NOMBRE";
             // 
             // dataSetBradetor
             // 
@@ -2547,6 +2546,8 @@ namespace MelviNex
             ((System.ComponentModel.ISupportInitialize)(this.fPARTEPROCESALBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).EndInit();
+            // Mono gives a binding source its list only once it and its data set are initialized.
+            this.fMATERIABindingSource.Sort = "NOMBRE";
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.textFEcha.Properties)).EndInit();
