@@ -61,6 +61,7 @@ namespace DevExpress.XtraGrid
                 {
                     if (!ViewCollection.Contains(value)) ViewCollection.Add(value);
                     value.GridControl = this;
+                    if (dataSource != null) Bind(); else (value as GridView)?.LayoutChanged();
                 }
             }
         }
@@ -593,8 +594,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             rebuilding = true;
             if (Columns.Count == 0 || autoColumns)
             {
-                var props = ListBindingHelper.GetListItemProperties(source, member, null);
-                var fresh = props.Cast<PropertyDescriptor>().Where(p => !typeof(IList).IsAssignableFrom(p.PropertyType) || p.PropertyType == typeof(byte[]))
+                var fresh = ItemProperties(source, member).Where(p => !typeof(IList).IsAssignableFrom(p.PropertyType) || p.PropertyType == typeof(byte[]))
                     .Select((p, i) => new GridColumn { FieldName = p.Name, Caption = p.Name, Name = "col" + p.Name, VisibleIndex = i }).ToArray();
                 if (fresh.Length > 0)
                 {
@@ -603,6 +603,15 @@ namespace DevExpress.XtraGrid.Views.Grid
                     autoColumns = true;
                 }
             }
+        }
+
+        static IEnumerable<PropertyDescriptor> ItemProperties(object source, string member)
+        {
+            var list = source == null ? null : ListBindingHelper.GetList(source, member);
+            if (list is ITypedList typed) return typed.GetItemProperties(null).Cast<PropertyDescriptor>();
+            var itemType = list?.GetType().GetInterfaces().FirstOrDefault(i => i.IsGenericType && i.GetGenericTypeDefinition() == typeof(IList<>))?.GetGenericArguments()[0];
+            if (itemType != null) return TypeDescriptor.GetProperties(itemType).Cast<PropertyDescriptor>();
+            return list is IList l && l.Count > 0 ? TypeDescriptor.GetProperties(l[0]).Cast<PropertyDescriptor>() : Enumerable.Empty<PropertyDescriptor>();
         }
 
         internal void AfterBind()
@@ -648,6 +657,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                     dc.ReadOnly = !c.OptionsColumn.AllowEdit || c.OptionsColumn.ReadOnly;
                     var f = c.DisplayFormat.FormatString;
                     if (!string.IsNullOrEmpty(f)) dc.DefaultCellStyle.Format = f.StartsWith("{0:") ? f.Substring(3, f.Length - 4) : f.Contains("{") ? "" : f;
+                    else if (FieldType(c.FieldName) == typeof(DateTime)) dc.DefaultCellStyle.Format = "d";
                 }
                 ApplyOptions();
             }
