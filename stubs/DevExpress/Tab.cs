@@ -22,8 +22,14 @@ namespace DevExpress.XtraTab
             set
             {
                 pageVisible = value;
-                if (Parent is XtraTabControl tc) tc.ShowPage(this, value);
+                owner?.ShowPage(this, value);
             }
+        }
+        XtraTabControl owner;
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            if (Parent is XtraTabControl tc) owner = tc;
         }
         public string Tooltip { get; set; }
     }
