@@ -1,3 +1,4 @@
+Imports System.Configuration
 Imports System.IO
 Imports System.Security.Cryptography.X509Certificates
 Imports Delegacionesv2
@@ -22,6 +23,7 @@ Friend Module Programa
     ''' the file.
     ''' </summary>
     Public Function Entrar(Optional ByVal fichero As String = "prueba.cer") As FormInicio
+        LeerAjustes()
         Dim store As New X509Store(StoreName.My, StoreLocation.CurrentUser)
         store.Open(OpenFlags.ReadWrite)
         For Each cer As String In Certificados
@@ -34,6 +36,23 @@ Friend Module Programa
         inicio.BtnAceptar.PerformClick()
         Return inicio
     End Function
+
+    ''' <summary>
+    ''' Mono's settings provider finds the configuration through the entry assembly, which the
+    ''' test runner's domain lacks; the program's settings are copied in from this domain's file.
+    ''' In this domain the first SOAP call swaps the configuration for System.Web's, so the
+    ''' peticiones class reads its connection string now.
+    ''' </summary>
+    Private Sub LeerAjustes()
+        Static leidos As Boolean
+        If leidos Then Return
+        leidos = True
+        Dim seccion = CType(ConfigurationManager.GetSection("applicationSettings/My.MySettings"), ClientSettingsSection)
+        For Each ajuste As SettingElement In seccion.Settings
+            My.MySettings.Default(ajuste.Name) = ajuste.Value.ValueXml.InnerText
+        Next
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(FPETICIONNIESINTERNET).TypeHandle)
+    End Sub
 
     ''' <summary>
     ''' Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir, then
