@@ -6,7 +6,9 @@ Imports Delegacionesv2
 Public Class PantallasTests
     <Fact>
     Public Sub Nuevo_NIE_carga_las_tablas_locales_y_los_partidos_de_la_delegacion()
-        Entrar().BtnNuevoNIE.PerformClick()
+        Dim inicio As FormInicio = Entrar()
+        ActualizarTablas(inicio)
+        inicio.BtnNuevoNIE.PerformClick()
         Dim nie As FormAsignaNIE = My.Forms.FormAsignaNIE
 
         Assert.True(nie.Visible)
@@ -25,19 +27,23 @@ Public Class PantallasTests
     End Sub
 
     <Fact>
-    Public Sub Pareja_abre_PedirDatos_solo_con_registro_de_NIE()
-        Entrar().BtnNuevoNIE.PerformClick()
+    Public Sub El_representante_del_menor_se_pide_solo_con_el_NIE_pedido()
+        Dim inicio As FormInicio = Entrar()
+        ActualizarTablas(inicio)
+        inicio.BtnNuevoNIE.PerformClick()
         Dim nie As FormAsignaNIE = My.Forms.FormAsignaNIE
 
+        Assert.False(nie.Btrepre.Enabled)
+        nie.Checkmenor.Checked = True
         nie.txtRegistro.Text = ""
-        Dim sinRegistro As List(Of Form) = ConDialogos(Sub() nie.Butpareja.PerformClick())
+        Dim sinNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick())
         nie.txtRegistro.Text = "03-1-2026"
         Dim tipos As Integer = -1
-        Dim conRegistro As List(Of Form) = ConDialogos(Sub() nie.Butpareja.PerformClick(),
-                                                       Sub(f) tipos = CType(f, PedirDatos).tipodoccombo.Items.Count)
+        Dim conNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick(),
+                                                  Sub(f) tipos = CType(f, PedirDatos).tipodoccombo.Items.Count)
 
-        Assert.IsNotType(Of PedirDatos)(Assert.Single(sinRegistro))
-        Assert.IsType(Of PedirDatos)(Assert.Single(conRegistro))
+        Assert.IsNotType(Of PedirDatos)(Assert.Single(sinNIE))
+        Assert.IsType(Of PedirDatos)(Assert.Single(conNIE))
         Assert.True(tipos > 0)
         nie.Close()
     End Sub

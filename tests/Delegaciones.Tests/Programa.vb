@@ -55,6 +55,16 @@ Friend Module Programa
     End Sub
 
     ''' <summary>
+    ''' Fills the local lookup tables from the association's, as the user does first with
+    ''' "Actualizar Tablas" (its closing message is dismissed).
+    ''' </summary>
+    Public Sub ActualizarTablas(ByVal inicio As FormInicio)
+        inicio.BtnActualizaTablas.PerformClick()
+        ConDialogos(Sub() My.Forms.FormActualizaTablas.CtSkinetButton1.PerformClick())
+        My.Forms.FormActualizaTablas.Close()
+    End Sub
+
+    ''' <summary>
     ''' Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir, then
     ''' closed. Returns the windows in the order they opened.
     ''' </summary>
