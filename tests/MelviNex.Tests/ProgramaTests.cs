@@ -3,6 +3,7 @@ using System.Data;
 using System.Diagnostics;
 using System.IO;
 using System.Linq;
+using System.Runtime.CompilerServices;
 using System.Security.Cryptography.X509Certificates;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
@@ -14,6 +15,14 @@ namespace MelviNex.Tests
     // Runs the program's forms as FormMenuInicio and FormMenuP open them, on ColegioServer's base data.
     public class ProgramaTests : IDisposable
     {
+        // In the test runner's domain the first SOAP client swaps the configuration for
+        // System.Web's, so the settings are read before.
+        static ProgramaTests()
+        {
+            foreach (Type t in new[] { typeof(ConnAbog), typeof(WsDelegacionesCs.Delegaciones), typeof(FASIGNAClase), typeof(TableAdapterBase) })
+                RuntimeHelpers.RunClassConstructor(t.TypeHandle);
+        }
+
         public void Dispose()
         {
             foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
@@ -102,6 +111,22 @@ namespace MelviNex.Tests
         {
             Form f = Abre(opcion);
             Assert.NotEqual(0, Filas(Control<GridLookUpEdit>(f, "gridLookUpEditPartido").Properties.DataSource));
+        }
+
+        [Fact]
+        public void AltaDeGuardiaLaAnadeConElPuestoDelLetradoEnLaLista()
+        {
+            ConnAbog c = new ConnAbog();
+            string guardias = "SELECT idLetrado, intSecuencia FROM PROCAC.dbo.tblGuardias WHERE strPartidoCyrobex = '9' AND strAnoMes = '202611'";
+            int antes = c.CreateDataSet(guardias).Tables[0].Rows.Count;
+            FormAltaGuardia f = new FormAltaGuardia { idpartidostr = "9", idguadiascabecera = "1", idpartido = "1", aniomes = "202611" };
+            f.Show();
+            Control<DateEdit>(f, "dateEditFecha").EditValue = new DateTime(2026, 11, 3);
+            Control<TextEdit>(f, "textLetrado").Text = "102";
+            Control<SimpleButton>(f, "BtnAceptar").PerformClick();
+            DataTable despues = c.CreateDataSet(guardias).Tables[0];
+            Assert.Equal(antes + 1, despues.Rows.Count);
+            Assert.Equal(2, Convert.ToInt32(despues.Rows[despues.Rows.Count - 1]["intSecuencia"]));
         }
 
         [Fact]

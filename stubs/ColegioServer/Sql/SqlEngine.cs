@@ -84,7 +84,8 @@ public sealed class SqlEngine
     {
         script = Regex.Replace(script, @"CREATE\s+TABLE[^;]*", m => Regex.Replace(m.Value,
             @"\b(n?varchar|n?char|n?text)\b(\s*\(\s*\d+\s*\))?(?!\s*COLLATE)", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase), RegexOptions.IgnoreCase);
-        using var c = Open(path);
+        File.Delete(path + ".new");
+        using var c = Open(path + ".new");
         var triggers = new List<string>();
         Exec(c, script);
         foreach (var table in Tables(c, "main"))
@@ -97,6 +98,8 @@ public sealed class SqlEngine
             triggers.Add($"UPDATE {Quote(table)} SET {set};");
         }
         Exec(c, string.Join("\n", triggers));
+        c.Close();
+        File.Move(path + ".new", path, true);
     }
 
     static SqliteConnection Open(string path)
@@ -169,7 +172,11 @@ public sealed class SqlEngine
         var result = new SqlResult();
         Run(session, tsql, parameters, r =>
         {
-            if (r.Table != null) result.Tables.Add(r.Table);
+            if (r.Table != null)
+            {
+                foreach (DataColumn c in r.Table.Columns) c.ExtendedProperties.Clear();
+                result.Tables.Add(r.Table);
+            }
             else if (r.RowsAffected > 0) result.RowsAffected += r.RowsAffected;
         });
         return result;
@@ -251,7 +258,7 @@ public sealed class SqlEngine
                         break;
                     default:
                         string sql = TSqlTranslator.Translate(statement, Map, dateColumns);
-                        if (first is "SELECT" or "WITH" && !words.Any(w => w.Is("INTO")))
+                        if (first == "SELECT")
                             output(new StatementResult { Table = Query(session, sql, statement, parameters, !session.FmtOnly) });
                         else if (!session.FmtOnly)
                         {
@@ -336,6 +343,7 @@ public sealed class SqlEngine
         }
         foreach (var values in rows)
             table.Rows.Add(values.Select((v, i) => Value(v, table.Columns[i].DataType)).ToArray());
+        table.AcceptChanges();
         return table;
     }
 
@@ -365,6 +373,7 @@ public sealed class SqlEngine
         if (present.All(v => v is long)) return present.All(v => (long)v is >= int.MinValue and <= int.MaxValue) ? typeof(int) : typeof(long);
         if (present.All(v => v is long or double)) return typeof(double);
         if (present.All(v => v is byte[])) return typeof(byte[]);
+        if (present.All(v => v is string s && Regex.IsMatch(s, @"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$"))) return typeof(DateTime);
         return typeof(string);
     }
 
@@ -380,6 +389,6 @@ public sealed class SqlEngine
             if (type == typeof(Guid)) return Guid.Parse(v.ToString());
             return Convert.ChangeType(v, type, System.Globalization.CultureInfo.InvariantCulture);
         }
-        catch (FormatException) { return DBNull.Value; }
+        catch (Exception e) when (e is FormatException or OverflowException or InvalidCastException) { return DBNull.Value; }
     }
 }
