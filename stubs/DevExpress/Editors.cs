@@ -592,9 +592,13 @@ namespace DevExpress.XtraEditors
             if (n == 0) return;
             int cols = Properties.Columns > 0 ? Properties.Columns : Math.Max(1, (int)Math.Ceiling(n / (double)Math.Max(1, ClientSize.Height / 22)));
             int rows = (int)Math.Ceiling(n / (double)cols);
-            int w = Math.Max(20, ClientSize.Width / cols), h = Math.Max(18, ClientSize.Height / rows);
+            int h = Math.Max(18, ClientSize.Height / rows);
+            var widths = new int[cols];
+            for (int i = 0; i < n; i++) widths[i % cols] = Math.Max(widths[i % cols], buttons[i].GetPreferredSize(Size.Empty).Width + 4);
+            int spare = ClientSize.Width - widths.Sum();
+            for (int c = 0; c < cols; c++) widths[c] = spare >= 0 ? widths[c] + spare / cols : Math.Max(20, ClientSize.Width / cols);
             for (int i = 0; i < n; i++)
-                buttons[i].Bounds = new Rectangle(i % cols * w + 2, i / cols * h + Math.Max(0, (h - 22) / 2), w - 4, Math.Min(h, 22));
+                buttons[i].Bounds = new Rectangle(widths.Take(i % cols).Sum() + 2, i / cols * h + Math.Max(0, (h - 22) / 2), widths[i % cols] - 4, Math.Min(h, 22));
         }
 
         protected override void OnResize(EventArgs e) { base.OnResize(e); ArrangeButtons(); }
