@@ -9,7 +9,6 @@ using System.Drawing;
 using System.Globalization;
 using System.Linq;
 using System.Windows.Forms;
-using DevExpress.LookAndFeel;
 using DevExpress.Utils;
 using DevExpress.XtraEditors.Controls;
 using DevExpress.XtraEditors.Repository;
@@ -21,26 +20,9 @@ namespace DevExpress.XtraEditors
     public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
     public enum PagerOrientation { Horizontal, Vertical }
     public enum NavigatorButtonsTextLocation { None, Center, Begin, End }
-    public enum LabelLineOrientation { Default, Horizontal, Vertical }
 
     public class XtraForm : Form
     {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public FormIconOptions IconOptions { get; } = new FormIconOptions();
-        public AppearanceObject Appearance { get; }
-        public XtraForm() { Appearance = new AppearanceObject(this); }
-    }
-
-    public class FormIconOptions
-    {
-        public Icon Icon { get; set; }
-        public Image Image { get; set; }
-        public bool ShowIcon { get; set; } = true;
-    }
-
-    public class XtraUserControl : UserControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
     public static class XtraMessageBox
@@ -49,11 +31,6 @@ namespace DevExpress.XtraEditors
         public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
         public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
         public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton defaultButton) => MessageBox.Show(text, caption, buttons, icon, defaultButton);
-        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
-        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
     }
 
     /// <summary>Image settings of a button or page: the image goes to the WinForms control.</summary>
@@ -66,11 +43,6 @@ namespace DevExpress.XtraEditors
         public Image Image { get => image; set { image = value; changed?.Invoke(this); } }
         public ImageLocation Location { get => location; set { location = value; changed?.Invoke(this); } }
         public ImageAlignToText ImageToTextAlignment { get; set; }
-        public int ImageToTextIndent { get; set; }
-        public int ImageIndex { get; set; } = -1;
-        public object ImageList { get; set; }
-        public object SvgImage { get; set; }
-        public Size SvgImageSize { get; set; }
     }
 
     public class LabelControl : Label
@@ -78,10 +50,7 @@ namespace DevExpress.XtraEditors
         LabelAutoSizeMode autoSizeMode;
         public LabelControl() { AutoSize = true; Appearance = new AppearanceObject(this); }
         public AppearanceObject Appearance { get; }
-        public ImageOptions ImageOptions { get; } = new ImageOptions();
-        public bool AllowHtmlString { get; set; }
         public bool LineVisible { get; set; }
-        public LabelLineOrientation LineOrientation { get; set; }
         public LabelAutoSizeMode AutoSizeMode
         {
             get => autoSizeMode;
@@ -110,21 +79,10 @@ namespace DevExpress.XtraEditors
         }
         public new AppearanceObject Appearance { get; }
         public ImageOptions ImageOptions { get; }
-        public bool AllowFocus { get => TabStop; set => TabStop = value; }
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public bool AutoWidthInLayoutControl { get; set; }
     }
 
     public class PanelControl : Panel, ISupportInitialize
     {
-        public PanelControl() { Appearance = new AppearanceObject(this); }
-        public AppearanceObject Appearance { get; }
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public new BorderStyles BorderStyle
-        {
-            get => base.BorderStyle == System.Windows.Forms.BorderStyle.None ? BorderStyles.NoBorder : BorderStyles.Default;
-            set => base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle;
-        }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -137,7 +95,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public Locations CaptionLocation { get; set; }
         public GroupStyle GroupStyle { get; set; }
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public override string Text { get => caption; set { caption = value ?? ""; base.Text = showCaption ? caption : ""; } }
         public bool ShowCaption { get => showCaption; set { showCaption = value; base.Text = value ? caption : ""; } }
         public void BeginInit() { }
@@ -153,38 +110,23 @@ namespace DevExpress.XtraEditors
     /// <summary>Two panels side by side (or one above the other) with a splitter between them.</summary>
     public class SplitContainerControl : Panel, ISupportInitialize
     {
-        readonly Splitter splitter = new Splitter();
-        bool horizontal = true;
         public SplitContainerControl()
         {
-            Panel1 = new SplitGroupPanel { Name = "Panel1" };
+            Panel1 = new SplitGroupPanel { Name = "Panel1", Dock = DockStyle.Left };
             Panel2 = new SplitGroupPanel { Name = "Panel2", Dock = DockStyle.Fill };
             Controls.Add(Panel2);
-            Controls.Add(splitter);
+            Controls.Add(new Splitter { Dock = DockStyle.Left });
             Controls.Add(Panel1);
-            Arrange();
         }
         public SplitGroupPanel Panel1 { get; }
         public SplitGroupPanel Panel2 { get; }
-        public bool Horizontal { get => horizontal; set { horizontal = value; Arrange(); } }
-        public int SplitterPosition
-        {
-            get => horizontal ? Panel1.Width : Panel1.Height;
-            set { if (horizontal) Panel1.Width = value; else Panel1.Height = value; }
-        }
-        void Arrange()
-        {
-            Panel1.Dock = horizontal ? DockStyle.Left : DockStyle.Top;
-            splitter.Dock = Panel1.Dock;
-        }
+        public int SplitterPosition { get => Panel1.Width; set => Panel1.Width = value; }
         public void BeginInit() { }
         public void EndInit() { }
     }
 
     public class ListBoxControl : ListBox, ISupportInitialize
     {
-        public AppearanceObject Appearance { get; }
-        public ListBoxControl() { Appearance = new AppearanceObject(this); }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -192,21 +134,14 @@ namespace DevExpress.XtraEditors
     public class NavigatorButton
     {
         public bool Visible { get; set; } = true;
-        public bool Enabled { get; set; } = true;
-        public string Hint { get; set; }
     }
 
     public class NavigatorButtons
     {
-        public NavigatorButton First { get; } = new NavigatorButton();
-        public NavigatorButton Prev { get; } = new NavigatorButton();
-        public NavigatorButton Next { get; } = new NavigatorButton();
-        public NavigatorButton Last { get; } = new NavigatorButton();
         public NavigatorButton Append { get; } = new NavigatorButton();
         public NavigatorButton Remove { get; } = new NavigatorButton();
         public NavigatorButton Edit { get; } = new NavigatorButton();
         public NavigatorButton EndEdit { get; } = new NavigatorButton();
-        public NavigatorButton CancelEdit { get; } = new NavigatorButton();
     }
 
     /// <summary>Record navigator: moves the position of the control it navigates (a grid, or any bound control).</summary>
@@ -225,7 +160,6 @@ namespace DevExpress.XtraEditors
         public BorderStyles ButtonStyle { get; set; }
         public NavigatorButtonsTextLocation TextLocation { get; set; }
         public Control NavigatableControl { get; set; }
-        public bool ShowToolTips { get; set; }
         void Move(int step)
         {
             if (NavigatableControl is XtraGrid.GridControl grid && grid.MainView is XtraGrid.Views.Grid.GridView view)
@@ -272,12 +206,9 @@ namespace DevExpress.XtraEditors
         protected virtual RepositoryItem CreateProperties() => new RepositoryItemTextEdit(this);
 
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
 
         public object OldEditValue => oldEditValue;
         public bool EnterMoveNextControl { get; set; }
-        public bool IsModified { get => Modified; set => Modified = value; }
-        public AppearanceObject Appearance => BaseProperties.Appearance;
 
         public virtual object EditValue
         {
@@ -285,9 +216,6 @@ namespace DevExpress.XtraEditors
             set
             {
                 if (EditHelper.SameValue(editValue, value) && editValue?.GetType() == value?.GetType()) return;
-                var ce = new ChangingEventArgs(editValue, value);
-                EditValueChanging?.Invoke(this, ce);
-                if (ce.Cancel) return;
                 oldEditValue = editValue;
                 editValue = value;
                 setting = true;
@@ -338,36 +266,11 @@ namespace DevExpress.XtraEditors
         public RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)BaseProperties;
     }
 
-    public class ButtonEdit : TextEdit
-    {
-        protected override RepositoryItem CreateProperties() => new RepositoryItemButtonEdit(this);
-        public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)BaseProperties;
-        public event ButtonPressedEventHandler ButtonClick;
-        protected override void OnDoubleClick(EventArgs e)
-        {
-            base.OnDoubleClick(e);
-            if (Properties.Buttons.Count > 0) ButtonClick?.Invoke(this, new ButtonPressedEventArgs(Properties.Buttons[0]));
-        }
-    }
-
-    public class MemoEdit : TextEdit
-    {
-        public MemoEdit() { Multiline = true; ScrollBars = ScrollBars.Vertical; AcceptsReturn = true; }
-        protected override RepositoryItem CreateProperties() => new RepositoryItemMemoEdit(this);
-        public new RepositoryItemMemoEdit Properties => (RepositoryItemMemoEdit)BaseProperties;
-    }
-
     /// <summary>Date editor over a text box: typed text is parsed as a date; EditValue is a DateTime or null.</summary>
     public class DateEdit : TextEdit
     {
         protected override RepositoryItem CreateProperties() => new RepositoryItemDateEdit(this);
         public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)BaseProperties;
-
-        public DateTime DateTime
-        {
-            get => EditValue is DateTime d ? d : DateTime.MinValue;
-            set => EditValue = value;
-        }
 
         protected override object ParseText(string text)
         {
@@ -396,12 +299,9 @@ namespace DevExpress.XtraEditors
     public class ComboBoxEdit : ComboBox, ISupportInitialize
     {
         RepositoryItemComboBox properties;
-        object oldEditValue;
         public ComboBoxEdit() { FormattingEnabled = true; }
         public RepositoryItemComboBox Properties => properties ?? (properties = new RepositoryItemComboBox(this));
         public event EventHandler EditValueChanged;
-        public bool EnterMoveNextControl { get; set; }
-        public object OldEditValue => oldEditValue;
         public object EditValue
         {
             get => SelectedIndex >= 0 ? SelectedItem : string.IsNullOrEmpty(Text) ? null : Text;
@@ -422,14 +322,12 @@ namespace DevExpress.XtraEditors
             try { base.OnSelectedIndexChanged(e); } finally { choosing = false; }
             keptSelection = SelectedIndex >= 0 ? Text : "";
         }
-        protected override void OnEnter(EventArgs e) { oldEditValue = EditValue; base.OnEnter(e); }
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);
             if (!choosing) keptSelection = SelectedIndex >= 0 && Text == Convert.ToString(SelectedItem) ? Text : "";
             EditValueChanged?.Invoke(this, e);
         }
-        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -437,7 +335,7 @@ namespace DevExpress.XtraEditors
     /// <summary>Look-up over a ComboBox: lists DataSource's rows by DisplayMember, EditValue is the row's ValueMember.</summary>
     public class LookUpEditBase : ComboBox, ISupportInitialize
     {
-        object pending, oldEditValue;
+        object pending;
         bool binding;
         RepositoryItemLookUpEditBase properties;
 
@@ -448,7 +346,6 @@ namespace DevExpress.XtraEditors
 
         public event EventHandler EditValueChanged;
         public bool EnterMoveNextControl { get; set; }
-        public object OldEditValue => oldEditValue;
 
         internal void Rebind()
         {
@@ -489,16 +386,14 @@ namespace DevExpress.XtraEditors
             get => SelectedIndex >= 0 && !(SelectedItem is DataRowView drv && drv.Row.RowState == DataRowState.Detached) ? ValueOf(SelectedItem) : pending;
             set
             {
-                oldEditValue = EditValue;
+                object old = EditValue;
                 pending = value;
                 bool was = binding;
                 binding = true;
                 try { Select(value); } finally { binding = was; }
-                if (!EditHelper.SameValue(oldEditValue, value)) EditValueChanged?.Invoke(this, EventArgs.Empty);
+                if (!EditHelper.SameValue(old, value)) EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
-
-        public object GetSelectedDataRow() => SelectedIndex >= 0 ? SelectedItem : null;
 
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
@@ -508,7 +403,6 @@ namespace DevExpress.XtraEditors
             EditValueChanged?.Invoke(this, e);
         }
 
-        protected override void OnEnter(EventArgs e) { oldEditValue = EditValue; base.OnEnter(e); }
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }
         public void BeginInit() { }
         public void EndInit() { }
@@ -529,11 +423,9 @@ namespace DevExpress.XtraEditors
     public class CheckEdit : CheckBox, ISupportInitialize
     {
         RepositoryItemCheckEdit properties;
-        object oldEditValue;
         public RepositoryItemCheckEdit Properties => properties ?? (properties = new RepositoryItemCheckEdit(this));
         public event EventHandler EditValueChanged;
         public bool EnterMoveNextControl { get; set; }
-        public object OldEditValue => oldEditValue;
         public object EditValue
         {
             get => Checked ? Properties.ValueChecked : Properties.ValueUnchecked;
@@ -541,7 +433,6 @@ namespace DevExpress.XtraEditors
         }
         protected override void OnCheckedChanged(EventArgs e)
         {
-            oldEditValue = Checked ? Properties.ValueUnchecked : Properties.ValueChecked;
             base.OnCheckedChanged(e);
             EditValueChanged?.Invoke(this, e);
         }
@@ -550,12 +441,12 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
     }
 
-    /// <summary>Radio buttons built from Properties.Items; EditValue is the chosen item's Value, Text its Description.</summary>
+    /// <summary>Radio buttons built from Properties.Items; EditValue (and Text) is the chosen item's Value.</summary>
     public class RadioGroup : Panel, ISupportInitialize
     {
         RepositoryItemRadioGroup properties;
         readonly List<RadioButton> buttons = new List<RadioButton>();
-        object editValue, oldEditValue;
+        object editValue;
         bool readOnly, updating;
 
         public RadioGroup() { TabStop = true; }
@@ -563,7 +454,6 @@ namespace DevExpress.XtraEditors
         public event EventHandler SelectedIndexChanged;
         public event EventHandler EditValueChanged;
         public bool EnterMoveNextControl { get; set; }
-        public object OldEditValue => oldEditValue;
         public bool ReadOnly { get => readOnly; set { readOnly = value; foreach (var b in buttons) b.AutoCheck = !value; } }
 
         internal void Rebuild()
@@ -625,7 +515,6 @@ namespace DevExpress.XtraEditors
             set
             {
                 if (EditHelper.SameValue(editValue, value)) return;
-                oldEditValue = editValue;
                 editValue = value;
                 int selected = SelectedIndex;
                 updating = true;
@@ -636,11 +525,7 @@ namespace DevExpress.XtraEditors
             }
         }
 
-        public override string Text
-        {
-            get => SelectedIndex >= 0 ? Properties.Items[SelectedIndex].Description : "";
-            set { }
-        }
+        public override string Text { get => Convert.ToString(editValue); set => EditValue = value; }
 
         public void BeginInit() { }
         public void EndInit() { }
@@ -660,10 +545,6 @@ namespace DevExpress.XtraEditors.Controls
         public EditorButton() { }
         public EditorButton(ButtonPredefines kind) { Kind = kind; }
         public ButtonPredefines Kind { get; set; }
-        public string Caption { get; set; }
-        public bool Visible { get; set; } = true;
-        public bool Enabled { get; set; } = true;
-        public object Tag { get; set; }
     }
 
     public class EditorButtonCollection : List<EditorButton>
@@ -675,11 +556,9 @@ namespace DevExpress.XtraEditors.Controls
         public RadioGroupItem() { }
         public RadioGroupItem(object value, string description) { Value = value; Description = description; }
         public RadioGroupItem(object value, string description, bool enabled) : this(value, description) { Enabled = enabled; }
-        public RadioGroupItem(object value, string description, bool enabled, object tag) : this(value, description, enabled) { Tag = tag; }
         public object Value { get; set; }
         public string Description { get; set; }
         public bool Enabled { get; set; } = true;
-        public object Tag { get; set; }
         public override string ToString() => Description;
     }
 
@@ -694,21 +573,6 @@ namespace DevExpress.XtraEditors.Controls
         protected override void SetItem(int index, RadioGroupItem item) { base.SetItem(index, item); changed(); }
     }
 
-    public class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
-
-    public class ButtonPressedEventArgs : EventArgs
-    {
-        public ButtonPressedEventArgs(EditorButton button) { Button = button; }
-        public EditorButton Button { get; }
-    }
-    public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
-
     public class BaseContainerValidateEditorEventArgs : EventArgs
     {
         public BaseContainerValidateEditorEventArgs(object value) { Value = value; }
@@ -718,60 +582,30 @@ namespace DevExpress.XtraEditors.Controls
     }
     public delegate void BaseContainerValidateEditorEventHandler(object sender, BaseContainerValidateEditorEventArgs e);
 
-    public class LookUpColumnInfo
-    {
-        public LookUpColumnInfo() { }
-        public LookUpColumnInfo(string fieldName, string caption = null) { FieldName = fieldName; Caption = caption ?? fieldName; }
-        public string FieldName { get; set; }
-        public string Caption { get; set; }
-        public int Width { get; set; }
-        public bool Visible { get; set; } = true;
-    }
-
-    public class LookUpColumnInfoCollection : List<LookUpColumnInfo>
-    {
-    }
 }
 
 namespace DevExpress.XtraEditors.Mask
 {
-    public enum MaskType { None, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom }
+    public enum MaskType { None, DateTime, Numeric, RegEx, Simple }
 
     public class MaskProperties
     {
         public string EditMask { get; set; } = "";
         public MaskType MaskType { get; set; }
         public bool SaveLiteral { get; set; } = true;
-        public bool UseMaskAsDisplayFormat { get; set; }
-        public bool ShowPlaceHolders { get; set; } = true;
-        public char PlaceHolder { get; set; } = '_';
-        public bool IgnoreMaskBlank { get; set; } = true;
-        public bool BeepOnError { get; set; }
-        public AutoCompleteType AutoComplete { get; set; }
     }
-
-    public enum AutoCompleteType { Default, None, Strong, Optimistic }
 
     public class MaskSettings
     {
         readonly Dictionary<string, object> values = new Dictionary<string, object>();
         public void Set(string name, object value) => values[name] = value;
-        public object Get(string name) => values.TryGetValue(name, out var v) ? v : null;
-        public string MaskExpression { get => Get("mask") as string; set => Set("mask", value); }
     }
 }
 
 namespace DevExpress.XtraEditors.DXErrorProvider
 {
-    public enum ErrorType { None, Default, Information, Warning, Critical, User1, User2, User3, User4, User5, User6, User7, User8, User9 }
-
     public class DXErrorProvider : ErrorProvider
     {
-        public DXErrorProvider() { }
-        public DXErrorProvider(IContainer container) : base(container) { }
-        public void SetError(Control control, string errorText, ErrorType errorType) => SetError(control, errorText);
-        public bool HasErrors { get; private set; }
-        public void ClearErrors() { }
     }
 }
 
@@ -793,12 +627,8 @@ namespace DevExpress.XtraEditors.Repository
         public string Name { get; set; }
         public bool AutoHeight { get; set; } = true;
         public AppearanceObject Appearance { get; }
-        public AppearanceObject AppearanceReadOnly { get; } = new AppearanceObject();
         public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
-        public Controls.BorderStyles BorderStyle { get; set; }
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public virtual bool ReadOnly
+        public bool ReadOnly
         {
             get => readOnly;
             set
@@ -821,166 +651,86 @@ namespace DevExpress.XtraEditors.Repository
 
     public class RepositoryItemTextEdit : RepositoryItem
     {
-        string nullText = "";
+        int maxLength;
         public RepositoryItemTextEdit() { }
         public RepositoryItemTextEdit(Control owner) : base(owner) { }
-        TextBoxBase Box => OwnerEdit as TextBoxBase;
-        int maxLength;
-        CharacterCasing casing;
-        public int MaxLength { get => Box?.MaxLength ?? maxLength; set { maxLength = value; if (Box != null) Box.MaxLength = value == 0 ? 32767 : value; } }
-        public CharacterCasing CharacterCasing { get => (Box as TextBox)?.CharacterCasing ?? casing; set { casing = value; if (Box is TextBox t) t.CharacterCasing = value; } }
-        public string NullText { get => nullText; set => nullText = value ?? ""; }
-        public string NullValuePrompt { get; set; }
+        TextBox Box => OwnerEdit as TextBox;
+        public int MaxLength { get => maxLength; set { maxLength = value; if (Box != null) Box.MaxLength = value == 0 ? 32767 : value; } }
+        public CharacterCasing CharacterCasing { get => Box?.CharacterCasing ?? CharacterCasing.Normal; set { if (Box != null) Box.CharacterCasing = value; } }
+        public bool HideSelection { get => Box?.HideSelection ?? true; set { if (Box != null) Box.HideSelection = value; } }
+        public string NullText { get; set; } = "";
         public MaskProperties Mask { get; } = new MaskProperties();
         public MaskSettings MaskSettings { get; } = new MaskSettings();
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public FormatInfo EditFormat { get; } = new FormatInfo();
-        public bool UseSystemPasswordChar { get => (Box as TextBox)?.UseSystemPasswordChar ?? false; set { if (Box is TextBox t) t.UseSystemPasswordChar = value; } }
-        public char PasswordChar { get => (Box as TextBox)?.PasswordChar ?? '\0'; set { if (Box is TextBox t) t.PasswordChar = value; } }
-        public bool AllowNullInput { get; set; }
-        public bool HideSelection { get => Box?.HideSelection ?? true; set { if (Box != null) Box.HideSelection = value; } }
     }
 
-    public class RepositoryItemButtonEdit : RepositoryItemTextEdit
+    public class RepositoryItemDateEdit : RepositoryItemTextEdit
     {
-        public RepositoryItemButtonEdit() { }
-        public RepositoryItemButtonEdit(Control owner) : base(owner) { }
-        public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
-        public TextEditStyles TextEditStyle { get; set; }
-    }
-
-    public class RepositoryItemMemoEdit : RepositoryItemTextEdit
-    {
-        public RepositoryItemMemoEdit() { }
-        public RepositoryItemMemoEdit(Control owner) : base(owner) { }
-        public ScrollBars ScrollBars { get; set; }
-        public bool WordWrap { get; set; } = true;
-    }
-
-    public class RepositoryItemDateEdit : RepositoryItemButtonEdit
-    {
+        RepositoryItemDateEdit calendar;
         public RepositoryItemDateEdit() { }
         public RepositoryItemDateEdit(Control owner) : base(owner) { }
+        public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
         public RepositoryItemDateEdit CalendarTimeProperties => calendar ?? (calendar = new RepositoryItemDateEdit());
-        RepositoryItemDateEdit calendar;
-        public DateTime MinValue { get; set; }
-        public DateTime MaxValue { get; set; }
-        public object NullDate { get; set; }
-        public bool ShowClear { get; set; }
     }
 
     public class RepositoryItemComboBox : RepositoryItem
     {
         readonly ComboBox box;
         TextEditStyles style;
-        readonly ComboBox.ObjectCollection items;
-        public RepositoryItemComboBox() { items = new ComboBox.ObjectCollection(new ComboBox()); }
-        public RepositoryItemComboBox(ComboBox owner) : base(owner) { box = owner; items = owner.Items; }
-        public ComboBox.ObjectCollection Items => items;
+        public RepositoryItemComboBox(ComboBox owner) : base(owner) { box = owner; }
+        public ComboBox.ObjectCollection Items => box.Items;
         public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
         public string NullText { get; set; } = "";
         public bool PopupSizeable { get; set; }
-        public int DropDownRows { get; set; } = 7;
-        public int MaxLength { get => box?.MaxLength ?? 0; set { if (box != null) box.MaxLength = value; } }
-        public CharacterCasing CharacterCasing { get; set; }
-        public MaskProperties Mask { get; } = new MaskProperties();
-        public FormatInfo DisplayFormat { get; } = new FormatInfo();
-        public FormatInfo EditFormat { get; } = new FormatInfo();
         public TextEditStyles TextEditStyle
         {
             get => style;
-            set { style = value; if (box != null) box.DropDownStyle = value == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList; }
+            set { style = value; box.DropDownStyle = value == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList; }
         }
     }
 
     public class RepositoryItemLookUpEditBase : RepositoryItem
     {
         object dataSource; string displayMember = "", valueMember = "";
-        public RepositoryItemLookUpEditBase() { }
         public RepositoryItemLookUpEditBase(Control owner) : base(owner) { }
         void Changed() => (OwnerEdit as LookUpEditBase)?.Rebind();
         public object DataSource { get => dataSource; set { dataSource = value; Changed(); } }
         public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; Changed(); } }
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; Changed(); } }
-        public string NullText { get; set; } = "";
         public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
-        public TextEditStyles TextEditStyle { get; set; }
-        public bool ShowFooter { get; set; }
-        public bool ShowHeader { get; set; } = true;
-        public int PopupWidth { get; set; }
-        public int DropDownRows { get; set; } = 7;
-        public bool ImmediatePopup { get; set; }
-        public MaskProperties Mask { get; } = new MaskProperties();
-        public FormatInfo DisplayFormat { get; } = new FormatInfo();
-        public FormatInfo EditFormat { get; } = new FormatInfo();
-        public string GetDisplayText(object value)
-        {
-            if (dataSource == null || string.IsNullOrEmpty(valueMember)) return Convert.ToString(value);
-            var list = ListBindingHelper.GetList(dataSource) as IList;
-            if (list == null) return Convert.ToString(value);
-            foreach (var item in list)
-            {
-                var props = TypeDescriptor.GetProperties(item);
-                if (EditHelperBridge.SameValue(props[valueMember]?.GetValue(item), value))
-                    return Convert.ToString(string.IsNullOrEmpty(displayMember) ? item : props[displayMember]?.GetValue(item));
-            }
-            return "";
-        }
-    }
-
-    static class EditHelperBridge
-    {
-        internal static bool SameValue(object a, object b) =>
-            a == null || a is DBNull ? b == null || b is DBNull : b != null && !(b is DBNull) && (a.Equals(b) || Convert.ToString(a, CultureInfo.InvariantCulture) == Convert.ToString(b, CultureInfo.InvariantCulture));
     }
 
     public class RepositoryItemLookUpEdit : RepositoryItemLookUpEditBase
     {
-        public RepositoryItemLookUpEdit() { }
         public RepositoryItemLookUpEdit(Control owner) : base(owner) { }
-        public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
     }
 
     public class RepositoryItemGridLookUpEdit : RepositoryItemLookUpEditBase
     {
-        XtraGrid.Views.Grid.GridView view;
-        public RepositoryItemGridLookUpEdit() { }
         public RepositoryItemGridLookUpEdit(Control owner) : base(owner) { }
-        public XtraGrid.Views.Grid.GridView PopupView { get => view ?? (view = new XtraGrid.Views.Grid.GridView()); set => view = value; }
-        public XtraGrid.Views.Grid.GridView View { get => PopupView; set => PopupView = value; }
-        public Size PopupFormSize { get; set; }
+        public XtraGrid.Views.Grid.GridView PopupView { get; set; }
     }
 
     public class RepositoryItemCheckEdit : RepositoryItem
     {
-        readonly CheckBox box;
-        public RepositoryItemCheckEdit() { }
-        public RepositoryItemCheckEdit(CheckBox owner) : base(owner) { box = owner; }
-        string caption = "";
-        public string Caption { get => box?.Text ?? caption; set { caption = value; if (box != null) box.Text = value; } }
+        public RepositoryItemCheckEdit(CheckBox owner) : base(owner) { }
+        public string Caption { get => OwnerEdit.Text; set => OwnerEdit.Text = value; }
         public object ValueChecked { get; set; } = true;
         public object ValueUnchecked { get; set; } = false;
-        public object ValueGrayed { get; set; }
     }
 
     public class RepositoryItemRadioGroup : RepositoryItem
     {
         int columns;
-        public RepositoryItemRadioGroup() { Items = new RadioGroupItemCollection(() => { }); }
         public RepositoryItemRadioGroup(RadioGroup owner) : base(owner) { Items = new RadioGroupItemCollection(owner.Rebuild); }
         public RadioGroupItemCollection Items { get; }
-        public int Columns { get => columns; set { columns = value; (OwnerEdit as RadioGroup)?.Rebuild(); } }
-        public bool EnableFocusRect { get; set; }
-        public int ItemsLayout { get; set; }
+        public int Columns { get => columns; set { columns = value; ((RadioGroup)OwnerEdit).Rebuild(); } }
     }
 
     public class RepositoryItemPageNumberEdit : RepositoryItemTextEdit
     {
         public string LabelFormat { get; set; } = "";
         public PagerOrientation Orientation { get; set; }
-    }
-
-    public class RepositoryItemCollection : List<RepositoryItem>
-    {
     }
 }

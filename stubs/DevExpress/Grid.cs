@@ -23,7 +23,7 @@ namespace DevExpress.XtraGrid
     {
         public const int InvalidRowHandle = -2147483648;
         public const int NewItemRowHandle = -2147483647;
-        object dataSource; string dataMember = "";
+        object dataSource;
         BaseView mainView;
 
         public GridControl()
@@ -46,10 +46,7 @@ namespace DevExpress.XtraGrid
         /// <summary>The WinForms grid that shows the rows.</summary>
         public DataGridView Grid { get; }
         public ViewCollection ViewCollection { get; } = new ViewCollection();
-        public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
         public EmbeddedNavigator EmbeddedNavigator { get; } = new EmbeddedNavigator();
-        public bool UseEmbeddedNavigator { get; set; }
-        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
 
         public BaseView MainView
         {
@@ -65,17 +62,14 @@ namespace DevExpress.XtraGrid
                 }
             }
         }
-        public BaseView FocusedView { get => mainView; set => MainView = value; }
-        public BaseView DefaultView => mainView;
+        public BaseView FocusedView => mainView;
 
         public object DataSource { get => dataSource; set { dataSource = value; Bind(); } }
-        public string DataMember { get => dataMember; set { dataMember = value ?? ""; Bind(); } }
 
         internal void Bind()
         {
-            string member = dataMember;
             object source = dataSource;
-            if (source is DataSet ds && member.Length == 0 && ds.Tables.Count > 0) member = ds.Tables[0].TableName;
+            string member = source is DataSet ds && ds.Tables.Count > 0 ? ds.Tables[0].TableName : "";
             (mainView as GridView)?.BeforeBind(source, member);
             Grid.DataSource = null;
             Grid.DataMember = member;
@@ -88,8 +82,7 @@ namespace DevExpress.XtraGrid
             get
             {
                 if (dataSource == null) return null;
-                string member = dataMember;
-                if (dataSource is DataSet ds && member.Length == 0 && ds.Tables.Count > 0) member = ds.Tables[0].TableName;
+                string member = Grid.DataMember;
                 if (Grid.BindingContext != null && Grid.DataSource != null)
                     try { return ((CurrencyManager)Grid.BindingContext[dataSource, member]).List; } catch (ArgumentException) { }
                 return ListBindingHelper.GetList(dataSource, member) as IList;
@@ -104,20 +97,14 @@ namespace DevExpress.XtraGrid
                 Grid.Refresh();
         }
 
-        public void ForceInitialize() { }
-        public void BeginUpdate() => Grid.SuspendLayout();
-        public void EndUpdate() => Grid.ResumeLayout();
         public void BeginInit() { }
         public void EndInit() { }
-        public void ShowPrintPreview() { }
-        public void Print() { }
     }
 
     public class EmbeddedNavigator
     {
         public bool AutoSize { get; set; }
         public Padding Margin { get; set; }
-        public NavigatorButtons Buttons { get; } = new NavigatorButtons();
     }
 
     public class ViewCollection : Collection<BaseView>
@@ -132,27 +119,18 @@ namespace DevExpress.XtraGrid.Columns
     {
         public bool AllowEdit { get; set; } = true;
         public bool ReadOnly { get; set; }
-        public bool AllowFocus { get; set; } = true;
-        public DefaultBoolean AllowSort { get; set; } = DefaultBoolean.Default;
-        public bool AllowSize { get; set; } = true;
-        public bool AllowMove { get; set; } = true;
-        public bool FixedWidth { get; set; }
-        public bool ShowCaption { get; set; } = true;
     }
 
     public class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
         public DefaultBoolean FilterBySortField { get; set; } = DefaultBoolean.Default;
-        public bool AllowAutoFilter { get; set; } = true;
     }
 
     public class OptionsColumnEditForm
     {
         public string Caption { get; set; }
         public DefaultBoolean Visible { get; set; } = DefaultBoolean.Default;
-        public int ColumnSpan { get; set; } = 1;
-        public int RowSpan { get; set; } = 1;
     }
 
     /// <summary>A grid column: which field it shows (FieldName), under which caption; ToString gives the caption.</summary>
@@ -167,7 +145,6 @@ namespace DevExpress.XtraGrid.Columns
         public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(); } }
         public int Width { get => width; set { width = value; Changed(); } }
         public int MinWidth { get; set; }
-        public int MaxWidth { get; set; }
         public int VisibleIndex { get => visibleIndex; set { visibleIndex = value; Changed(); } }
         public bool Visible
         {
@@ -179,30 +156,15 @@ namespace DevExpress.XtraGrid.Columns
                 Changed();
             }
         }
-        public int AbsoluteIndex => View?.Columns.IndexOf(this) ?? -1;
-        public string ToolTip { get; set; }
-        public object Tag { get; set; }
-        public Type ColumnType => View?.FieldType(fieldName) ?? typeof(object);
-        public UnboundColumnType UnboundType { get; set; }
-        public string UnboundExpression { get; set; }
-        public RepositoryItem ColumnEdit { get; set; }
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
         public OptionsColumnEditForm OptionsEditForm { get; } = new OptionsColumnEditForm();
-        public AppearanceObject AppearanceCell { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
-        public ColumnSortOrder SortOrder { get; set; }
-        public int SortIndex { get; set; } = -1;
-        public int GroupIndex { get; set; } = -1;
 
         void Changed() => View?.LayoutChanged();
         public string GetCaption() => caption.Length > 0 ? caption : fieldName;
         public override string ToString() => GetCaption();
     }
-
-    public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
-    public enum ColumnSortOrder { None, Ascending, Descending }
 
     public class GridColumnCollection : Collection<GridColumn>
     {
@@ -211,22 +173,11 @@ namespace DevExpress.XtraGrid.Columns
 
         /// <summary>The column that shows the given field.</summary>
         public GridColumn this[string fieldName] => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
-        public GridColumn ColumnByFieldName(string fieldName) => this[fieldName];
-        public GridColumn ColumnByName(string name) => this.FirstOrDefault(c => c.Name == name);
 
         public void AddRange(GridColumn[] columns)
         {
             foreach (var c in columns) { c.View = view; Items.Add(c); }
             view.LayoutChanged();
-        }
-
-        public GridColumn AddField(string fieldName) { var c = new GridColumn { FieldName = fieldName }; Add(c); return c; }
-        public GridColumn AddVisible(string fieldName, string caption = null)
-        {
-            var c = new GridColumn { FieldName = fieldName, Caption = caption ?? fieldName };
-            Add(c);
-            c.Visible = true;
-            return c;
         }
 
         protected override void InsertItem(int index, GridColumn item) { item.View = view; base.InsertItem(index, item); view.LayoutChanged(); }
@@ -259,18 +210,11 @@ namespace DevExpress.XtraGrid.Views.Base
         public string Name { get; set; } = "";
         public string ViewCaption { get; set; } = "";
         public int DetailHeight { get; set; }
-        public object Tag { get; set; }
         public event EventHandler Click;
         public event EventHandler DoubleClick;
-        public event KeyEventHandler KeyDown;
         internal void RaiseClick(EventArgs e, bool twice) { if (twice) DoubleClick?.Invoke(this, e); else Click?.Invoke(this, e); }
-        protected void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
-        public virtual void BeginInit() { }
-        public virtual void EndInit() { }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-        public void BeginDataUpdate() { }
-        public void EndDataUpdate() { }
+        public void BeginInit() { }
+        public void EndInit() { }
     }
 
     public class ColumnView : BaseView
@@ -310,12 +254,6 @@ namespace DevExpress.XtraGrid.Views.Base
     }
     public delegate void ValidateRowEventHandler(object sender, ValidateRowEventArgs e);
 
-    public class InvalidRowExceptionEventArgs : EventArgs
-    {
-        public string ErrorText { get; set; }
-        public ExceptionMode ExceptionMode { get; set; }
-    }
-    public enum ExceptionMode { DisplayError, ThrowException, NoAction, Ignore }
 }
 
 namespace DevExpress.XtraGrid.Views.Grid
@@ -325,7 +263,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     public enum GridEditingMode { Default, Inplace, EditForm, EditFormInplace, EditFormInplaceHideCurrentRow }
     public enum EditFormModifiedAction { Default, Save, Cancel, Nothing }
     public enum EditFormBindingMode { Default, Direct, Cached }
-    public enum NewItemRowPosition { None, Top, Bottom }
 
     public class GridOptionsBehavior
     {
@@ -336,16 +273,10 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool ReadOnly { get; set; }
         public GridEditingMode EditingMode { get; set; }
         public EditorShowMode EditorShowMode { get; set; }
-        public bool AutoPopulateColumns { get; set; } = true;
-        public bool AllowIncrementalSearch { get; set; }
     }
     public class GridOptionsCustomization
     {
         public bool AllowRowSizing { get; set; }
-        public bool AllowColumnMoving { get; set; } = true;
-        public bool AllowFilter { get; set; } = true;
-        public bool AllowGroup { get; set; } = true;
-        public bool AllowSort { get; set; } = true;
     }
     public class GridOptionsDetail
     {
@@ -365,12 +296,10 @@ namespace DevExpress.XtraGrid.Views.Grid
     public class GridOptionsFilter
     {
         public bool FilterEditorUseMenuForOperandsAndOperators { get; set; } = true;
-        public bool AllowFilterEditor { get; set; } = true;
     }
     public class GridOptionsFind
     {
         public bool AlwaysVisible { get; set; }
-        public bool ShowCloseButton { get; set; } = true;
     }
     public class GridOptionsLayoutColumns
     {
@@ -385,13 +314,11 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public bool PrintFooter { get; set; } = true;
         public bool PrintGroupFooter { get; set; } = true;
-        public bool PrintHeader { get; set; } = true;
     }
     public class GridOptionsSelection
     {
         public string CheckBoxSelectorField { get; set; } = "";
         public bool EnableAppearanceFocusedCell { get; set; } = true;
-        public bool EnableAppearanceFocusedRow { get; set; } = true;
         public bool MultiSelect { get; set; }
         public GridMultiSelectMode MultiSelectMode { get; set; }
         public DefaultBoolean ShowCheckBoxSelectorInColumnHeader { get; set; } = DefaultBoolean.Default;
@@ -404,24 +331,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public ShowFilterPanelMode ShowFilterPanelMode { get; set; }
         public bool ShowGroupPanel { get; set; } = true;
         public bool ShowViewCaption { get; set; }
-        public bool ShowIndicator { get; set; } = true;
-        public bool ShowColumnHeaders { get; set; } = true;
-        public bool ShowFooter { get; set; }
-        public bool EnableAppearanceEvenRow { get; set; }
-        public bool EnableAppearanceOddRow { get; set; }
-        public NewItemRowPosition NewItemRowPosition { get; set; }
-    }
-
-    public class GridViewAppearances
-    {
-        public AppearanceObject Row { get; } = new AppearanceObject();
-        public AppearanceObject FocusedRow { get; } = new AppearanceObject();
-        public AppearanceObject FocusedCell { get; } = new AppearanceObject();
-        public AppearanceObject SelectedRow { get; } = new AppearanceObject();
-        public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
-        public AppearanceObject EvenRow { get; } = new AppearanceObject();
-        public AppearanceObject OddRow { get; } = new AppearanceObject();
-        public AppearanceObject ViewCaption { get; } = new AppearanceObject();
     }
 
     /// <summary>The rows of the grid's data source shown through the view's columns; events come from the DataGridView.</summary>
@@ -447,13 +356,10 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
         public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
         public GridOptionsView OptionsView { get; } = new GridOptionsView();
-        public GridViewAppearances Appearance { get; } = new GridViewAppearances();
         public DrawFocusRectStyle FocusRectStyle { get; set; }
         public int FixedLineWidth { get; set; }
         public ScrollVisibility HorzScrollVisibility { get; set; }
         public ScrollVisibility VertScrollVisibility { get; set; }
-        public int RowHeight { get; set; } = -1;
-        public string ActiveFilterString { get; set; } = "";
 
         public event CellValueChangedEventHandler CellValueChanged;
         public event CellValueChangedEventHandler CellValueChanging;
@@ -492,7 +398,6 @@ namespace DevExpress.XtraGrid.Views.Grid
                 Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
             };
             dgv.UserDeletingRow += (s, e) => { if (OptionsBehavior.AllowDeleteRows == DefaultBoolean.False || !OptionsBehavior.Editable) e.Cancel = true; };
-            dgv.KeyDown += (s, e) => RaiseKeyDown(e);
             dgv.DataBindingComplete += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
@@ -622,8 +527,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             CheckFocusedRow();
         }
 
-        public void PopulateColumns() { autoColumns = true; GridControl?.Bind(); }
-
         /// <summary>Makes the DataGridView's columns from the visible GridColumns and applies the options.</summary>
         internal void LayoutChanged()
         {
@@ -670,13 +573,11 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (dgv.AutoSizeColumnsMode != fill) dgv.AutoSizeColumnsMode = fill;
             bool readOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
             if (dgv.ReadOnly != readOnly) dgv.ReadOnly = readOnly;
-            bool add = !readOnly && (OptionsBehavior.AllowAddRows == DefaultBoolean.True || OptionsView.NewItemRowPosition != NewItemRowPosition.None);
+            bool add = !readOnly && OptionsBehavior.AllowAddRows == DefaultBoolean.True;
             if (dgv.AllowUserToAddRows != add) dgv.AllowUserToAddRows = add;
             bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
             if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
             if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
-            if (dgv.RowHeadersVisible != OptionsView.ShowIndicator) dgv.RowHeadersVisible = OptionsView.ShowIndicator;
-            if (dgv.ColumnHeadersVisible != OptionsView.ShowColumnHeaders) dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
             var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
             if (dgv.AutoSizeRowsMode != rows) dgv.AutoSizeRowsMode = rows;
         }
@@ -686,10 +587,7 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         public int RowCount => List?.Count ?? 0;
         public int DataRowCount => RowCount;
-        public int SelectedRowsCount => GetSelectedRows().Length;
-        public bool IsEditing => dgv?.IsCurrentCellInEditMode ?? false;
         public BaseEdit ActiveEditor => activeEditor;
-        public object EditingValue { get => editingControl?.Text; set { if (editingControl != null) editingControl.Text = Convert.ToString(value); } }
 
         public int FocusedRowHandle
         {
@@ -722,9 +620,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
 
         public object GetRow(int rowHandle) => ValidRow(rowHandle) ? List[rowHandle] : null;
-        public object GetFocusedRow() => GetRow(FocusedRowHandle);
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
-        public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
 
         public object GetRowCellValue(int rowHandle, string fieldName)
         {
@@ -741,14 +637,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         public string GetRowCellDisplayText(int rowHandle, GridColumn column)
         {
             if (column == null) return "";
-            object v = GetRowCellValue(rowHandle, column);
-            if (column.ColumnEdit is RepositoryItemLookUpEditBase lookUp) return lookUp.GetDisplayText(v);
-            return column.DisplayFormat.Format(v);
+            return column.DisplayFormat.Format(GetRowCellValue(rowHandle, column));
         }
-        public string GetRowCellDisplayText(int rowHandle, string fieldName) =>
-            Columns[fieldName] is GridColumn c ? GetRowCellDisplayText(rowHandle, c) : new FormatInfo().Format(GetRowCellValue(rowHandle, fieldName));
-        public string GetFocusedRowCellDisplayText(string fieldName) => GetRowCellDisplayText(FocusedRowHandle, fieldName);
-        public string GetFocusedRowCellDisplayText(GridColumn column) => GetRowCellDisplayText(FocusedRowHandle, column);
 
         /// <summary>Writes the value into the bound row and raises CellValueChanged for the field's column.</summary>
         public void SetRowCellValue(int rowHandle, string fieldName, object value)
@@ -773,8 +663,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (col != null) Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
         }
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) { if (column != null) SetRowCellValue(rowHandle, column.FieldName, value); }
-        public void SetFocusedRowCellValue(string fieldName, object value) => SetRowCellValue(FocusedRowHandle, fieldName, value);
-        public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
 
         public int[] GetSelectedRows()
         {
@@ -784,11 +672,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (rows.Length == 0 && ValidRow(FocusedRowHandle)) rows = new[] { FocusedRowHandle };
             return rows;
         }
-        public void SelectRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.Rows[rowHandle].Selected = true; }
-        public void UnselectRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.Rows[rowHandle].Selected = false; }
-        public void ClearSelection() => dgv?.ClearSelection();
-        public void SelectAll() => dgv?.SelectAll();
-        public bool IsRowSelected(int rowHandle) => GetSelectedRows().Contains(rowHandle);
 
         public void DeleteRow(int rowHandle)
         {
@@ -797,38 +680,18 @@ namespace DevExpress.XtraGrid.Views.Grid
             else if (item != null && !List.IsFixedSize && !List.IsReadOnly) List.RemoveAt(rowHandle);
             CheckFocusedRow();
         }
-        public void DeleteSelectedRows() { foreach (var h in GetSelectedRows().Reverse()) DeleteRow(h); }
-
-        public void AddNewRow()
-        {
-            if (List is IBindingList bl && bl.AllowNew)
-            {
-                bl.AddNew();
-                int h = List.Count - 1;
-                dirtyRow = h;
-                FocusedRowHandle = h;
-                Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
-            }
-        }
 
         public bool IsNewItemRow(int rowHandle) =>
             rowHandle == GridControl.NewItemRowHandle
             || (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count && dgv.Rows[rowHandle].IsNewRow)
             || (GetRow(rowHandle) as DataRowView)?.IsNew == true;
-        public bool IsValidRowHandle(int rowHandle) => ValidRow(rowHandle);
-        public bool IsDataRow(int rowHandle) => ValidRow(rowHandle);
 
         public void RefreshRow(int rowHandle) { if (dgv != null && rowHandle >= 0 && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle); }
-        public void RefreshData() => dgv?.Refresh();
-        public void LayoutChangedPublic() => LayoutChanged();
 
         public void CloseEditor()
         {
             if (dgv != null && !inEvent && dgv.IsCurrentCellInEditMode) dgv.EndEdit();
         }
-        public bool PostEditor() { CloseEditor(); return true; }
-        public void HideEditor() { if (dgv != null && !inEvent && dgv.IsCurrentCellInEditMode) dgv.CancelEdit(); }
-        public void ShowEditor() { if (dgv != null && !inEvent) dgv.BeginEdit(true); }
 
         public bool UpdateCurrentRow()
         {
@@ -841,30 +704,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             }
             catch (Exception) { return false; }
         }
-        public void CancelUpdateCurrentRow() { if (!inEvent) dgv?.CancelEdit(); }
-
-        public void MoveFirst() => FocusedRowHandle = 0;
-        public void MoveLast() => FocusedRowHandle = RowCount - 1;
-        public void MoveNext() => FocusedRowHandle = FocusedRowHandle + 1;
-        public void MovePrev() => FocusedRowHandle = FocusedRowHandle - 1;
-        public void BestFitColumns() => dgv?.AutoResizeColumns();
-        public void ExpandAllGroups() { }
-        public void CollapseAllGroups() { }
         public void ShowPrintPreview() { }
-        public void Print() { }
 
-        public ViewInfo.GridHitInfo CalcHitInfo(Point pt)
-        {
-            var info = new ViewInfo.GridHitInfo();
-            if (dgv == null) return info;
-            var hit = dgv.HitTest(pt.X, pt.Y);
-            info.RowHandle = hit.RowIndex >= 0 ? hit.RowIndex : GridControl.InvalidRowHandle;
-            info.Column = hit.ColumnIndex >= 0 ? dgv.Columns[hit.ColumnIndex].Tag as GridColumn : null;
-            info.InRow = hit.RowIndex >= 0;
-            info.InRowCell = hit.Type == DataGridViewHitTestType.Cell;
-            info.InColumn = hit.Type == DataGridViewHitTestType.ColumnHeader;
-            return info;
-        }
     }
 
     static class EditHelperGrid
@@ -883,8 +724,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public RowClickEventArgs(MouseEventArgs me, int rowHandle) : base(me.Button, me.Clicks, me.X, me.Y, me.Delta) { RowHandle = rowHandle; }
         public int RowHandle { get; }
-        public bool Handled { get; set; }
-        public Point Location => new Point(X, Y);
     }
     public delegate void RowClickEventHandler(object sender, RowClickEventArgs e);
 
@@ -897,7 +736,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public int RowHandle { get; }
         public GridColumn Column { get; }
         public object CellValue { get; }
-        public bool Handled { get; set; }
     }
     public delegate void RowCellClickEventHandler(object sender, RowCellClickEventArgs e);
 }
@@ -906,12 +744,6 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
     public class GridHitInfo
     {
-        public int RowHandle { get; set; } = GridControl.InvalidRowHandle;
-        public GridColumn Column { get; set; }
-        public bool InRow { get; set; }
-        public bool InRowCell { get; set; }
-        public bool InColumn { get; set; }
-        public bool InDataRow => InRow && RowHandle >= 0;
     }
 }
 
@@ -926,7 +758,5 @@ namespace DevExpress.XtraGrid.Appearance
 {
     public class GridColumnAppearances
     {
-        public AppearanceObject Header { get; } = new AppearanceObject();
-        public AppearanceObject Cell { get; } = new AppearanceObject();
     }
 }

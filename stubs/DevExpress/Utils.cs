@@ -12,9 +12,6 @@ namespace DevExpress.Utils
     public enum EditorShowMode { Default, MouseDown, MouseUp, Click, MouseDownFocused }
     public enum Locations { Default, Left, Top, Right, Bottom }
     public enum GroupStyle { Default, Light, Title, Card }
-    public enum HorzAlignment { Default, Near, Center, Far }
-    public enum VertAlignment { Default, Top, Center, Bottom }
-    public enum WordWrap { Default, NoWrap, Wrap }
 
     public class FormatInfo
     {
@@ -38,14 +35,6 @@ namespace DevExpress.Utils
         public bool UseBackColor { get; set; }
         public bool UseBorderColor { get; set; }
         public bool UseTextOptions { get; set; }
-        public bool UseImage { get; set; }
-    }
-
-    public class TextOptions
-    {
-        public HorzAlignment HAlignment { get; set; }
-        public VertAlignment VAlignment { get; set; }
-        public WordWrap WordWrap { get; set; }
     }
 
     /// <summary>Colours and font of a control part; those set on a control's own appearance go to the control.</summary>
@@ -58,18 +47,12 @@ namespace DevExpress.Utils
         public AppearanceObject(Control owner) { this.owner = owner; }
 
         public AppearanceOptions Options { get; } = new AppearanceOptions();
-        public TextOptions TextOptions { get; } = new TextOptions();
         public Color BorderColor { get; set; }
-        public Color BackColor2 { get; set; }
         public Font Font { get => font ?? owner?.Font; set { font = value; if (owner != null && value != null) owner.Font = value; } }
         public Color ForeColor { get => foreColor; set { foreColor = value; if (owner != null && !value.IsEmpty) owner.ForeColor = value; } }
         public Color BackColor { get => backColor; set { backColor = value; if (owner != null && !value.IsEmpty) owner.BackColor = value; } }
     }
 
-    public class ImageCollection : Component
-    {
-        public System.Collections.Generic.List<Image> Images { get; } = new System.Collections.Generic.List<Image>();
-    }
 }
 
 namespace DevExpress.Utils.Behaviors
@@ -87,18 +70,11 @@ namespace DevExpress.Utils.Menu
 {
     public class DXMenuItem
     {
-        public DXMenuItem() { }
-        public DXMenuItem(string caption, EventHandler click = null) { Caption = caption; if (click != null) Click += click; }
-        public string Caption { get; set; }
-        public event EventHandler Click;
-        public void PerformClick() => Click?.Invoke(this, EventArgs.Empty);
     }
 }
 
 namespace DevExpress.LookAndFeel
 {
-    public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin }
-
     public static class DXSkinColors
     {
         public static class FillColors
@@ -110,15 +86,6 @@ namespace DevExpress.LookAndFeel
         }
     }
 
-    public class UserLookAndFeel
-    {
-        public string SkinName { get; set; } = "";
-        public LookAndFeelStyle Style { get; set; } = LookAndFeelStyle.Skin;
-        public bool UseDefaultLookAndFeel { get; set; } = true;
-        public bool UseWindowsXPTheme { get; set; }
-        public void SetSkinStyle(string skinName) => SkinName = skinName;
-        public static UserLookAndFeel Default { get; } = new UserLookAndFeel();
-    }
 }
 
 namespace DevExpress.Data
