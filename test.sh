@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 export WORKDIR="$(pwd)/run/test"
 rm -rf "$WORKDIR"
 . ./scripts/env.sh
-trap stop_started EXIT
+trap stop_started EXIT INT TERM
 dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
 stop_colegio
 start_colegio
@@ -14,7 +14,7 @@ runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2
 passed=0; failed=0; rc=0
 for dll in tests/Delegaciones.Tests/bin/Debug/net48/Delegaciones.Tests.dll tests/MelviNex.Tests/bin/Debug/net48/MelviNex.Tests.dll; do
   [ -f "$dll" ] || continue
-  out=$(cd "$WORKDIR" && mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
+  out=$(cd "$WORKDIR" && timeout 1200 mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
   echo "$out"
   t=$(grep -oP 'Total: \K[0-9]+' <<<"$out" | tail -1); f=$(grep -oP 'Failed: \K[0-9]+' <<<"$out" | tail -1); e=$(grep -oP 'Errors: \K[0-9]+' <<<"$out" | tail -1)
   passed=$((passed + ${t:-0} - ${f:-0})); failed=$((failed + ${f:-0} + ${e:-0}))
