@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 export WORKDIR="$(pwd)/run/test"
 rm -rf "$WORKDIR"
 . ./scripts/env.sh
-trap stop_started EXIT INT TERM
+trap stop_started EXIT; trap 'exit 1' INT TERM
 dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
 stop_colegio
 start_colegio
