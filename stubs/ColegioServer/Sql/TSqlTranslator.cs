@@ -78,6 +78,7 @@ public static class TSqlTranslator
     {
         var t = statement.Where(x => x.Kind != TokenKind.Space || x.Text.Length > 0).Select(x => x.Kind == TokenKind.Space ? new Token(TokenKind.Space, " ") : x).ToList();
         Names(t, database);
+        OrderBy(t);
         Functions(t);
         Top(t);
         Plus(t);
@@ -130,6 +131,53 @@ public static class TSqlTranslator
                 text = (db != null ? Quote(database(db)) + "." : "") + string.Join(".", parts.Select(Quote));
             t.RemoveRange(i, end - i + 1);
             t.Insert(i, new Token(TokenKind.Quoted, text));
+        }
+    }
+
+    /// <summary>An ORDER BY name binds to the select list first, as on SQL Server: a bare name that
+    /// is the column of one qualified select-list item becomes that item.</summary>
+    static void OrderBy(List<Token> t)
+    {
+        for (int i = 0; i < t.Count; i++)
+        {
+            int by = Next(t, i);
+            if (!t[i].Is("ORDER") || by >= t.Count || !t[by].Is("BY")) continue;
+            int depth = 0, select = -1, from = -1;
+            for (int k = i - 1; k >= 0 && select < 0; k--)
+            {
+                if (t[k].Is(")")) depth++;
+                else if (t[k].Is("(") && --depth < 0) break;
+                else if (depth == 0 && t[k].Is("FROM")) from = k;
+                else if (depth == 0 && t[k].Is("SELECT")) select = k;
+            }
+            if (select < 0 || from < 0) continue;
+            var items = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+            var item = new List<Token>();
+            int start = Next(t, select);
+            if (t[start].Is("DISTINCT") || t[start].Is("ALL")) start = Next(t, start);
+            if (t[start].Is("TOP")) start = Next(t, t[Next(t, start)].Is("(") ? Match(t, Next(t, start)) : Next(t, start));
+            depth = 0;
+            for (int k = start; k <= from; k = Next(t, k))
+            {
+                if (t[k].Is("(")) depth++;
+                else if (t[k].Is(")")) depth--;
+                if (depth > 0 || !(t[k].Is(",") || k == from)) { item.Add(t[k]); continue; }
+                if (item.Count == 1 && item[0].Kind == TokenKind.Quoted && item[0].Text.Contains("\".\""))
+                {
+                    string column = item[0].Text[(item[0].Text.LastIndexOf("\".\"") + 3)..^1];
+                    items[column] = items.ContainsKey(column) ? null : item[0].Text;
+                }
+                item.Clear();
+            }
+            depth = 0;
+            for (int k = Next(t, by); k < t.Count; k = Next(t, k))
+            {
+                if (t[k].Is("(")) depth++;
+                else if (t[k].Is(")") && --depth < 0 || depth == 0 && (t[k].Is("UNION") || t[k].Is("FOR") || t[k].Is("OPTION"))) break;
+                else if (depth == 0 && t[k].IsName && !t[k].Text.Contains("\".\"") && items.TryGetValue(t[k].Name, out var full) && full != null
+                    && t[Prev(t, k)].Is(",") | t[Prev(t, k)].Is("BY") && (Next(t, k) >= t.Count || !t[Next(t, k)].Is("(")))
+                    t[k] = new Token(TokenKind.Quoted, full);
+            }
         }
     }
 
