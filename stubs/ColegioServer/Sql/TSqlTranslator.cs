@@ -404,7 +404,7 @@ public static class TSqlTranslator
         var condition = new List<Token>();
         int r0 = 0;
         bool joined = false;
-        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("JOIN") || rest[r0].Is(",")))
+        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("CROSS") || rest[r0].Is("JOIN") || rest[r0].Is(",")))
             joined |= rest[r0++].Kind != TokenKind.Space;
         if (table != Next(t, from) || !joined) return;
         var sources = new List<Token>();
