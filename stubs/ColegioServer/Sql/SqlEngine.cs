@@ -32,7 +32,7 @@ public sealed class SqlError : Exception
     {
         string m = Regex.Replace(e.Message, @"^SQLite Error \d+: '(.*)'\.$", "$1", RegexOptions.Singleline);
         var match = Regex.Match(m, @"no such (table|column): ([^'\s]+)");
-        if (match.Success) return match.Groups[1].Value == "table" ? new(208, $"Invalid object name '{match.Groups[2].Value}'.") : new(207, $"Invalid column name '{match.Groups[2].Value}'.");
+        if (match.Success) return match.Groups[1].Value == "table" ? new(208, $"Invalid object name '{match.Groups[2].Value.Replace("\"", "")}'.") : new(207, $"Invalid column name '{match.Groups[2].Value.Replace("\"", "")}'.");
         match = Regex.Match(m, @"near ""([^""]*)"": syntax error|(incomplete input)");
         if (match.Success) return new(102, $"Incorrect syntax near '{(match.Groups[1].Success ? match.Groups[1].Value : "end of batch")}'.");
         if (m.Contains("UNIQUE constraint")) return new(2627, "Violation of PRIMARY KEY constraint. Cannot insert duplicate key. " + m);
@@ -121,6 +121,8 @@ public sealed class SqlEngine
     {
         var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = path, Pooling = false }.ToString());
         c.Open();
+        // "x" names a column only, as on SQL Server: an unknown name is an error, not a string.
+        SQLitePCL.raw.sqlite3_db_config(c.Handle, 1013, 0, out int _);
         SqlFunctions.Register(c);
         Exec(c, "PRAGMA busy_timeout = 5000;");
         return c;
