@@ -146,7 +146,7 @@ public static class TSqlTranslator
             for (int k = i - 1; k >= 0 && select < 0; k--)
             {
                 if (t[k].Is(")")) depth++;
-                else if (t[k].Is("(") && --depth < 0) break;
+                else if (t[k].Is("(") && --depth < 0 || depth == 0 && (t[k].Is("UNION") || t[k].Is("EXCEPT") || t[k].Is("INTERSECT"))) break;
                 else if (depth == 0 && t[k].Is("FROM")) from = k;
                 else if (depth == 0 && t[k].Is("SELECT")) select = k;
             }
