@@ -8,6 +8,7 @@ rm -rf "$WORKDIR"
 trap stop_started EXIT; trap 'exit 1' INT TERM
 dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
 stop_colegio
+if colegio_up; then echo "port 1433 is taken by another ColegioServer: stop it first" >&2; exit 1; fi
 start_colegio
 start_display
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
