@@ -640,11 +640,12 @@ namespace DevExpress.XtraGrid.Views.Grid
             return column.DisplayFormat.Format(GetRowCellValue(rowHandle, column));
         }
 
-        /// <summary>Writes the value into the bound row and raises CellValueChanged for the field's column.</summary>
+        /// <summary>Writes the value into the bound row; a changed value raises CellValueChanged for the field's column.</summary>
         public void SetRowCellValue(int rowHandle, string fieldName, object value)
         {
             var item = GetRow(rowHandle);
             if (item == null) return;
+            object old = GetRowCellValue(rowHandle, fieldName);
             if (item is DataRowView drv)
             {
                 if (!drv.Row.Table.Columns.Contains(fieldName)) return;
@@ -660,7 +661,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             dirtyRow = rowHandle;
             if (dgv != null && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle);
             var col = Columns[fieldName];
-            if (col != null) Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
+            if (col != null && Convert.ToString(old) != Convert.ToString(GetRowCellValue(rowHandle, fieldName)))
+                Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
         }
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) { if (column != null) SetRowCellValue(rowHandle, column.FieldName, value); }
 
