@@ -658,11 +658,11 @@ namespace DevExpress.XtraGrid.Views.Grid
                 if (p == null || p.IsReadOnly) return;
                 p.SetValue(item, value);
             }
+            if (Convert.ToString(old) == Convert.ToString(GetRowCellValue(rowHandle, fieldName))) return;
             dirtyRow = rowHandle;
             if (dgv != null && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle);
             var col = Columns[fieldName];
-            if (col != null && Convert.ToString(old) != Convert.ToString(GetRowCellValue(rowHandle, fieldName)))
-                Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
+            if (col != null) Raise(() => CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, col, value)));
         }
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) { if (column != null) SetRowCellValue(rowHandle, column.FieldName, value); }
 
