@@ -40,11 +40,26 @@ namespace DevExpress.XtraGrid
             Grid.KeyDown += (s, e) => OnKeyDown(e);
             Grid.KeyUp += (s, e) => OnKeyUp(e);
             Grid.KeyPress += (s, e) => OnKeyPress(e);
+            FindBox.TextChanged += (s, e) => Find(FindBox.Text);
             Controls.Add(Grid);
+            Controls.Add(FindBox);
         }
 
         /// <summary>The WinForms grid that shows the rows.</summary>
         public DataGridView Grid { get; }
+        /// <summary>Find panel (or auto filter row): keeps the rows whose visible columns contain the typed text.</summary>
+        internal TextBox FindBox { get; } = new TextBox { Dock = DockStyle.Top, Visible = false };
+
+        void Find(string text)
+        {
+            var fields = (mainView as GridView)?.Columns.Where(c => c.Visible).Select(c => c.FieldName) ?? Enumerable.Empty<string>();
+            string like = text.Trim().Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]");
+            var view = List as DataView;
+            if (view != null) fields = fields.Where(view.Table.Columns.Contains);
+            string filter = like.Length == 0 ? "" : string.Join(" OR ", fields.Select(f => "CONVERT([" + f + "], 'System.String') LIKE '%" + like + "%'"));
+            if (view != null) view.RowFilter = filter;
+            else if (dataSource is BindingSource bs && bs.SupportsFiltering) bs.Filter = filter;
+        }
         public ViewCollection ViewCollection { get; } = new ViewCollection();
         public EmbeddedNavigator EmbeddedNavigator { get; } = new EmbeddedNavigator();
 
@@ -578,6 +593,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
             if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
             if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
+            GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow;
             var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
             if (dgv.AutoSizeRowsMode != rows) dgv.AutoSizeRowsMode = rows;
         }
