@@ -484,9 +484,9 @@ namespace DevExpress.XtraEditors
             int rows = (int)Math.Ceiling(n / (double)cols);
             int h = Math.Max(18, ClientSize.Height / rows);
             var widths = new int[cols];
-            for (int i = 0; i < n; i++) widths[i % cols] = Math.Max(widths[i % cols], buttons[i].GetPreferredSize(Size.Empty).Width + 4);
-            int spare = ClientSize.Width - widths.Sum();
-            for (int c = 0; c < cols; c++) widths[c] = spare >= 0 ? widths[c] + spare / cols : Math.Max(20, ClientSize.Width / cols);
+            for (int i = 0; i < n; i++) widths[i % cols] = Math.Max(widths[i % cols], TextRenderer.MeasureText(buttons[i].Text, buttons[i].Font).Width + 24);
+            int total = widths.Sum(), spare = ClientSize.Width - total;
+            for (int c = 0; c < cols; c++) widths[c] = spare >= 0 ? widths[c] + spare / cols : widths[c] * ClientSize.Width / total;
             for (int i = 0; i < n; i++)
                 buttons[i].Bounds = new Rectangle(widths.Take(i % cols).Sum() + 2, i / cols * h + Math.Max(0, (h - 22) / 2), widths[i % cols] - 4, Math.Min(h, 22));
         }
