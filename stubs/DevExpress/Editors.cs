@@ -269,6 +269,30 @@ namespace DevExpress.XtraEditors
     /// <summary>Date editor over a text box: typed text is parsed as a date; EditValue is a DateTime or null.</summary>
     public class DateEdit : TextEdit
     {
+        public DateEdit()
+        {
+            var drop = new Button { Dock = DockStyle.Right, Width = 17, TabStop = false, Cursor = Cursors.Default };
+            drop.Paint += (s, e) => ControlPaint.DrawComboButton(e.Graphics, drop.ClientRectangle, ButtonState.Normal);
+            drop.Click += (s, e) => ShowCalendar();
+            Controls.Add(drop);
+        }
+
+        void ShowCalendar()
+        {
+            var calendar = new MonthCalendar { MaxSelectionCount = 1 };
+            if (EditValue is DateTime d) calendar.SetDate(d);
+            var popup = new ToolStripDropDown { Padding = Padding.Empty };
+            popup.Items.Add(new ToolStripControlHost(calendar));
+            calendar.DateSelected += (s, e) => { EditValue = e.Start.Date; popup.Close(); };
+            popup.Show(this, new Point(0, Height));
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            if (e.KeyCode == Keys.F4 || (e.Alt && e.KeyCode == Keys.Down)) { ShowCalendar(); e.Handled = true; return; }
+            base.OnKeyDown(e);
+        }
+
         protected override RepositoryItem CreateProperties() => new RepositoryItemDateEdit(this);
         public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)BaseProperties;
 
