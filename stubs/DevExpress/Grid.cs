@@ -7,6 +7,7 @@ using System.Collections.ObjectModel;
 using System.ComponentModel;
 using System.Data;
 using System.Drawing;
+using System.Drawing.Printing;
 using System.Linq;
 using System.Windows.Forms;
 using DevExpress.Utils;
@@ -722,7 +723,50 @@ namespace DevExpress.XtraGrid.Views.Grid
             }
             catch (Exception) { return false; }
         }
-        public void ShowPrintPreview() { }
+        /// <summary>Previews the rows as the grid shows them (filter and order included), one line per row, on
+        /// A4 pages; its button prints them where a printer is set up.</summary>
+        public void ShowPrintPreview()
+        {
+            var cols = Columns.Where(c => c.Visible).OrderBy(c => c.VisibleIndex).ToList();
+            var font = GridControl?.Font ?? Control.DefaultFont;
+            var flow = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, FlowDirection = FlowDirection.TopDown, WrapContents = false };
+            int row = 0;
+            do
+            {
+                var page = new Bitmap(827, 1169);
+                using (var g = Graphics.FromImage(page)) { g.Clear(Color.White); row = DrawPage(g, new Rectangle(60, 60, 707, 1049), cols, row, font); }
+                flow.Controls.Add(new PictureBox { Image = page, SizeMode = PictureBoxSizeMode.AutoSize, BorderStyle = BorderStyle.FixedSingle });
+            } while (row < RowCount);
+            var print = new Button { Text = "Imprimir", Dock = DockStyle.Top };
+            print.Click += (s, e) =>
+            {
+                var doc = new PrintDocument { DocumentName = ViewCaption };
+                if (!doc.PrinterSettings.IsValid) return;
+                int next = 0;
+                doc.PrintPage += (s2, e2) => { next = DrawPage(e2.Graphics, e2.MarginBounds, cols, next, font); e2.HasMorePages = next < RowCount; };
+                doc.Print();
+            };
+            using (var form = new Form { Text = ViewCaption, Size = new Size(880, Math.Min(900, Screen.PrimaryScreen.WorkingArea.Height)), StartPosition = FormStartPosition.CenterScreen })
+            {
+                form.Controls.Add(flow);
+                form.Controls.Add(print);
+                form.ShowDialog(GridControl?.FindForm());
+            }
+        }
+
+        int DrawPage(Graphics g, Rectangle bounds, List<GridColumn> cols, int row, Font font)
+        {
+            float y = bounds.Top, w = bounds.Width / (float)Math.Max(1, cols.Count), h = font.GetHeight(g) + 4;
+            void Line(Func<GridColumn, string> text, Font f)
+            {
+                for (int i = 0; i < cols.Count; i++)
+                    g.DrawString(text(cols[i]), f, Brushes.Black, new RectangleF(bounds.Left + i * w, y, w - 4, h));
+                y += h;
+            }
+            using (var bold = new Font(font, FontStyle.Bold)) Line(c => c.GetCaption(), bold);
+            for (; row < RowCount && y + h <= bounds.Bottom; row++) { int r = row; Line(c => GetRowCellDisplayText(r, c), font); }
+            return row;
+        }
 
     }
 
