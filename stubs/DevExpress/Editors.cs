@@ -1,7 +1,6 @@
 // Stands in for DevExpress.XtraEditors (DevExpress WinForms): forms, labels, buttons, panels and
 // editors done with the System.Windows.Forms control each one resembles.
 using System;
-using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Data;
@@ -107,7 +106,7 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
     }
 
-    /// <summary>Two panels side by side (or one above the other) with a splitter between them.</summary>
+    /// <summary>Two panels side by side with a splitter between them.</summary>
     public class SplitContainerControl : Panel, ISupportInitialize
     {
         public SplitContainerControl()
