@@ -177,9 +177,9 @@ namespace DevExpress.XtraEditors
     {
         internal static void EnterMovesNext(Control c, KeyEventArgs e, bool enterMoveNext)
         {
-            if (enterMoveNext && e.KeyCode == Keys.Enter && !e.Handled && c.Parent != null)
+            if (enterMoveNext && e.KeyCode == Keys.Enter && !e.Handled && c.FindForm() is Form form)
             {
-                c.Parent.SelectNextControl(c, true, true, true, true);
+                form.SelectNextControl(c, true, true, true, true);
                 e.Handled = e.SuppressKeyPress = true;
             }
         }
