@@ -275,7 +275,6 @@ namespace MelviNex
             this.panelControl5.SuspendLayout();
             ((System.ComponentModel.ISupportInitialize)(this.fPARTEPROCESALBindingSource)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)(this.fMATERIABindingSource)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).BeginInit();
@@ -1729,6 +1728,7 @@ namespace MelviNex
             // 
             this.fMATERIABindingSource.DataMember = "FMATERIA";
             this.fMATERIABindingSource.DataSource = this.dataSetBradetor;
+            this.fMATERIABindingSource.Sort = "NOMBRE";
             // 
             // dataSetBradetor
             // 
@@ -2546,10 +2546,7 @@ namespace MelviNex
             this.panelControl5.PerformLayout();
             ((System.ComponentModel.ISupportInitialize)(this.fPARTEPROCESALBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.comboMateria.Properties)).EndInit();
-            ((System.ComponentModel.ISupportInitialize)(this.fMATERIABindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataSetBradetor)).EndInit();
-            // Mono gives a binding source its list only once it and its data set are initialized.
-            this.fMATERIABindingSource.Sort = "NOMBRE";
             ((System.ComponentModel.ISupportInitialize)(this.comboJuris1.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.fJURISDICCIONBindingSource)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.textFEcha.Properties)).EndInit();
