@@ -1,7 +1,6 @@
 // Stands in for DevExpress.XtraEditors (DevExpress WinForms): forms, labels, buttons, panels and
 // editors done with the System.Windows.Forms control each one resembles.
 using System;
-using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Data;
@@ -107,7 +106,7 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
     }
 
-    /// <summary>Two panels side by side (or one above the other) with a splitter between them.</summary>
+    /// <summary>Two panels side by side with a splitter between them.</summary>
     public class SplitContainerControl : Panel, ISupportInitialize
     {
         public SplitContainerControl()
@@ -178,9 +177,9 @@ namespace DevExpress.XtraEditors
     {
         internal static void EnterMovesNext(Control c, KeyEventArgs e, bool enterMoveNext)
         {
-            if (enterMoveNext && e.KeyCode == Keys.Enter && !e.Handled && c.Parent != null)
+            if (enterMoveNext && e.KeyCode == Keys.Enter && !e.Handled && c.FindForm() is Form form)
             {
-                c.Parent.SelectNextControl(c, true, true, true, true);
+                form.SelectNextControl(c, true, true, true, true);
                 e.Handled = e.SuppressKeyPress = true;
             }
         }
@@ -269,6 +268,30 @@ namespace DevExpress.XtraEditors
     /// <summary>Date editor over a text box: typed text is parsed as a date; EditValue is a DateTime or null.</summary>
     public class DateEdit : TextEdit
     {
+        public DateEdit()
+        {
+            var drop = new Button { Dock = DockStyle.Right, Width = 17, TabStop = false, Cursor = Cursors.Default };
+            drop.Paint += (s, e) => ControlPaint.DrawComboButton(e.Graphics, drop.ClientRectangle, ButtonState.Normal);
+            drop.Click += (s, e) => ShowCalendar();
+            Controls.Add(drop);
+        }
+
+        void ShowCalendar()
+        {
+            var calendar = new MonthCalendar { MaxSelectionCount = 1 };
+            if (EditValue is DateTime d) calendar.SetDate(d);
+            var popup = new ToolStripDropDown { Padding = Padding.Empty };
+            popup.Items.Add(new ToolStripControlHost(calendar));
+            calendar.DateSelected += (s, e) => { EditValue = e.Start.Date; popup.Close(); };
+            popup.Show(this, new Point(0, Height));
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            if (e.KeyCode == Keys.F4 || (e.Alt && e.KeyCode == Keys.Down)) { ShowCalendar(); e.Handled = true; return; }
+            base.OnKeyDown(e);
+        }
+
         protected override RepositoryItem CreateProperties() => new RepositoryItemDateEdit(this);
         public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)BaseProperties;
 
@@ -484,9 +507,9 @@ namespace DevExpress.XtraEditors
             int rows = (int)Math.Ceiling(n / (double)cols);
             int h = Math.Max(18, ClientSize.Height / rows);
             var widths = new int[cols];
-            for (int i = 0; i < n; i++) widths[i % cols] = Math.Max(widths[i % cols], buttons[i].GetPreferredSize(Size.Empty).Width + 4);
-            int spare = ClientSize.Width - widths.Sum();
-            for (int c = 0; c < cols; c++) widths[c] = spare >= 0 ? widths[c] + spare / cols : Math.Max(20, ClientSize.Width / cols);
+            for (int i = 0; i < n; i++) widths[i % cols] = Math.Max(widths[i % cols], TextRenderer.MeasureText(buttons[i].Text, buttons[i].Font).Width + 24);
+            int total = widths.Sum(), spare = ClientSize.Width - total;
+            for (int c = 0; c < cols; c++) widths[c] = spare >= 0 ? widths[c] + spare / cols : widths[c] * ClientSize.Width / total;
             for (int i = 0; i < n; i++)
                 buttons[i].Bounds = new Rectangle(widths.Take(i % cols).Sum() + 2, i / cols * h + Math.Max(0, (h - 22) / 2), widths[i % cols] - 4, Math.Min(h, 22));
         }
