@@ -7,12 +7,12 @@ using System.Collections.ObjectModel;
 using System.ComponentModel;
 using System.Data;
 using System.Drawing;
+using System.Drawing.Printing;
 using System.Linq;
 using System.Windows.Forms;
 using DevExpress.Utils;
 using DevExpress.XtraEditors;
 using DevExpress.XtraEditors.Controls;
-using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraGrid.Views.Base;
 using DevExpress.XtraGrid.Views.Grid;
@@ -40,11 +40,26 @@ namespace DevExpress.XtraGrid
             Grid.KeyDown += (s, e) => OnKeyDown(e);
             Grid.KeyUp += (s, e) => OnKeyUp(e);
             Grid.KeyPress += (s, e) => OnKeyPress(e);
+            FindBox.TextChanged += (s, e) => Find(FindBox.Text);
             Controls.Add(Grid);
+            Controls.Add(FindBox);
         }
 
         /// <summary>The WinForms grid that shows the rows.</summary>
         public DataGridView Grid { get; }
+        /// <summary>Find panel (or auto filter row): keeps the rows whose visible columns contain the typed text.</summary>
+        internal TextBox FindBox { get; } = new TextBox { Dock = DockStyle.Top, Visible = false };
+
+        void Find(string text)
+        {
+            var fields = (mainView as GridView)?.Columns.Where(c => c.Visible).Select(c => c.FieldName) ?? Enumerable.Empty<string>();
+            string like = text.Trim().Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]");
+            var view = List as DataView;
+            if (view != null) fields = fields.Where(view.Table.Columns.Contains);
+            string filter = like.Length == 0 ? "" : string.Join(" OR ", fields.Select(f => "CONVERT([" + f + "], 'System.String') LIKE '%" + like + "%'"));
+            if (view != null) view.RowFilter = filter;
+            else if (dataSource is BindingSource bs && bs.SupportsFiltering) bs.Filter = filter;
+        }
         public ViewCollection ViewCollection { get; } = new ViewCollection();
         public EmbeddedNavigator EmbeddedNavigator { get; } = new EmbeddedNavigator();
 
@@ -578,6 +593,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
             if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
             if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
+            GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow;
             var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
             if (dgv.AutoSizeRowsMode != rows) dgv.AutoSizeRowsMode = rows;
         }
@@ -640,11 +656,12 @@ namespace DevExpress.XtraGrid.Views.Grid
             return column.DisplayFormat.Format(GetRowCellValue(rowHandle, column));
         }
 
-        /// <summary>Writes the value into the bound row and raises CellValueChanged for the field's column.</summary>
+        /// <summary>Writes the value into the bound row; a changed value raises CellValueChanged for the field's column.</summary>
         public void SetRowCellValue(int rowHandle, string fieldName, object value)
         {
             var item = GetRow(rowHandle);
             if (item == null) return;
+            object old = GetRowCellValue(rowHandle, fieldName);
             if (item is DataRowView drv)
             {
                 if (!drv.Row.Table.Columns.Contains(fieldName)) return;
@@ -657,6 +674,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 if (p == null || p.IsReadOnly) return;
                 p.SetValue(item, value);
             }
+            if (Convert.ToString(old) == Convert.ToString(GetRowCellValue(rowHandle, fieldName))) return;
             dirtyRow = rowHandle;
             if (dgv != null && rowHandle < dgv.Rows.Count) dgv.InvalidateRow(rowHandle);
             var col = Columns[fieldName];
@@ -704,7 +722,50 @@ namespace DevExpress.XtraGrid.Views.Grid
             }
             catch (Exception) { return false; }
         }
-        public void ShowPrintPreview() { }
+        /// <summary>Previews the rows as the grid shows them (filter and order included), one line per row, on
+        /// A4 pages; its button prints them where a printer is set up.</summary>
+        public void ShowPrintPreview()
+        {
+            var cols = Columns.Where(c => c.Visible).OrderBy(c => c.VisibleIndex).ToList();
+            var font = GridControl?.Font ?? Control.DefaultFont;
+            var flow = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, FlowDirection = FlowDirection.TopDown, WrapContents = false };
+            int row = 0;
+            do
+            {
+                var page = new Bitmap(827, 1169);
+                using (var g = Graphics.FromImage(page)) { g.Clear(Color.White); row = DrawPage(g, new Rectangle(60, 60, 707, 1049), cols, row, font); }
+                flow.Controls.Add(new PictureBox { Image = page, SizeMode = PictureBoxSizeMode.AutoSize, BorderStyle = BorderStyle.FixedSingle });
+            } while (row < RowCount);
+            var print = new Button { Text = "Imprimir", Dock = DockStyle.Top };
+            print.Click += (s, e) =>
+            {
+                var doc = new PrintDocument { DocumentName = ViewCaption };
+                if (!doc.PrinterSettings.IsValid) return;
+                int next = 0;
+                doc.PrintPage += (s2, e2) => { next = DrawPage(e2.Graphics, e2.MarginBounds, cols, next, font); e2.HasMorePages = next < RowCount; };
+                doc.Print();
+            };
+            using (var form = new Form { Text = ViewCaption, Size = new Size(880, Math.Min(900, Screen.PrimaryScreen.WorkingArea.Height)), StartPosition = FormStartPosition.CenterScreen })
+            {
+                form.Controls.Add(flow);
+                form.Controls.Add(print);
+                form.ShowDialog(GridControl?.FindForm());
+            }
+        }
+
+        int DrawPage(Graphics g, Rectangle bounds, List<GridColumn> cols, int row, Font font)
+        {
+            float y = bounds.Top, w = bounds.Width / (float)Math.Max(1, cols.Count), h = font.GetHeight(g) + 4;
+            void Line(Func<GridColumn, string> text, Font f)
+            {
+                for (int i = 0; i < cols.Count; i++)
+                    g.DrawString(text(cols[i]), f, Brushes.Black, new RectangleF(bounds.Left + i * w, y, w - 4, h));
+                y += h;
+            }
+            using (var bold = new Font(font, FontStyle.Bold)) Line(c => c.GetCaption(), bold);
+            for (; row < RowCount && y + h <= bounds.Bottom; row++) { int r = row; Line(c => GetRowCellDisplayText(r, c), font); }
+            return row;
+        }
 
     }
 
