@@ -93,8 +93,9 @@ public sealed class SqlEngine
 
     public bool HasDatabase(string database) => database.Equals("master", StringComparison.OrdinalIgnoreCase) || Store(database) != null;
 
-    /// <summary>Creates a store from its script: text columns compare case-insensitively, and
-    /// datetime columns keep dates as yyyy-MM-dd HH:mm:ss whatever form they are written in.</summary>
+    /// <summary>Creates a store from its script: text columns compare case-insensitively,
+    /// datetime columns keep dates as yyyy-MM-dd HH:mm:ss whatever form they are written in, and a
+    /// blank written to a datetime or whole-number column becomes 1900-01-01 or 0, as on SQL Server.</summary>
     static void Create(string path, string script)
     {
         script = Regex.Replace(script, @"CREATE\s+TABLE[^;]*", m => Regex.Replace(m.Value,
@@ -105,9 +106,11 @@ public sealed class SqlEngine
         Exec(c, script);
         foreach (var table in Tables(c, "main"))
         {
-            var dates = Pragma(c, "main", table).Where(x => IsDate(x.type)).Select(x => Quote(x.name)).ToList();
-            if (dates.Count == 0) continue;
-            string set = string.Join(", ", dates.Select(d => $"{d} = tsql_date({d})"));
+            var typed = Pragma(c, "main", table).Where(x => IsDate(x.type) || !x.key && Regex.IsMatch(x.type, @"^\s*(int|integer|bigint|smallint|tinyint|bit)\b", RegexOptions.IgnoreCase)).ToList();
+            if (typed.Count == 0) continue;
+            var dates = typed.Select(x => Quote(x.name)).ToList();
+            string set = string.Join(", ", typed.Select(x => IsDate(x.type) ? $"{Quote(x.name)} = tsql_date({Quote(x.name)})"
+                : $"{Quote(x.name)} = CASE WHEN trim({Quote(x.name)}) = '' THEN 0 ELSE {Quote(x.name)} END"));
             triggers.Add($"CREATE TRIGGER {Quote(table + "_dates_insert")} AFTER INSERT ON {Quote(table)} BEGIN UPDATE {Quote(table)} SET {set} WHERE rowid = NEW.rowid; END;");
             triggers.Add($"CREATE TRIGGER {Quote(table + "_dates_update")} AFTER UPDATE OF {string.Join(", ", dates)} ON {Quote(table)} BEGIN UPDATE {Quote(table)} SET {set} WHERE rowid = NEW.rowid; END;");
             triggers.Add($"UPDATE {Quote(table)} SET {set};");

@@ -44,7 +44,7 @@ public static class SqlFunctions
         c.CreateCollation("NOCASE", (x, y) => Inv.CompareInfo.Compare(x.TrimEnd(' '), y.TrimEnd(' '), CompareOptions.IgnoreCase));
         c.CreateFunction("like", (string pattern, object v) => Null(v) || pattern == null ? null : (object)Like(pattern, Text(v)), true);
         c.CreateFunction("tsql_getdate", () => FormatDate(DateTime.Now));
-        c.CreateFunction("tsql_date", (object v) => ParseDate(v, 0) is DateTime d ? FormatDate(d) : v, true);
+        c.CreateFunction("tsql_date", (object v) => ParseDate(v, 0) is DateTime d ? FormatDate(d) : v is string s && s.Trim() == "" ? FormatDate(new DateTime(1900, 1, 1)) : v, true);
         c.CreateFunction("tsql_len", (object v) => Null(v) ? null : (object)(long)Text(v).TrimEnd(' ').Length, true);
         c.CreateFunction("tsql_left", (object v, long n) => Null(v) ? null : Text(v)[..(int)Math.Min(n, Text(v).Length)], true);
         c.CreateFunction("tsql_right", (object v, long n) => Null(v) ? null : Text(v)[(int)Math.Max(0, Text(v).Length - n)..], true);
