@@ -37,7 +37,7 @@ Public Class PantallasTests
         nie.Checkmenor.Checked = True
         nie.txtRegistro.Text = ""
         Dim sinNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick())
-        nie.txtRegistro.Text = "03-1-2026"
+        nie.txtRegistro.Text = "03-2026-000001"
         Dim tipos As Integer = -1
         Dim conNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick(),
                                                   Sub(f) tipos = CType(f, PedirDatos).tipodoccombo.Items.Count)
@@ -53,11 +53,11 @@ Public Class PantallasTests
         Entrar().BtnBusquedaNIE.PerformClick()
         Dim busqueda As FormbusquedaNIE = My.Forms.FormbusquedaNIE
 
-        busqueda.TextBox1.Text = "1-2026"
+        busqueda.TextBox1.Text = "2026-000001"
         Dim numero As String = Nothing
         Dim existe As List(Of Form) = ConDialogos(Sub() busqueda.Button1.PerformClick(),
                                                   Sub(f) numero = CType(f, FormAsignaNIEBusqueda).Numeroant.Text)
-        busqueda.TextBox1.Text = "9-1999"
+        busqueda.TextBox1.Text = "1999-999999"
         Dim noExiste As List(Of Form) = ConDialogos(Sub() busqueda.Button1.PerformClick())
 
         Assert.IsType(Of FormAsignaNIEBusqueda)(existe.First())

@@ -71,13 +71,18 @@ Friend Module Programa
     Public Function ConDialogos(ByVal accion As Action, Optional ByVal alAbrir As Action(Of Form) = Nothing) As List(Of Form)
         Dim antes As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
         Dim abiertos As New List(Of Form)
+        Dim fallo As Exception = Nothing
         Dim reloj As New Timer With {.Interval = 300}
         AddHandler reloj.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If f.Modal AndAlso Not antes.Contains(f) AndAlso Not abiertos.Contains(f) Then
                         abiertos.Add(f)
-                        If alAbrir IsNot Nothing Then alAbrir(f)
+                        Try
+                            If alAbrir IsNot Nothing Then alAbrir(f)
+                        Catch ex As Exception
+                            fallo = If(fallo, ex)
+                        End Try
                         f.Close()
                     End If
                 Next
@@ -88,6 +93,7 @@ Friend Module Programa
         Finally
             reloj.Stop()
         End Try
+        If fallo IsNot Nothing Then Throw fallo
         Return abiertos
     End Function
 End Module
