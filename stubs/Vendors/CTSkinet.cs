@@ -35,6 +35,8 @@ namespace CTSkinet
         public CTSkinetCombo() { SetStyle(ControlStyles.SupportsTransparentBackColor, true); }
         public Color ItemColor { get; set; } = SystemColors.Highlight;
         public int StartIndex { get; set; }
+        // Mono's ComboBox hands its back colour on to an inner text box, which refuses Transparent.
+        protected override void OnBackColorChanged(System.EventArgs e) { if (BackColor.A == 255) base.OnBackColorChanged(e); }
 
         protected override void OnDrawItem(DrawItemEventArgs e)
         {
