@@ -21,4 +21,14 @@ Public Class InicioTests
         Assert.Equal("12345678Z", DelegacionesUSer.DNIUsusaio)
         Assert.Equal("1", DelegacionesUSer.NumDelegacion)
     End Sub
+
+    <Fact>
+    Public Sub Un_DNI_sin_delegacion_no_entra()
+        DelegacionesUSer.DNIUsusaio = Nothing
+        DelegacionesUSer.NumDelegacion = Nothing
+        Entrar("prueba-sin-alta.cer")
+
+        Assert.Null(DelegacionesUSer.DNIUsusaio)
+        Assert.Null(DelegacionesUSer.NumDelegacion)
+    End Sub
 End Class

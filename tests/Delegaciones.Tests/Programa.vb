@@ -9,10 +9,11 @@ Imports Delegacionesv2
 ''' </summary>
 Friend Module Programa
     ''' <summary>
-    ''' Throwaway self-signed certificates: CN "USUARIO DE PRUEBA - 12345678Z", and CN "PRUEBA
-    ''' USUARIO" with SERIALNUMBER "IDCES-12345678Z".
+    ''' Throwaway self-signed certificates: CN "USUARIO DE PRUEBA - 12345678Z", CN "PRUEBA
+    ''' USUARIO" with SERIALNUMBER "IDCES-12345678Z", and CN "USUARIO SIN ALTA - 99999999R" (a DNI
+    ''' that no delegation has).
     ''' </summary>
-    Public ReadOnly Certificados As String() = {"prueba.cer", "prueba-serialnumber.cer"}
+    Public ReadOnly Certificados As String() = {"prueba.cer", "prueba-serialnumber.cer", "prueba-sin-alta.cer"}
 
     Public Function Certificado(ByVal fichero As String) As X509Certificate2
         Return New X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, fichero))
@@ -20,7 +21,7 @@ Friend Module Programa
 
     ''' <summary>
     ''' Puts the test certificates into CurrentUser/My, opens the start form and accepts the one of
-    ''' the file.
+    ''' the file; a message it shows is dismissed.
     ''' </summary>
     Public Function Entrar(Optional ByVal fichero As String = "prueba.cer") As FormInicio
         LeerAjustes()
@@ -33,7 +34,7 @@ Friend Module Programa
         Dim inicio As FormInicio = My.Forms.FormInicio
         inicio.Show()
         inicio.comboBoxEditCert.SelectedItem = Certificado(fichero).GetNameInfo(X509NameType.SimpleName, False)
-        inicio.BtnAceptar.PerformClick()
+        ConDialogos(Sub() inicio.BtnAceptar.PerformClick())
         Return inicio
     End Function
 
