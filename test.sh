@@ -2,15 +2,20 @@
 # Builds everything and runs all tests (README: "Build and test").
 set -euo pipefail
 cd "$(dirname "$0")"
+export WORKDIR="$(pwd)/run/test"
+rm -rf "$WORKDIR"
 . ./scripts/env.sh
+trap stop_started EXIT; trap 'exit 1' INT TERM
 dotnet build Delegaciones.sln -nologo -v q -clp:ErrorsOnly
+stop_colegio
+if colegio_up; then echo "port 1433 is taken by another ColegioServer: stop it first" >&2; exit 1; fi
 start_colegio
 start_display
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 passed=0; failed=0; rc=0
 for dll in tests/Delegaciones.Tests/bin/Debug/net48/Delegaciones.Tests.dll tests/MelviNex.Tests/bin/Debug/net48/MelviNex.Tests.dll; do
   [ -f "$dll" ] || continue
-  out=$(cd "$WORKDIR" && mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
+  out=$(cd "$WORKDIR" && timeout 1200 mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
   echo "$out"
   t=$(grep -oP 'Total: \K[0-9]+' <<<"$out" | tail -1); f=$(grep -oP 'Failed: \K[0-9]+' <<<"$out" | tail -1); e=$(grep -oP 'Errors: \K[0-9]+' <<<"$out" | tail -1)
   passed=$((passed + ${t:-0} - ${f:-0})); failed=$((failed + ${f:-0} + ${e:-0}))
