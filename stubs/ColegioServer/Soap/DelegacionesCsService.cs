@@ -87,7 +87,7 @@ public class DelegacionesCsService
         if (f == null) return Array.Empty<byte>();
         var lines = SoapData.CaseLines(f);
         lines.Insert(0, "Destinatario: " + ficha.RESUMEN);
-        byte[] pdf = SoapData.Pdf("Documento " + documento, lines);
+        byte[] pdf = SoapData.Pdf("DOCUMENTO " + Path.GetFileNameWithoutExtension(documento).Replace('_', ' ').ToUpperInvariant(), lines);
         int anio = ficha.ANIO > 0 ? ficha.ANIO : DateTime.Now.Year;
         int clave = Convert.ToInt32(SoapData.Scalar("REGES", "SELECT MAX(CLAVEUNICA) FROM RegistroSalidaFicha") ?? 0) + 1;
         ficha.FICHERO = "S" + anio + clave.ToString("D6") + ".pdf";
@@ -95,7 +95,7 @@ public class DelegacionesCsService
         ficha.ANIO = anio;
         SoapData.StoreFile(ficha.FICHERO, pdf);
         var values = SoapData.Fields(ficha);
-        values["NumeroRegistro"] = "S/" + anio + "/" + clave.ToString("D6");
+        values["NumeroRegistro"] = "S-" + clave + "/" + anio;
         SoapData.Insert("REGES", "RegistroSalidaFicha", values);
         return pdf;
     }

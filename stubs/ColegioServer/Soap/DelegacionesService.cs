@@ -142,7 +142,7 @@ public class DelegacionesService
             byte[] content = Convert.FromBase64String(ff);
             int anio = ficha.Anio > 0 ? ficha.Anio : DateTime.Now.Year;
             int clave = Convert.ToInt32(SoapData.Scalar("REGES", "SELECT MAX(CLAVEUNICA) FROM RegistroEntradaFicha") ?? 0) + 1;
-            ficha.NumeroRegistro = "E/" + anio + "/" + clave.ToString("D6");
+            ficha.NumeroRegistro = "E-" + clave + "/" + anio;
             ficha.Fichero = "E" + anio + clave.ToString("D6") + ".pdf";
             ficha.Resumen = resumen;
             ficha.OficinaEnt = deleg;
