@@ -84,11 +84,11 @@ public static class SoapData
 
     private static string FileName(string name) => name.Trim().Split('\\', '/').Last();
 
-    /// <summary>The next FASIGNA number and its NIE: "03", the year (yy), the number in six digits.</summary>
+    /// <summary>The next FASIGNA number and its NIE: the year, "-", the number in six digits (as ConnAbog.Numero_NIE).</summary>
     public static (int Numero, string Nie) NewNie()
     {
         int numero = Convert.ToInt32(Scalar("CABOGADOS3", "SELECT MAX(NUMERO) FROM FASIGNA") ?? 0) + 1;
-        return (numero, "03" + DateTime.Now.ToString("yy") + numero.ToString("D6"));
+        return (numero, DateTime.Now.Year + "-" + numero.ToString("D6"));
     }
 
     public static byte[] Pdf(string title, IEnumerable<string> lines)
