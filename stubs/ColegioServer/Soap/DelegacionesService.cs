@@ -28,6 +28,7 @@ public class RegistroEntradaFicha
 public class DelegacionesService
 {
     private const string Ns = "http://bralenor.es/";
+
     /// <summary>The look-up tables the delegations copy: the name asked for, its database and table.</summary>
     private static readonly Dictionary<string, (string Db, string Table)> Tablas = new(StringComparer.OrdinalIgnoreCase)
     {
