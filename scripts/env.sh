@@ -3,6 +3,18 @@ export MONO_IOMAP=all
 ROOT=$(pwd)
 export WORKDIR="${WORKDIR:-$ROOT/run}"
 mkdir -p "$WORKDIR" "$ROOT/run"
+
+# The Windows paths the code reads and writes, under the working folder: MONO_IOMAP=all turns
+# backslashes into slashes but folds no case, so the case variants the code uses are links. The
+# templates PdfReader opens are also linked under their literal Windows names: it asks File.Exists
+# first, which IOMAP leaves unmapped.
+(cd "$WORKDIR" && mkdir -p c:/delegaciones/datos c:/delegaciones/tmp c:/Delegacionesv2/Delegacionesv2/Datos &&
+  ln -sfn c: C: && ln -sfn delegaciones c:/Delegaciones && ln -sfn datos c:/delegaciones/Datos &&
+  cp "$ROOT"/src/Delegacionesv2/Datos/{recibo,blank}.pdf c:/delegaciones/datos/ &&
+  cp "$ROOT/src/Delegacionesv2/Datos/escudo.png" c:/delegaciones/ &&
+  cp "$ROOT/src/MelviNex/Datos/Form_JG_CivilP1.pdf" c:/Delegacionesv2/Delegacionesv2/Datos/ &&
+  ln -sfn c:/delegaciones/datos/recibo.pdf 'c:\delegaciones\datos\recibo.pdf' &&
+  ln -sfn c:/Delegacionesv2/Delegacionesv2/Datos/Form_JG_CivilP1.pdf 'C:\Delegacionesv2\Delegacionesv2\Datos\Form_JG_CivilP1.pdf')
 COLEGIO_DLL="$ROOT/stubs/ColegioServer/bin/Debug/net10.0/ColegioServer.dll"
 PIDS="$ROOT/run"
 

@@ -60,4 +60,4 @@ INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('recibodepartamentocoordenadax', '
 INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('recibodepartamentocoordenaday', '735');
 INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('reciboresumencoordenadax', '80');
 INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('reciboresumencoordenaday', '700');
-INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('rutaescudo', 'c:\delegaciones\escudo.png');
+INSERT INTO PARAMETROS (CLAVE, VALOR) VALUES ('rutaescudo', 'c:/delegaciones/escudo.png');
