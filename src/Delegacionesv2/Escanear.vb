@@ -490,7 +490,7 @@ Public Class Escanear
         ' The compressed copy goes to a new temporary file and the source is left as it is.
         ' txtFichero then points at the copy, so Ver and a later Registrar use the compressed
         ' file.
-        Dim entrada As String = Replace(UCase(Path.GetTempPath & conn.nombreFicheroAleatorio() & ".PDF"), ".TMP", ".PDF")
+        Dim entrada As String = Path.GetTempPath & Replace(UCase(conn.nombreFicheroAleatorio() & ".PDF"), ".TMP", ".PDF")
         doc.Read(sourceFile)
 
         Using longan As ReduceSizeOperation = New ReduceSizeOperation(doc)

@@ -256,7 +256,7 @@ Public Class FormContColegiados
         Dim doc1 As String
         WebSupergoo.ABCpdf10.XSettings.InstallLicense("ABCPDF-LICENSE-KEY")
         Dim theDoc As WebSupergoo.ABCpdf10.Doc = New WebSupergoo.ABCpdf10.Doc
-        doc1 = Replace(UCase(System.IO.Path.GetTempPath & conn.nombreFicheroAleatorio & ".PDF"), ".TMP", ".PDF")
+        doc1 = System.IO.Path.GetTempPath & Replace(UCase(conn.nombreFicheroAleatorio & ".PDF"), ".TMP", ".PDF")
         theDoc.Read(doc)
         Using ro As WebSupergoo.ABCpdf10.Operations.ReduceSizeOperation = _
            New WebSupergoo.ABCpdf10.Operations.ReduceSizeOperation(theDoc)
