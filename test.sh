@@ -12,6 +12,7 @@ if colegio_up; then echo "port 1433 is taken by another ColegioServer: stop it f
 start_colegio
 start_display
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+export XDG_CONFIG_HOME="$WORKDIR/config"  # the tests' certificates go into a Mono store of their own
 passed=0; failed=0; rc=0
 for dll in tests/Delegaciones.Tests/bin/Debug/net48/Delegaciones.Tests.dll tests/MelviNex.Tests/bin/Debug/net48/MelviNex.Tests.dll; do
   [ -f "$dll" ] || continue
