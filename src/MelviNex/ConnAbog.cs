@@ -50,12 +50,13 @@ namespace MelviNex
         }
 
         // strSQL reads the last FASIGNA row; answers "NIE,NUMERO" of the next one: the number plus
-        // one, and the NIE of eleven characters the screens ask for, the year and that number.
+        // one, and the NIE of eleven characters the screens ask for: "03", the year's two digits
+        // and that number.
         public string Numero_NIE(string strSQL)
         {
             DataTable tabla = CreateDataSet(strSQL).Tables[0];
             int numero = tabla.Rows.Count > 0 ? Convert.ToInt32(tabla.Rows[0]["NUMERO"]) + 1 : 1;
-            return DateTime.Now.Year + "-" + numero.ToString("D6") + "," + numero;
+            return "03" + DateTime.Now.ToString("yy") + numero.ToString("D7") + "," + numero;
         }
 
         // The La Linea roster (14PG) of a month, one row per duty and place (Lugar) of its assistances.

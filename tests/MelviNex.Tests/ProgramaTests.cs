@@ -1,10 +1,13 @@
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.Diagnostics;
+using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Security.Cryptography.X509Certificates;
+using System.Threading;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using DevExpress.XtraGrid;
@@ -16,9 +19,11 @@ namespace MelviNex.Tests
     public class ProgramaTests : IDisposable
     {
         // In the test runner's domain the first SOAP client swaps the configuration for
-        // System.Web's, so the settings are read before.
+        // System.Web's, so the settings are read before. The program reads and writes dates as a
+        // Spanish system does.
         static ProgramaTests()
         {
+            CultureInfo.DefaultThreadCurrentCulture = Thread.CurrentThread.CurrentCulture = new CultureInfo("es-ES");
             foreach (Type t in new[] { typeof(ConnAbog), typeof(WsDelegacionesCs.Delegaciones), typeof(FASIGNAClase), typeof(TableAdapterBase) })
                 RuntimeHelpers.RunClassConstructor(t.TypeHandle);
         }
@@ -48,6 +53,100 @@ namespace MelviNex.Tests
             menu.Show();
             menu.Controls.OfType<SimpleButton>().Single(b => b.Text == opcion).PerformClick();
             return Application.OpenForms[Application.OpenForms.Count - 1];
+        }
+
+        // Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir,
+        // then closed. Returns the windows in the order they opened.
+        static List<Form> ConDialogos(Action accion, Action<Form> alAbrir = null)
+        {
+            List<Form> antes = Application.OpenForms.Cast<Form>().ToList();
+            List<Form> abiertos = new List<Form>();
+            System.Windows.Forms.Timer reloj = new System.Windows.Forms.Timer { Interval = 300 };
+            reloj.Tick += (s, e) =>
+            {
+                foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
+                    if (f.Modal && !antes.Contains(f) && !abiertos.Contains(f))
+                    {
+                        abiertos.Add(f);
+                        alAbrir?.Invoke(f);
+                        Console.WriteLine("DLG " + f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)?.GetValue(f));
+                        f.Close();
+                    }
+            };
+            reloj.Start();
+            try { accion(); }
+            finally { reloj.Stop(); }
+            return abiertos;
+        }
+
+        // Fills what a new NIE needs: the required fields and the address and court.
+        static void Rellena(Form f)
+        {
+            Control<LookUpEdit>(f, "comboMateria").EditValue = "P";
+            Control<LookUpEdit>(f, "Combotipodoc").EditValue = "1";
+            Control<TextEdit>(f, "TextNombre").Text = "LUIS";
+            Control<TextEdit>(f, "TextApellido1").Text = "MARTIN";
+            Control<RadioGroup>(f, "RadioSExo").SelectedIndex = 0;
+            Control<RadioGroup>(f, "RadioRegeco").SelectedIndex = 0;
+            Control<TextEdit>(f, "texNunintFam").Text = "1";
+            Control<TextEdit>(f, "TextPais").Text = "ESP";
+            Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
+            Control<TextEdit>(f, "TextTribunal").Text = "901";
+            Control<TextEdit>(f, "TextTipoVia").Text = "CL";
+            Control<TextEdit>(f, "TextVia").Text = "REAL";
+            Control<TextEdit>(f, "TextNumvia").Text = "3";
+            Control<TextEdit>(f, "TextCP").Text = "11201";
+            Control<TextEdit>(f, "TextLetrado").Text = "101";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
+        }
+
+        static DataRow Fasigna(string nie)
+        {
+            DataTable t = new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FASIGNA WHERE REGISTRO = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0];
+            return t.Rows.Count > 0 ? t.Rows[0] : null;
+        }
+
+        [Fact]
+        public void AltaDeNieLoGuardaConSuNumeroYLaPeticion()
+        {
+            Form f = Abre("Alta de NIE");
+            Rellena(f);
+            Control<CheckEdit>(f, "CheckAUto").Checked = true;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick());
+            string nie = Control<TextEdit>(f, "TextNIE").Text;
+            Assert.IsType<FormMessageBox>(Assert.Single(dialogos));
+            Assert.Equal(11, nie.Length);
+            DataRow fila = Fasigna(nie);
+            Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
+            Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
+            Assert.Equal(1, new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0].Rows.Count);
+        }
+
+        [Fact]
+        public void AltaDeNieSinLosDatosObligatoriosAvisaYNoGuarda()
+        {
+            Form f = Abre("Alta de NIE");
+            Rellena(f);
+            Control<TextEdit>(f, "TextApellido1").Text = "";
+            Control<CheckEdit>(f, "CheckAUto").Checked = true;
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick()));
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+        }
+
+        [Fact]
+        public void ConsultaDeNieGuardaLoModificado()
+        {
+            Form f = Abre("Consulta de NIE");
+            Control<TextBox>(f, "TextBusNIE").Text = "03260000001";
+            Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
+            Control<SimpleButton>(f, "BtnModificar").PerformClick();
+            Control<TextEdit>(f, "texNunintFam").Text = "2";
+            Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 1;
+            Control<TextBox>(f, "TextObserva").Text = "CAMBIO DE DOMICILIO";
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
+            Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("03260000001")["OBSERVA"]);
+            Assert.False(Control<SimpleButton>(f, "BtnAceptar").Enabled);
         }
 
         [Fact]
@@ -87,7 +186,7 @@ namespace MelviNex.Tests
         public void ConsultaDeNieMuestraElExpediente()
         {
             Form f = Abre("Consulta de NIE");
-            Control<TextBox>(f, "TextBusNIE").Text = "2026-000001";
+            Control<TextBox>(f, "TextBusNIE").Text = "03260000001";
             Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
             Assert.Equal("1", Control<TextEdit>(f, "TextNumero").Text);
         }
@@ -175,7 +274,7 @@ namespace MelviNex.Tests
             int ultimo = Convert.ToInt32(c.CreateDataSet("SELECT MAX(NUMERO) FROM CABOGADOS3.dbo.FASIGNA").Tables[0].Rows[0][0]);
             string[] nie = c.Numero_NIE("Select top 1 * from Cabogados3.dbo.FASIGNA order by numero desc").Split(',');
             Assert.Equal((ultimo + 1).ToString(), nie[1]);
-            Assert.Equal(DateTime.Now.Year + "-" + (ultimo + 1).ToString("D6"), nie[0]);
+            Assert.Equal("03" + DateTime.Now.ToString("yy") + (ultimo + 1).ToString("D7"), nie[0]);
             Assert.Equal(11, nie[0].Length);
         }
 

@@ -88,7 +88,7 @@ public static class SoapData
     public static (int Numero, string Nie) NewNie()
     {
         int numero = Convert.ToInt32(Scalar("CABOGADOS3", "SELECT MAX(NUMERO) FROM FASIGNA") ?? 0) + 1;
-        return (numero, "03" + DateTime.Now.ToString("yy") + numero.ToString("D6"));
+        return (numero, "03" + DateTime.Now.ToString("yy") + numero.ToString("D7"));
     }
 
     public static byte[] Pdf(string title, IEnumerable<string> lines)
