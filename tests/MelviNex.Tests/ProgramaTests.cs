@@ -136,9 +136,7 @@ namespace MelviNex.Tests
         [Fact]
         public void ConsultaDeNieGuardaLoModificado()
         {
-            Form f = Abre("Consulta de NIE");
-            Control<TextBox>(f, "TextBusNIE").Text = "03260000001";
-            Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
+            Form f = Consulta("03260000001");
             Control<SimpleButton>(f, "BtnModificar").PerformClick();
             Control<TextEdit>(f, "texNunintFam").Text = "2";
             Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
@@ -147,6 +145,76 @@ namespace MelviNex.Tests
             Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
             Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("03260000001")["OBSERVA"]);
             Assert.False(Control<SimpleButton>(f, "BtnAceptar").Enabled);
+        }
+
+        static Form Consulta(string nie)
+        {
+            Form f = Abre("Consulta de NIE");
+            Control<TextBox>(f, "TextBusNIE").Text = nie;
+            Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
+            return f;
+        }
+
+        [Fact]
+        public void ImprimirDaLaCartaDelDefendidoYLaRegistraDeSalida()
+        {
+            Control<SimpleButton>(Consulta("03260000002"), "BtnImprimir").PerformClick();
+            VisorPDF2 visor = Assert.Single(Application.OpenForms.OfType<VisorPDF2>());
+            Assert.Equal(1, visor.visor1.PageCount);
+            DataTable salida = new ConnAbog().CreateDataSet("SELECT RESUMEN, FICHERO FROM REGES.dbo.RegistroSalidaFicha WHERE EXPNIE = '03260000002'").Tables[0];
+            Assert.Equal("DEFENDIDO", Assert.Single(salida.Rows.Cast<DataRow>())["RESUMEN"]);
+        }
+
+        static void DobleClic(Control c)
+        {
+            c.GetType().GetMethod("OnDoubleClick", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { EventArgs.Empty });
+        }
+
+        [Fact]
+        public void ElTribunalSeEligeEnSuLista()
+        {
+            Form f = Abre("Alta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnTRibunal").PerformClick(), d =>
+            {
+                DataGridView lista = d.Controls.OfType<DataGridView>().Single();
+                lista.CurrentCell = lista.Rows.Cast<DataGridViewRow>().Single(r => r.Cells[0].Value.ToString() == "902").Cells[0];
+                DobleClic(lista);
+            });
+            Assert.Equal("902", Control<TextEdit>(f, "TextTribunal").Text);
+            Assert.Equal("JUZGADO DE PRIMERA INSTANCIA 1 ALGECIRAS", Control<LabelControl>(f, "LblTribunal").Text);
+        }
+
+        [Fact]
+        public void ElLetradoSeBuscaPorSuNombre()
+        {
+            Form f = Abre("Alta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnAbogado").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "MARTIN";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("102", Control<TextEdit>(f, "TextLetrado").Text);
+            Assert.Equal("MARTIN DIAZ, LUCIA", Control<LabelControl>(f, "LblLetrado").Text);
+        }
+
+        [Fact]
+        public void ElRepresentanteSeAnadeAlNieConSuPeticionDeDatos()
+        {
+            Form f = Consulta("03260000002");
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnRepresentante").PerformClick(), d =>
+            {
+                Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "1";
+                Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue = "T";
+                Control<TextEdit>(d, "texDNI").Text = "12345678Z";
+                Control<TextEdit>(d, "texApe1").Text = "lopez";
+                Control<TextEdit>(d, "textNom").Text = "ana";
+                Control<CheckEdit>(d, "checkAuto").Checked = true;
+                Control<SimpleButton>(d, "BtnAñadir").PerformClick();
+            });
+            Assert.IsType<FormRepresentante>(Assert.Single(dialogos));
+            ConnAbog c = new ConnAbog();
+            Assert.Equal("LOPEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAREPRESENTANTELEGAL WHERE NUMERO = 2").Tables[0].Rows[0][0]);
+            Assert.Equal("12345678Z", c.CreateDataSet("SELECT DEFENDIDONIF FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = '03260000002'").Tables[0].Rows[0][0]);
         }
 
         [Fact]
