@@ -465,6 +465,8 @@ namespace MelviNex
             // The form is cleared before it is refilled, so fields from the previous row cannot
             // leak into this one.
             DataRow row = (sender as GridView).GetDataRow(e.FocusedRowHandle);
+            // No row is focused once the last one leaves the grid.
+            if (row == null) return;
             limipiar();
             cargatxt(row);
             // A null PDF cell throws here, after the text fields are already loaded.

@@ -47,9 +47,9 @@ namespace MelviNex.Tests
         }
 
         // Opens a menu entry of the delegation whose base data has cases, requests and rosters.
-        static Form Abre(string opcion)
+        static Form Abre(string opcion, string delegacion = "9")
         {
-            FormMenuP menu = new FormMenuP("12345678Z", "9");
+            FormMenuP menu = new FormMenuP("12345678Z", delegacion);
             menu.Show();
             menu.Controls.OfType<SimpleButton>().Single(b => b.Text == opcion).PerformClick();
             return Application.OpenForms[Application.OpenForms.Count - 1];
@@ -69,7 +69,7 @@ namespace MelviNex.Tests
                     {
                         abiertos.Add(f);
                         alAbrir?.Invoke(f);
-                        Console.WriteLine("DLG " + f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)?.GetValue(f));
+                        Console.WriteLine("DLG " + f.GetType().Name + " " + f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)?.GetValue(f));
                         f.Close();
                     }
             };
@@ -215,6 +215,52 @@ namespace MelviNex.Tests
             ConnAbog c = new ConnAbog();
             Assert.Equal("LOPEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAREPRESENTANTELEGAL WHERE NUMERO = 2").Tables[0].Rows[0][0]);
             Assert.Equal("12345678Z", c.CreateDataSet("SELECT DEFENDIDONIF FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = '03260000002'").Tables[0].Rows[0][0]);
+        }
+
+        static DataTable Mensajes(string tipo)
+        {
+            return new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE TIPO = @tipo", new System.Data.SqlClient.SqlParameter("@tipo", tipo)).Tables[0];
+        }
+
+        [Fact]
+        public void LaPeticionSeVeYAlAprobarlaHaceSuNieYAvisaAlLetrado()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)Control<GridControl>(f, "gridControlWeb").MainView;
+            int pendientes = vista.RowCount;
+            Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(f, "pdfViewer1").PageCount);
+            int sms = Mensajes("SMS").Rows.Count;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d =>
+            {
+                if (d is FormCivilPenal civilPenal) civilPenal.RadioMareria.SelectedIndex = 1;
+                d.DialogResult = d is FormCivilPenal ? DialogResult.OK : DialogResult.Yes;
+            });
+            Assert.Equal(3, dialogos.Count);
+            DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 1").Tables[0].Rows[0];
+            Assert.Equal("A", peticion["APROBADODENEGADO"]);
+            DataRow nie = Fasigna(peticion["REGISTRO"].ToString());
+            Assert.Equal("SANZ", nie["DEFENDIDOAPE1"]);
+            Assert.Equal("P+5", nie["MATERIA"]);
+            Assert.Equal(sms + 1, Mensajes("SMS").Rows.Count);
+            Assert.Equal(pendientes - 1, vista.RowCount);
+        }
+
+        [Fact]
+        public void DenegarUnaPeticionGuardaElMotivoYAvisaAlLetrado()
+        {
+            Form f = Abre("Peticiones de NIE por internet", "1");
+            int correos = Mensajes("EMAIL").Rows.Count;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnDenegar").PerformClick(), d =>
+            {
+                TextBox motivo = d.Controls.OfType<TextBox>().SingleOrDefault();
+                if (motivo != null) motivo.Text = "NO CONSTA LA ASISTENCIA";
+                d.DialogResult = motivo != null ? DialogResult.OK : DialogResult.Yes;
+            });
+            Assert.Equal(3, dialogos.Count);
+            DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 2").Tables[0].Rows[0];
+            Assert.Equal("D", peticion["APROBADODENEGADO"]);
+            Assert.Equal("NO CONSTA LA ASISTENCIA", peticion["CAUSADENEGACION"]);
+            Assert.Equal(correos + 1, Mensajes("EMAIL").Rows.Count);
         }
 
         [Fact]
