@@ -306,7 +306,7 @@ namespace MelviNex.Tests
         }
 
         [Fact]
-        public void DesignacionesListaLosExpedientesDelPeriodo()
+        public void DesignacionesListaLosExpedientesDelPeriodoYJuntaSusCartasAlJuzgado()
         {
             Form f = Abre("Designaciones");
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
@@ -314,6 +314,8 @@ namespace MelviNex.Tests
             Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 0;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+            Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
+            Assert.Equal(1, Assert.Single(Application.OpenForms.OfType<VisorPDF2>()).visor1.PageCount);
         }
 
         [Theory]
