@@ -66,3 +66,18 @@ INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strA
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
   VALUES (1, 'SANZ', 'LOPEZ', 'CARLOS', 'P', 'H', 'J', '1', '66666666Q', '', '2026-12-01');
+-- La Linea's roster by place (14PG, ConnAbog.listaLaLinea): its list, a duty and its assistances.
+INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
+  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14PG', 'LA LINEA POR LUGAR', 2, 1, 1, 1, 1);
+INSERT INTO tblGuardiasLetrados (strPartidoCyrobex, intSecuencia, idLetrado, strTelefono, strMovil,
+  blnAgosto, intContAsistencias, intContRechazadasTelefono, intContRechazadas, dtmFechaAlta)
+  VALUES ('14PG', 1, 103, '956000103', '600000103', 0, 2, 0, 0, '2026-01-01');
+INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
+  idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
+  VALUES (1, 2, '14PG', '202612', '2026-12-05', 103, 1, 0, 2);
+INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
+  strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
+  VALUES (3, 'ROMERO', 'VIDAL', 'LUIS', 'G', 'H', 'J', '1', '99999999R', '', '2026-12-05');
+INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
+  strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
+  VALUES (3, 'NUÑEZ', 'CANO', 'EVA', 'G', 'M', 'P', '1', '10000000X', '', '2026-12-05');

@@ -56,7 +56,7 @@ namespace MelviNex.Tests
         }
 
         // Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir,
-        // then closed. Returns the windows in the order they opened.
+        // then closed, out of the timer's tick so that a window alAbrir opens is seen too. Returns the windows in the order they opened.
         static List<Form> ConDialogos(Action accion, Action<Form> alAbrir = null)
         {
             List<Form> antes = Application.OpenForms.Cast<Form>().ToList();
@@ -68,9 +68,8 @@ namespace MelviNex.Tests
                     if (f.Modal && !antes.Contains(f) && !abiertos.Contains(f))
                     {
                         abiertos.Add(f);
-                        alAbrir?.Invoke(f);
                         Console.WriteLine("DLG " + f.GetType().Name + " " + f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)?.GetValue(f));
-                        f.Close();
+                        f.BeginInvoke((Action)(() => { alAbrir?.Invoke(f); f.Close(); }));
                     }
             };
             reloj.Start();
@@ -261,6 +260,74 @@ namespace MelviNex.Tests
             Assert.Equal("D", peticion["APROBADODENEGADO"]);
             Assert.Equal("NO CONSTA LA ASISTENCIA", peticion["CAUSADENEGACION"]);
             Assert.Equal(correos + 1, Mensajes("EMAIL").Rows.Count);
+        }
+
+        // Looks for a district's duties of a month as the user does: district, year, month, Buscar.
+        static Form Guardias(string opcion, string partido, int mes)
+        {
+            Form f = Abre(opcion);
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = partido;
+            Control<ComboBoxEdit>(f, "comboBoxEditAno").SelectedItem = 2026;
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = mes - 1;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            return f;
+        }
+
+        [Fact]
+        public void ListasDeGuardiasAnadeUnaGuardiaEImprimeElMes()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            GridControl lista = Control<GridControl>(f, "gridControl1");
+            int antes = Filas(lista.DataSource);
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
+            {
+                Control<DateEdit>(d, "dateEditFecha").EditValue = new DateTime(2026, 12, 20);
+                Control<TextEdit>(d, "textLetrado").Text = "101";
+                Control<SimpleButton>(d, "BtnAceptar").PerformClick();
+            });
+            Assert.Equal(antes + 1, Filas(lista.DataSource));
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+        }
+
+        [Fact]
+        public void UnLetradoDeOtraListaNoTieneGuardia()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            int antes = Filas(Control<GridControl>(f, "gridControl1").DataSource);
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
+            {
+                if (!(d is FormAltaGuardia)) return;
+                Control<TextEdit>(d, "textLetrado").Text = "103";
+                Control<SimpleButton>(d, "BtnAceptar").PerformClick();
+            });
+            Assert.Equal(2, dialogos.Count);
+            Assert.Equal(antes, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+        }
+
+        [Fact]
+        public void LaGuardiaRecibeUnaAsistencia()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton2").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "TxtApe1").Text = "Peña";
+                Control<TextEdit>(d, "Txtnombre").Text = "Rosa";
+                Control<ComboBoxEdit>(d, "comboBoxEditEspec").SelectedIndex = 0;
+                Control<RadioGroup>(d, "RadioSExo").SelectedIndex = 1;
+                Control<RadioGroup>(d, "radioGroupLugar").SelectedIndex = 0;
+                Control<LookUpEdit>(d, "Combotipodoc").EditValue = "1";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            DataTable asistencias = (DataTable)Control<GridControl>(f, "gridControlAsis").DataSource;
+            Assert.Contains(asistencias.Rows.Cast<DataRow>(), r => r["strApellido1"].ToString() == "PENA" && r["strEspecialidad"].ToString() == "G");
+        }
+
+        [Fact]
+        public void LaLineaListaCadaGuardiaPorLugar()
+        {
+            Form f = Guardias("Listas de guardias", "14PG", 12);
+            DataTable lista = (DataTable)Control<GridControl>(f, "gridControl1").DataSource;
+            Assert.Equal(new[] { "J", "P" }, lista.Rows.Cast<DataRow>().Select(r => r["Lugar"].ToString()).OrderBy(l => l));
         }
 
         [Fact]
