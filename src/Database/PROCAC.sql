@@ -81,3 +81,7 @@ INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strN
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
   VALUES (3, 'NUÑEZ', 'CANO', 'EVA', 'G', 'M', 'P', '1', '10000000X', '', '2026-12-05');
+-- The same lawyer on La Linea's other duty (14PV) the next day: FormListasTrimestre lists both.
+INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
+  idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
+  VALUES (1, 2, '14PV', '202612', '2026-12-06', 103, 1, 0, 0);

@@ -331,6 +331,41 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void TodasLasGuardiasBuscaElMesEImprime()
+        {
+            Form f = Guardias("Listas de guardias (todas)", "9", 12);
+            Assert.Contains(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>(), r => r["NOMBRE"].ToString() == "MARTIN DIAZ, LUCIA");
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+        }
+
+        [Fact]
+        public void LetradosPorPartidoMuestraLaListaYSuVistaPrevia()
+        {
+            Form f = Abre("Letrados por partido");
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = "9";
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Equal(2, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+            string[] lineas = Application.OpenForms.Cast<Form>().Single(v => v.Text == "Vista previa").Controls.OfType<TextBox>().Single().Lines;
+            Assert.Contains(lineas, l => l.Contains("GOMEZ SANCHEZ, ANTONIO"));
+            Assert.Contains(lineas, l => l.Contains("MARTIN DIAZ, LUCIA"));
+        }
+
+        [Fact]
+        public void ElTrimestreSenalaAlLetradoDeGuardiaDosDiasSeguidos()
+        {
+            Form f = Abre("Listas por trimestre");
+            Control<ComboBoxEdit>(f, "comboBoxEditAno").Text = "2026";
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 3;
+            Control<ComboBoxEdit>(f, "comboPartido").SelectedIndex = 1;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            DataRow repetida = Assert.Single(((DataTable)Control<GridControl>(f, "gridRepe").DataSource).Rows.Cast<DataRow>());
+            Assert.Equal("14PV", repetida["Partido_DUP"]);
+            Assert.Equal("14PG", repetida["Partido"]);
+            Assert.Equal("05/12/2026", repetida["FECHA"]);
+        }
+
+        [Fact]
         public void ElCertificadoDelUsuarioEntraAlMenu()
         {
             const string nombre = "PRUEBA PRUEBA USUARIO - 12345678Z";
