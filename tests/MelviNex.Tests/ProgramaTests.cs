@@ -164,9 +164,10 @@ namespace MelviNex.Tests
             Assert.Equal("DEFENDIDO", Assert.Single(salida.Rows.Cast<DataRow>())["RESUMEN"]);
         }
 
-        static void DobleClic(Control c)
+        // Raises a mouse event (OnClick, OnDoubleClick) of a control as a click of the user does.
+        static void Raton(Control c, string evento)
         {
-            c.GetType().GetMethod("OnDoubleClick", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { EventArgs.Empty });
+            c.GetType().GetMethod(evento, System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { EventArgs.Empty });
         }
 
         [Fact]
@@ -177,7 +178,7 @@ namespace MelviNex.Tests
             {
                 DataGridView lista = d.Controls.OfType<DataGridView>().Single();
                 lista.CurrentCell = lista.Rows.Cast<DataGridViewRow>().Single(r => r.Cells[0].Value.ToString() == "902").Cells[0];
-                DobleClic(lista);
+                Raton(lista, "OnDoubleClick");
             });
             Assert.Equal("902", Control<TextEdit>(f, "TextTribunal").Text);
             Assert.Equal("JUZGADO DE PRIMERA INSTANCIA 1 ALGECIRAS", Control<LabelControl>(f, "LblTribunal").Text);
@@ -363,6 +364,20 @@ namespace MelviNex.Tests
             Assert.Equal("14PV", repetida["Partido_DUP"]);
             Assert.Equal("14PG", repetida["Partido"]);
             Assert.Equal("05/12/2026", repetida["FECHA"]);
+        }
+
+        [Fact]
+        public void ColegiadosBuscaAlLetradoPorSuNombre()
+        {
+            Form f = Abre("Colegiados");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNombre").PerformClick(), d =>
+            {
+                GridControl lista = Control<GridControl>(d, "gridControl1");
+                DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)lista.MainView;
+                vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CODIGO").ToString() == "103");
+                Raton(lista, "OnClick");
+            });
+            Assert.Equal("RUIZ MORENO, PEDRO", Control<TextEdit>(f, "textEditNomComp").Text);
         }
 
         [Fact]
