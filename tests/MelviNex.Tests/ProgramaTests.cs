@@ -68,7 +68,6 @@ namespace MelviNex.Tests
                     if (f.Modal && !antes.Contains(f) && !abiertos.Contains(f))
                     {
                         abiertos.Add(f);
-                        Console.WriteLine("DLG " + f.GetType().Name + " " + f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)?.GetValue(f));
                         f.BeginInvoke((Action)(() => { alAbrir?.Invoke(f); f.Close(); }));
                     }
             };
@@ -378,6 +377,29 @@ namespace MelviNex.Tests
                 Raton(lista, "OnClick");
             });
             Assert.Equal("RUIZ MORENO, PEDRO", Control<TextEdit>(f, "textEditNomComp").Text);
+        }
+
+        [Fact]
+        public void UnNieSeBuscaPorElDocumentoDelDefendido()
+        {
+            Form f = Abre("Consulta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNIE").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "22222222J";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("03260000002", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("LOPEZ", Control<TextEdit>(f, "TextApellido1").Text);
+        }
+
+        [Fact]
+        public void UnNieQueNoExisteSeAvisaYDejaLaFichaEnBlanco()
+        {
+            Form f = Consulta("03260000001");
+            Control<TextBox>(f, "TextBusNIE").Text = "03269999999";
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick()));
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.False(Control<TextEdit>(f, "TextApellido1").Properties.ReadOnly);
         }
 
         [Fact]
