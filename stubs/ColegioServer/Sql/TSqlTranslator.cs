@@ -146,7 +146,7 @@ public static class TSqlTranslator
             for (int k = i - 1; k >= 0 && select < 0; k--)
             {
                 if (t[k].Is(")")) depth++;
-                else if (t[k].Is("(") && --depth < 0) break;
+                else if (t[k].Is("(") && --depth < 0 || depth == 0 && (t[k].Is("UNION") || t[k].Is("EXCEPT") || t[k].Is("INTERSECT"))) break;
                 else if (depth == 0 && t[k].Is("FROM")) from = k;
                 else if (depth == 0 && t[k].Is("SELECT")) select = k;
             }
@@ -404,7 +404,7 @@ public static class TSqlTranslator
         var condition = new List<Token>();
         int r0 = 0;
         bool joined = false;
-        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("JOIN") || rest[r0].Is(",")))
+        while (r0 < rest.Count && (rest[r0].Kind == TokenKind.Space || rest[r0].Is("INNER") || rest[r0].Is("CROSS") || rest[r0].Is("JOIN") || rest[r0].Is(",")))
             joined |= rest[r0++].Kind != TokenKind.Space;
         if (table != Next(t, from) || !joined) return;
         var sources = new List<Token>();
