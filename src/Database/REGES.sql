@@ -38,7 +38,7 @@ INSERT INTO RegistroEntradaFicha (NumeroRegistro, FechaCaptura, OficinaEnt, DepE
   '2026-12-03', 'peticion2.pdf', 'SOLICITUD NIE INTERNET', 2026);
 -- The designation letter to the court (TipoDocumento 22) of the base case 2026-000001.
 INSERT INTO RegistroSalidaFicha (NumeroRegistro, FechaCaptura, TipoDocumento, DNI, ApeNom, EXPNIE,
-  FICHERO, RESUMEN, ANIO) VALUES ('S/2026/000001', '2026-11-02', '22', '11111111H',
+  FICHERO, RESUMEN, ANIO) VALUES ('S-1/2026', '2026-11-02', '22', '11111111H',
   'PEREZ GARCIA, JUAN', '2026-000001', 'designacion1_juzgado.pdf', 'JUZGADO', 2026);
 
 -- The web services' own tables (stubs/ColegioServer/Soap).

@@ -156,7 +156,7 @@ namespace MelviNex.Tests
         [Fact]
         public void ImprimirDaLaCartaDelDefendidoYLaRegistraDeSalida()
         {
-            Control<SimpleButton>(Consulta("03260000002"), "BtnImprimir").PerformClick();
+            ConCertificado(() => Control<SimpleButton>(Consulta("03260000002"), "BtnImprimir").PerformClick());
             VisorPDF2 visor = Assert.Single(Application.OpenForms.OfType<VisorPDF2>());
             Assert.Equal(1, visor.visor1.PageCount);
             DataTable salida = new ConnAbog().CreateDataSet("SELECT RESUMEN, FICHERO FROM REGES.dbo.RegistroSalidaFicha WHERE EXPNIE = '03260000002'").Tables[0];
@@ -402,30 +402,40 @@ namespace MelviNex.Tests
             Assert.False(Control<TextEdit>(f, "TextApellido1").Properties.ReadOnly);
         }
 
-        [Fact]
-        public void ElCertificadoDelUsuarioEntraAlMenu()
+        const string Usuario = "PRUEBA PRUEBA USUARIO - 12345678Z";
+
+        // Runs accion with the user's certificate in the store, as after the log-in.
+        static void ConCertificado(Action accion)
         {
-            const string nombre = "PRUEBA PRUEBA USUARIO - 12345678Z";
             string cer = Path.Combine(Path.GetTempPath(), "melvinex-prueba.cer");
-            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + nombre + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
+            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + Usuario + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
             X509Certificate2 certificado = new X509Certificate2(cer);
             X509Store store = new X509Store(StoreName.My, StoreLocation.CurrentUser);
             store.Open(OpenFlags.ReadWrite);
             store.Add(certificado);
             try
             {
-                FormMenuInicio inicio = new FormMenuInicio();
-                inicio.Show();
-                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = nombre;
-                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
-                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
-                Assert.False(inicio.Visible);
+                accion();
             }
             finally
             {
                 store.Remove(certificado);
                 store.Close();
             }
+        }
+
+        [Fact]
+        public void ElCertificadoDelUsuarioEntraAlMenu()
+        {
+            ConCertificado(() =>
+            {
+                FormMenuInicio inicio = new FormMenuInicio();
+                inicio.Show();
+                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = Usuario;
+                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
+                Assert.False(inicio.Visible);
+            });
         }
 
         [Fact]
