@@ -34,7 +34,7 @@ namespace MelviNex.Tests
                 f.Dispose();
         }
 
-        static T Control<T>(Form f, string nombre) where T : Control
+        static T Control<T>(Control f, string nombre) where T : Control
         {
             return (T)f.Controls.Find(nombre, true).Single();
         }
@@ -170,6 +170,16 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void LasSalidasDelNieSeVenEnElVisor()
+        {
+            Form f = Consulta("2026-000001");
+            GridControl salidas = Control<GridControl>(f, "gridControlSal");
+            Assert.Equal("designacion1_juzgado.pdf", Assert.Single(((DataTable)salidas.DataSource).Rows.Cast<DataRow>())["FICHERO"]);
+            Raton(salidas, "OnClick");
+            Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(Control<Control>(f, "visor2"), "pdfViewer1").PageCount);
+        }
+
+        [Fact]
         public void ElTribunalSeEligeEnSuLista()
         {
             Form f = Abre("Alta de NIE");
@@ -242,6 +252,17 @@ namespace MelviNex.Tests
             Assert.Equal("P+5", nie["MATERIA"]);
             Assert.Equal(sms + 1, Mensajes("SMS").Rows.Count);
             Assert.Equal(pendientes - 1, vista.RowCount);
+        }
+
+        [Fact]
+        public void ElHistoricoListaLasPeticionesDeLasFechas()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            Control<DateEdit>(f, "dateEditInit").EditValue = new DateTime(2026, 12, 2);
+            Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
+            Control<SimpleButton>(f, "BtnHisto").PerformClick();
+            DataTable lista = (DataTable)Control<GridControl>(f, "gridControlWeb").DataSource;
+            Assert.Equal(new[] { "MORA", "VEGA" }, lista.Rows.Cast<DataRow>().Select(r => r["DEFENDIDOAPE1"].ToString()).OrderBy(a => a));
         }
 
         [Fact]
