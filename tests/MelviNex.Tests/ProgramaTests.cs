@@ -170,6 +170,22 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void UnNieNuevoDelMismoDefendidoConservaSusDatos()
+        {
+            Form f = Consulta("03260000002");
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d => d.DialogResult = DialogResult.Yes);
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+            Control<TextEdit>(f, "texNunintFam").Text = "3";
+            Control<TextBox>(f, "TextPretension").Text = "MODIFICACION DE MEDIDAS";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
+            Control<RadioGroup>(f, "RadioRegeco").SelectedIndex = 1;
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick(), d => d.DialogResult = DialogResult.Yes);
+            DataRow nuevo = Fasigna(Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("22222222J", nuevo["DEFENDIDONIF"]);
+            Assert.Equal("MODIFICACION DE MEDIDAS", nuevo["PRETENSION"]);
+        }
+
+        [Fact]
         public void LasSalidasDelNieSeVenEnElVisor()
         {
             Form f = Consulta("2026-000001");
