@@ -9,10 +9,11 @@ Imports Delegacionesv2
 ''' </summary>
 Friend Module Programa
     ''' <summary>
-    ''' Throwaway self-signed certificates: CN "USUARIO DE PRUEBA - 12345678Z", and CN "PRUEBA
-    ''' USUARIO" with SERIALNUMBER "IDCES-12345678Z".
+    ''' Throwaway self-signed certificates: CN "USUARIO DE PRUEBA - 12345678Z", CN "PRUEBA
+    ''' USUARIO" with SERIALNUMBER "IDCES-12345678Z", and CN "USUARIO SIN ALTA - 99999999R" (a DNI
+    ''' that no delegation has).
     ''' </summary>
-    Public ReadOnly Certificados As String() = {"prueba.cer", "prueba-serialnumber.cer"}
+    Public ReadOnly Certificados As String() = {"prueba.cer", "prueba-serialnumber.cer", "prueba-sin-alta.cer"}
 
     Public Function Certificado(ByVal fichero As String) As X509Certificate2
         Return New X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, fichero))
@@ -20,7 +21,7 @@ Friend Module Programa
 
     ''' <summary>
     ''' Puts the test certificates into CurrentUser/My, opens the start form and accepts the one of
-    ''' the file.
+    ''' the file; a message it shows is dismissed.
     ''' </summary>
     Public Function Entrar(Optional ByVal fichero As String = "prueba.cer") As FormInicio
         LeerAjustes()
@@ -33,7 +34,7 @@ Friend Module Programa
         Dim inicio As FormInicio = My.Forms.FormInicio
         inicio.Show()
         inicio.comboBoxEditCert.SelectedItem = Certificado(fichero).GetNameInfo(X509NameType.SimpleName, False)
-        inicio.BtnAceptar.PerformClick()
+        ConDialogos(Sub() inicio.BtnAceptar.PerformClick())
         Return inicio
     End Function
 
@@ -71,13 +72,18 @@ Friend Module Programa
     Public Function ConDialogos(ByVal accion As Action, Optional ByVal alAbrir As Action(Of Form) = Nothing) As List(Of Form)
         Dim antes As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
         Dim abiertos As New List(Of Form)
+        Dim fallo As Exception = Nothing
         Dim reloj As New Timer With {.Interval = 300}
         AddHandler reloj.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If f.Modal AndAlso Not antes.Contains(f) AndAlso Not abiertos.Contains(f) Then
                         abiertos.Add(f)
-                        If alAbrir IsNot Nothing Then alAbrir(f)
+                        Try
+                            If alAbrir IsNot Nothing Then alAbrir(f)
+                        Catch ex As Exception
+                            fallo = If(fallo, ex)
+                        End Try
                         f.Close()
                     End If
                 Next
@@ -88,6 +94,7 @@ Friend Module Programa
         Finally
             reloj.Stop()
         End Try
+        If fallo IsNot Nothing Then Throw fallo
         Return abiertos
     End Function
 End Module
