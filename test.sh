@@ -18,7 +18,9 @@ for dll in tests/Delegaciones.Tests/bin/Debug/net48/Delegaciones.Tests.dll tests
   [ -f "$dll" ] || continue
   out=$(cd "$WORKDIR" && timeout 1200 mono "$runner" "$OLDPWD/$dll" -parallel none -noshadow -xml "$WORKDIR/$(basename "$dll").xml" 2>&1) || rc=1
   echo "$out"
-  t=$(grep -oP 'Total: \K[0-9]+' <<<"$out" | tail -1); f=$(grep -oP 'Failed: \K[0-9]+' <<<"$out" | tail -1); e=$(grep -oP 'Errors: \K[0-9]+' <<<"$out" | tail -1)
+  t=$(grep -oP 'Total: \K[0-9]+' <<<"$out" | tail -1 || true); f=$(grep -oP 'Failed: \K[0-9]+' <<<"$out" | tail -1 || true)
+  e=$(grep -oP 'Errors: \K[0-9]+' <<<"$out" | tail -1 || true)
+  [ -n "$t" ] || { echo "$(basename "$dll"): the runner gave no summary"; failed=$((failed + 1)); }
   passed=$((passed + ${t:-0} - ${f:-0})); failed=$((failed + ${f:-0} + ${e:-0}))
 done
 echo "$passed passed, $failed failed"

@@ -1,5 +1,7 @@
 # Shared by test.sh, start.sh and .ci/run: the working folder, ColegioServer and a display.
 export MONO_IOMAP=all
+# The programs were made for a Spanish Windows: dates and numbers in es-ES, as the server reads them.
+export LANG=es_ES.UTF-8
 ROOT=$(pwd)
 export WORKDIR="${WORKDIR:-$ROOT/run}"
 mkdir -p "$WORKDIR" "$ROOT/run"
