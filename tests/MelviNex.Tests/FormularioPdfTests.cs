@@ -1,5 +1,6 @@
 using System;
 using System.Linq;
+using System.Runtime.CompilerServices;
 using System.Text;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
@@ -12,6 +13,12 @@ namespace MelviNex.Tests
     public class FormularioPdfTests : IDisposable
     {
         readonly string carpetaAnterior = Environment.CurrentDirectory;
+
+        // The settings are read before the first SOAP client, as ProgramaTests reads them.
+        static FormularioPdfTests()
+        {
+            RuntimeHelpers.RunClassConstructor(typeof(ProgramaTests).TypeHandle);
+        }
 
         // The runner makes the test assembly's folder the current one; the program's Windows paths
         // are under its working folder (WORKDIR of test.sh).
