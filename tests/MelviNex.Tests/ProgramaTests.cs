@@ -1,10 +1,13 @@
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.Diagnostics;
+using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Security.Cryptography.X509Certificates;
+using System.Threading;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using DevExpress.XtraGrid;
@@ -16,9 +19,11 @@ namespace MelviNex.Tests
     public class ProgramaTests : IDisposable
     {
         // In the test runner's domain the first SOAP client swaps the configuration for
-        // System.Web's, so the settings are read before.
+        // System.Web's, so the settings are read before. The program reads and writes dates as a
+        // Spanish system does.
         static ProgramaTests()
         {
+            CultureInfo.DefaultThreadCurrentCulture = Thread.CurrentThread.CurrentCulture = new CultureInfo("es-ES");
             foreach (Type t in new[] { typeof(ConnAbog), typeof(WsDelegacionesCs.Delegaciones), typeof(FASIGNAClase), typeof(TableAdapterBase) })
                 RuntimeHelpers.RunClassConstructor(t.TypeHandle);
         }
@@ -29,7 +34,7 @@ namespace MelviNex.Tests
                 f.Dispose();
         }
 
-        static T Control<T>(Form f, string nombre) where T : Control
+        static T Control<T>(Control f, string nombre) where T : Control
         {
             return (T)f.Controls.Find(nombre, true).Single();
         }
@@ -42,38 +47,432 @@ namespace MelviNex.Tests
         }
 
         // Opens a menu entry of the delegation whose base data has cases, requests and rosters.
-        static Form Abre(string opcion)
+        static Form Abre(string opcion, string delegacion = "9")
         {
-            FormMenuP menu = new FormMenuP("12345678Z", "9");
+            FormMenuP menu = new FormMenuP("12345678Z", delegacion);
             menu.Show();
             menu.Controls.OfType<SimpleButton>().Single(b => b.Text == opcion).PerformClick();
             return Application.OpenForms[Application.OpenForms.Count - 1];
         }
 
-        [Fact]
-        public void ElCertificadoDelUsuarioEntraAlMenu()
+        // Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir,
+        // then closed, out of the timer's tick so that a window alAbrir opens is seen too. Returns the windows in the order they opened.
+        static List<Form> ConDialogos(Action accion, Action<Form> alAbrir = null)
         {
-            const string nombre = "PRUEBA PRUEBA USUARIO - 12345678Z";
+            List<Form> antes = Application.OpenForms.Cast<Form>().ToList();
+            List<Form> abiertos = new List<Form>();
+            System.Windows.Forms.Timer reloj = new System.Windows.Forms.Timer { Interval = 300 };
+            reloj.Tick += (s, e) =>
+            {
+                foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
+                    if (f.Modal && !antes.Contains(f) && !abiertos.Contains(f))
+                    {
+                        abiertos.Add(f);
+                        f.BeginInvoke((Action)(() => { alAbrir?.Invoke(f); f.Close(); }));
+                    }
+            };
+            reloj.Start();
+            try { accion(); }
+            finally { reloj.Stop(); }
+            return abiertos;
+        }
+
+        // Fills what a new NIE needs: the required fields and the address and court.
+        static void Rellena(Form f)
+        {
+            Control<LookUpEdit>(f, "comboMateria").EditValue = "P";
+            Control<LookUpEdit>(f, "Combotipodoc").EditValue = "1";
+            Control<TextEdit>(f, "TextNombre").Text = "LUIS";
+            Control<TextEdit>(f, "TextApellido1").Text = "MARTIN";
+            Control<RadioGroup>(f, "RadioSExo").SelectedIndex = 0;
+            Control<RadioGroup>(f, "RadioRegeco").SelectedIndex = 0;
+            Control<TextEdit>(f, "texNunintFam").Text = "1";
+            Control<TextEdit>(f, "TextPais").Text = "ESP";
+            Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
+            Control<TextEdit>(f, "TextTribunal").Text = "901";
+            Control<TextEdit>(f, "TextTipoVia").Text = "CL";
+            Control<TextEdit>(f, "TextVia").Text = "REAL";
+            Control<TextEdit>(f, "TextNumvia").Text = "3";
+            Control<TextEdit>(f, "TextCP").Text = "11201";
+            Control<TextEdit>(f, "TextLetrado").Text = "101";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
+        }
+
+        static DataRow Fasigna(string nie)
+        {
+            DataTable t = new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FASIGNA WHERE REGISTRO = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0];
+            return t.Rows.Count > 0 ? t.Rows[0] : null;
+        }
+
+        [Fact]
+        public void AltaDeNieLoGuardaConSuNumeroYLaPeticion()
+        {
+            Form f = Abre("Alta de NIE");
+            Rellena(f);
+            Control<CheckEdit>(f, "CheckAUto").Checked = true;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick());
+            string nie = Control<TextEdit>(f, "TextNIE").Text;
+            Assert.IsType<FormMessageBox>(Assert.Single(dialogos));
+            Assert.Equal(11, nie.Length);
+            DataRow fila = Fasigna(nie);
+            Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
+            Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
+            Assert.Equal(1, new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0].Rows.Count);
+        }
+
+        [Fact]
+        public void AltaDeNieSinLosDatosObligatoriosAvisaYNoGuarda()
+        {
+            Form f = Abre("Alta de NIE");
+            Rellena(f);
+            Control<TextEdit>(f, "TextApellido1").Text = "";
+            Control<CheckEdit>(f, "CheckAUto").Checked = true;
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick()));
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+        }
+
+        [Fact]
+        public void ConsultaDeNieGuardaLoModificado()
+        {
+            Form f = Consulta("2026-000001");
+            Control<SimpleButton>(f, "BtnModificar").PerformClick();
+            Control<TextEdit>(f, "texNunintFam").Text = "2";
+            Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 1;
+            Control<TextBox>(f, "TextObserva").Text = "CAMBIO DE DOMICILIO";
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
+            Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("2026-000001")["OBSERVA"]);
+            Assert.False(Control<SimpleButton>(f, "BtnAceptar").Enabled);
+        }
+
+        static Form Consulta(string nie)
+        {
+            Form f = Abre("Consulta de NIE");
+            Control<TextBox>(f, "TextBusNIE").Text = nie;
+            Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
+            return f;
+        }
+
+        [Fact]
+        public void ImprimirDaLaCartaDelDefendidoYLaRegistraDeSalida()
+        {
+            ConCertificado(() => Control<SimpleButton>(Consulta("03260000002"), "BtnImprimir").PerformClick());
+            VisorPDF2 visor = Assert.Single(Application.OpenForms.OfType<VisorPDF2>());
+            Assert.Equal(1, visor.visor1.PageCount);
+            DataTable salida = new ConnAbog().CreateDataSet("SELECT RESUMEN, FICHERO FROM REGES.dbo.RegistroSalidaFicha WHERE EXPNIE = '03260000002'").Tables[0];
+            Assert.Equal("DEFENDIDO", Assert.Single(salida.Rows.Cast<DataRow>())["RESUMEN"]);
+        }
+
+        // Raises a mouse event (OnClick, OnDoubleClick) of a control as a click of the user does.
+        static void Raton(Control c, string evento)
+        {
+            c.GetType().GetMethod(evento, System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { EventArgs.Empty });
+        }
+
+        [Fact]
+        public void UnNieNuevoDelMismoDefendidoConservaSusDatos()
+        {
+            Form f = Consulta("03260000002");
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d => d.DialogResult = DialogResult.Yes);
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+            Control<TextEdit>(f, "texNunintFam").Text = "3";
+            Control<TextBox>(f, "TextPretension").Text = "MODIFICACION DE MEDIDAS";
+            Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
+            Control<RadioGroup>(f, "RadioRegeco").SelectedIndex = 1;
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick(), d => d.DialogResult = DialogResult.Yes);
+            DataRow nuevo = Fasigna(Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("22222222J", nuevo["DEFENDIDONIF"]);
+            Assert.Equal("MODIFICACION DE MEDIDAS", nuevo["PRETENSION"]);
+        }
+
+        [Fact]
+        public void LasSalidasDelNieSeVenEnElVisor()
+        {
+            Form f = Consulta("2026-000001");
+            GridControl salidas = Control<GridControl>(f, "gridControlSal");
+            Assert.Equal("designacion1_juzgado.pdf", Assert.Single(((DataTable)salidas.DataSource).Rows.Cast<DataRow>())["FICHERO"]);
+            Raton(salidas, "OnClick");
+            Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(Control<Control>(f, "visor2"), "pdfViewer1").PageCount);
+        }
+
+        [Fact]
+        public void ElTribunalSeEligeEnSuLista()
+        {
+            Form f = Abre("Alta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnTRibunal").PerformClick(), d =>
+            {
+                DataGridView lista = d.Controls.OfType<DataGridView>().Single();
+                lista.CurrentCell = lista.Rows.Cast<DataGridViewRow>().Single(r => r.Cells[0].Value.ToString() == "902").Cells[0];
+                Raton(lista, "OnDoubleClick");
+            });
+            Assert.Equal("902", Control<TextEdit>(f, "TextTribunal").Text);
+            Assert.Equal("JUZGADO DE PRIMERA INSTANCIA 1 ALGECIRAS", Control<LabelControl>(f, "LblTribunal").Text);
+        }
+
+        [Fact]
+        public void ElLetradoSeBuscaPorSuNombre()
+        {
+            Form f = Abre("Alta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnAbogado").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "MARTIN";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("102", Control<TextEdit>(f, "TextLetrado").Text);
+            Assert.Equal("MARTIN DIAZ, LUCIA", Control<LabelControl>(f, "LblLetrado").Text);
+        }
+
+        [Fact]
+        public void ElRepresentanteSeAnadeAlNieConSuPeticionDeDatos()
+        {
+            Form f = Consulta("03260000002");
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnRepresentante").PerformClick(), d =>
+            {
+                Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "1";
+                Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue = "T";
+                Control<TextEdit>(d, "texDNI").Text = "12345678Z";
+                Control<TextEdit>(d, "texApe1").Text = "lopez";
+                Control<TextEdit>(d, "textNom").Text = "ana";
+                Control<CheckEdit>(d, "checkAuto").Checked = true;
+                Control<SimpleButton>(d, "BtnAñadir").PerformClick();
+            });
+            Assert.IsType<FormRepresentante>(Assert.Single(dialogos));
+            ConnAbog c = new ConnAbog();
+            Assert.Equal("LOPEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAREPRESENTANTELEGAL WHERE NUMERO = 2").Tables[0].Rows[0][0]);
+            Assert.Equal("12345678Z", c.CreateDataSet("SELECT DEFENDIDONIF FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = '03260000002'").Tables[0].Rows[0][0]);
+        }
+
+        static DataTable Mensajes(string tipo)
+        {
+            return new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE TIPO = @tipo", new System.Data.SqlClient.SqlParameter("@tipo", tipo)).Tables[0];
+        }
+
+        [Fact]
+        public void LaPeticionSeVeYAlAprobarlaHaceSuNieYAvisaAlLetrado()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)Control<GridControl>(f, "gridControlWeb").MainView;
+            int pendientes = vista.RowCount;
+            Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(f, "pdfViewer1").PageCount);
+            int sms = Mensajes("SMS").Rows.Count;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d =>
+            {
+                if (d is FormCivilPenal civilPenal) civilPenal.RadioMareria.SelectedIndex = 1;
+                d.DialogResult = d is FormCivilPenal ? DialogResult.OK : DialogResult.Yes;
+            });
+            Assert.Equal(3, dialogos.Count);
+            DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 1").Tables[0].Rows[0];
+            Assert.Equal("A", peticion["APROBADODENEGADO"]);
+            DataRow nie = Fasigna(peticion["REGISTRO"].ToString());
+            Assert.Equal("SANZ", nie["DEFENDIDOAPE1"]);
+            Assert.Equal("P+5", nie["MATERIA"]);
+            Assert.Equal(sms + 1, Mensajes("SMS").Rows.Count);
+            Assert.Equal(pendientes - 1, vista.RowCount);
+        }
+
+        [Fact]
+        public void ElHistoricoListaLasPeticionesDeLasFechas()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            Control<DateEdit>(f, "dateEditInit").EditValue = new DateTime(2026, 12, 2);
+            Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
+            Control<SimpleButton>(f, "BtnHisto").PerformClick();
+            DataTable lista = (DataTable)Control<GridControl>(f, "gridControlWeb").DataSource;
+            Assert.Equal(new[] { "MORA", "VEGA" }, lista.Rows.Cast<DataRow>().Select(r => r["DEFENDIDOAPE1"].ToString()).OrderBy(a => a));
+        }
+
+        [Fact]
+        public void DenegarUnaPeticionGuardaElMotivoYAvisaAlLetrado()
+        {
+            Form f = Abre("Peticiones de NIE por internet", "1");
+            int correos = Mensajes("EMAIL").Rows.Count;
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnDenegar").PerformClick(), d =>
+            {
+                TextBox motivo = d.Controls.OfType<TextBox>().SingleOrDefault();
+                if (motivo != null) motivo.Text = "NO CONSTA LA ASISTENCIA";
+                d.DialogResult = motivo != null ? DialogResult.OK : DialogResult.Yes;
+            });
+            Assert.Equal(3, dialogos.Count);
+            DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 2").Tables[0].Rows[0];
+            Assert.Equal("D", peticion["APROBADODENEGADO"]);
+            Assert.Equal("NO CONSTA LA ASISTENCIA", peticion["CAUSADENEGACION"]);
+            Assert.Equal(correos + 1, Mensajes("EMAIL").Rows.Count);
+        }
+
+        // Looks for a district's duties of a month as the user does: district, year, month, Buscar.
+        static Form Guardias(string opcion, string partido, int mes)
+        {
+            Form f = Abre(opcion);
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = partido;
+            Control<ComboBoxEdit>(f, "comboBoxEditAno").SelectedItem = 2026;
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = mes - 1;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            return f;
+        }
+
+        [Fact]
+        public void ListasDeGuardiasAnadeUnaGuardiaEImprimeElMes()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            GridControl lista = Control<GridControl>(f, "gridControl1");
+            int antes = Filas(lista.DataSource);
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
+            {
+                Control<DateEdit>(d, "dateEditFecha").EditValue = new DateTime(2026, 12, 20);
+                Control<TextEdit>(d, "textLetrado").Text = "101";
+                Control<SimpleButton>(d, "BtnAceptar").PerformClick();
+            });
+            Assert.Equal(antes + 1, Filas(lista.DataSource));
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+        }
+
+        [Fact]
+        public void UnLetradoDeOtraListaNoTieneGuardia()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            int antes = Filas(Control<GridControl>(f, "gridControl1").DataSource);
+            List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
+            {
+                if (!(d is FormAltaGuardia)) return;
+                Control<TextEdit>(d, "textLetrado").Text = "103";
+                Control<SimpleButton>(d, "BtnAceptar").PerformClick();
+            });
+            Assert.Equal(2, dialogos.Count);
+            Assert.Equal(antes, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+        }
+
+        [Fact]
+        public void LaGuardiaRecibeUnaAsistencia()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton2").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "TxtApe1").Text = "Peña";
+                Control<TextEdit>(d, "Txtnombre").Text = "Rosa";
+                Control<ComboBoxEdit>(d, "comboBoxEditEspec").SelectedIndex = 0;
+                Control<RadioGroup>(d, "RadioSExo").SelectedIndex = 1;
+                Control<RadioGroup>(d, "radioGroupLugar").SelectedIndex = 0;
+                Control<LookUpEdit>(d, "Combotipodoc").EditValue = "1";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            DataTable asistencias = (DataTable)Control<GridControl>(f, "gridControlAsis").DataSource;
+            Assert.Contains(asistencias.Rows.Cast<DataRow>(), r => r["strApellido1"].ToString() == "PENA" && r["strEspecialidad"].ToString() == "G");
+        }
+
+        [Fact]
+        public void LaLineaListaCadaGuardiaPorLugar()
+        {
+            Form f = Guardias("Listas de guardias", "14PG", 12);
+            DataTable lista = (DataTable)Control<GridControl>(f, "gridControl1").DataSource;
+            Assert.Equal(new[] { "J", "P" }, lista.Rows.Cast<DataRow>().Select(r => r["Lugar"].ToString()).OrderBy(l => l));
+        }
+
+        [Fact]
+        public void TodasLasGuardiasBuscaElMesEImprime()
+        {
+            Form f = Guardias("Listas de guardias (todas)", "9", 12);
+            Assert.Contains(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>(), r => r["NOMBRE"].ToString() == "MARTIN DIAZ, LUCIA");
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+        }
+
+        [Fact]
+        public void LetradosPorPartidoMuestraLaListaYSuVistaPrevia()
+        {
+            Form f = Abre("Letrados por partido");
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = "9";
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Equal(2, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+            string[] lineas = Application.OpenForms.Cast<Form>().Single(v => v.Text == "Vista previa").Controls.OfType<TextBox>().Single().Lines;
+            Assert.Contains(lineas, l => l.Contains("GOMEZ SANCHEZ, ANTONIO"));
+            Assert.Contains(lineas, l => l.Contains("MARTIN DIAZ, LUCIA"));
+        }
+
+        [Fact]
+        public void ElTrimestreSenalaAlLetradoDeGuardiaDosDiasSeguidos()
+        {
+            Form f = Abre("Listas por trimestre");
+            Control<ComboBoxEdit>(f, "comboBoxEditAno").Text = "2026";
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 3;
+            Control<ComboBoxEdit>(f, "comboPartido").SelectedIndex = 1;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            DataRow repetida = Assert.Single(((DataTable)Control<GridControl>(f, "gridRepe").DataSource).Rows.Cast<DataRow>());
+            Assert.Equal("14PV", repetida["Partido_DUP"]);
+            Assert.Equal("14PG", repetida["Partido"]);
+            Assert.Equal("05/12/2026", repetida["FECHA"]);
+        }
+
+        [Fact]
+        public void ColegiadosBuscaAlLetradoPorSuNombre()
+        {
+            Form f = Abre("Colegiados");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNombre").PerformClick(), d =>
+            {
+                GridControl lista = Control<GridControl>(d, "gridControl1");
+                DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)lista.MainView;
+                vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CODIGO").ToString() == "103");
+                Raton(lista, "OnClick");
+            });
+            Assert.Equal("RUIZ MORENO, PEDRO", Control<TextEdit>(f, "textEditNomComp").Text);
+        }
+
+        [Fact]
+        public void UnNieSeBuscaPorElDocumentoDelDefendido()
+        {
+            Form f = Abre("Consulta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNIE").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "22222222J";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("03260000002", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("LOPEZ", Control<TextEdit>(f, "TextApellido1").Text);
+        }
+
+        [Fact]
+        public void UnNieQueNoExisteSeAvisaYDejaLaFichaEnBlanco()
+        {
+            Form f = Consulta("2026-000001");
+            Control<TextBox>(f, "TextBusNIE").Text = "03269999999";
+            Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick()));
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.False(Control<TextEdit>(f, "TextApellido1").Properties.ReadOnly);
+        }
+
+        const string Usuario = "PRUEBA PRUEBA USUARIO - 12345678Z";
+
+        // Runs accion with the user's certificate in the store, as after the log-in.
+        static void ConCertificado(Action accion)
+        {
             string cer = Path.Combine(Path.GetTempPath(), "melvinex-prueba.cer");
-            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + nombre + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
+            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + Usuario + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
             X509Certificate2 certificado = new X509Certificate2(cer);
             X509Store store = new X509Store(StoreName.My, StoreLocation.CurrentUser);
             store.Open(OpenFlags.ReadWrite);
             store.Add(certificado);
             try
             {
-                FormMenuInicio inicio = new FormMenuInicio();
-                inicio.Show();
-                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = nombre;
-                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
-                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
-                Assert.False(inicio.Visible);
+                accion();
             }
             finally
             {
                 store.Remove(certificado);
                 store.Close();
             }
+        }
+
+        [Fact]
+        public void ElCertificadoDelUsuarioEntraAlMenu()
+        {
+            ConCertificado(() =>
+            {
+                FormMenuInicio inicio = new FormMenuInicio();
+                inicio.Show();
+                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = Usuario;
+                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
+                Assert.False(inicio.Visible);
+            });
         }
 
         [Fact]
@@ -93,7 +492,7 @@ namespace MelviNex.Tests
         }
 
         [Fact]
-        public void DesignacionesListaLosExpedientesDelPeriodo()
+        public void DesignacionesListaLosExpedientesDelPeriodoYJuntaSusCartasAlJuzgado()
         {
             Form f = Abre("Designaciones");
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
@@ -101,6 +500,8 @@ namespace MelviNex.Tests
             Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 0;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+            Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
+            Assert.Equal(1, Assert.Single(Application.OpenForms.OfType<VisorPDF2>()).visor1.PageCount);
         }
 
         [Theory]
@@ -175,7 +576,7 @@ namespace MelviNex.Tests
             int ultimo = Convert.ToInt32(c.CreateDataSet("SELECT MAX(NUMERO) FROM CABOGADOS3.dbo.FASIGNA").Tables[0].Rows[0][0]);
             string[] nie = c.Numero_NIE("Select top 1 * from Cabogados3.dbo.FASIGNA order by numero desc").Split(',');
             Assert.Equal((ultimo + 1).ToString(), nie[1]);
-            Assert.Equal(DateTime.Now.Year + "-" + (ultimo + 1).ToString("D6"), nie[0]);
+            Assert.Equal("03" + DateTime.Now.ToString("yy") + (ultimo + 1).ToString("D7"), nie[0]);
             Assert.Equal(11, nie[0].Length);
         }
 
