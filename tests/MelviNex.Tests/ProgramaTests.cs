@@ -68,7 +68,7 @@ namespace MelviNex.Tests
                     if (f.Modal && !antes.Contains(f) && !abiertos.Contains(f))
                     {
                         abiertos.Add(f);
-                        f.BeginInvoke((Action)(() => { alAbrir?.Invoke(f); f.Close(); }));
+                        f.BeginInvoke((Action)(() => { try { alAbrir?.Invoke(f); } finally { f.Close(); } }));
                     }
             };
             reloj.Start();
@@ -159,8 +159,8 @@ namespace MelviNex.Tests
             ConCertificado(() => Control<SimpleButton>(Consulta("03260000002"), "BtnImprimir").PerformClick());
             VisorPDF2 visor = Assert.Single(Application.OpenForms.OfType<VisorPDF2>());
             Assert.Equal(1, visor.visor1.PageCount);
-            DataTable salida = new ConnAbog().CreateDataSet("SELECT RESUMEN, FICHERO FROM REGES.dbo.RegistroSalidaFicha WHERE EXPNIE = '03260000002'").Tables[0];
-            Assert.Equal("DEFENDIDO", Assert.Single(salida.Rows.Cast<DataRow>())["RESUMEN"]);
+            DataTable salida = new ConnAbog().CreateDataSet("SELECT RESUMEN, FICHERO FROM REGES.dbo.RegistroSalidaFicha WHERE EXPNIE = '03260000002' AND RESUMEN = 'DEFENDIDO'").Tables[0];
+            Assert.StartsWith("S", Assert.Single(salida.Rows.Cast<DataRow>())["FICHERO"].ToString());
         }
 
         // Raises a mouse event (OnClick, OnDoubleClick) of a control as a click of the user does.
@@ -188,9 +188,10 @@ namespace MelviNex.Tests
         [Fact]
         public void LasSalidasDelNieSeVenEnElVisor()
         {
-            Form f = Consulta("2026-000001");
+            Form f = Consulta("03260000002");
             GridControl salidas = Control<GridControl>(f, "gridControlSal");
-            Assert.Equal("designacion1_juzgado.pdf", Assert.Single(((DataTable)salidas.DataSource).Rows.Cast<DataRow>())["FICHERO"]);
+            DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)salidas.MainView;
+            vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "FICHERO").ToString() == "designacion2_juzgado.pdf");
             Raton(salidas, "OnClick");
             Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(Control<Control>(f, "visor2"), "pdfViewer1").PageCount);
         }
@@ -422,11 +423,11 @@ namespace MelviNex.Tests
             Form f = Abre("Consulta de NIE");
             ConDialogos(() => Control<SimpleButton>(f, "BtnNIE").PerformClick(), d =>
             {
-                Control<TextEdit>(d, "textbusca").Text = "22222222J";
+                Control<TextEdit>(d, "textbusca").Text = "11111111H";
                 Control<SimpleButton>(d, "simpleButton1").PerformClick();
             });
-            Assert.Equal("03260000002", Control<TextEdit>(f, "TextNIE").Text);
-            Assert.Equal("LOPEZ", Control<TextEdit>(f, "TextApellido1").Text);
+            Assert.Equal("2026-000001", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("PEREZ", Control<TextEdit>(f, "TextApellido1").Text);
         }
 
         [Fact]
@@ -497,9 +498,9 @@ namespace MelviNex.Tests
             Form f = Abre("Designaciones");
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
-            Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 0;
+            Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 1;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
-            Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
+            Assert.Equal("03260000002", Assert.Single(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>())["REGISTRO"]);
             Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
             Assert.Equal(1, Assert.Single(Application.OpenForms.OfType<VisorPDF2>()).visor1.PageCount);
         }
