@@ -197,6 +197,18 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void ElCodigoPostalDaLaPoblacionYSusCodigosIne()
+        {
+            Form f = Abre("Alta de NIE");
+            TextEdit cp = Control<TextEdit>(f, "TextCP");
+            cp.Text = "11300";
+            Raton(cp, "OnLeave");
+            Assert.Equal("LA LINEA DE LA CONCEPCION", Control<LabelControl>(f, "LblCP").Text);
+            Assert.Equal("11022", Control<TextEdit>(f, "Textmuniine").Text);
+            Assert.Equal("CADIZ", Control<TextEdit>(f, "TextProvi").Text);
+        }
+
+        [Fact]
         public void ElTribunalSeEligeEnSuLista()
         {
             Form f = Abre("Alta de NIE");
@@ -358,6 +370,24 @@ namespace MelviNex.Tests
             });
             DataTable asistencias = (DataTable)Control<GridControl>(f, "gridControlAsis").DataSource;
             Assert.Contains(asistencias.Rows.Cast<DataRow>(), r => r["strApellido1"].ToString() == "PENA" && r["strEspecialidad"].ToString() == "G");
+        }
+
+        [Fact]
+        public void UnaAsistenciaSinLugarNoSeGuarda()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            int antes = -1;
+            bool aviso = false;
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton2").PerformClick(), d =>
+            {
+                antes = Filas(Control<GridControl>(f, "gridControlAsis").DataSource);
+                Control<TextEdit>(d, "TxtApe1").Text = "PEÑA";
+                Control<TextEdit>(d, "Txtnombre").Text = "ROSA";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+                aviso = Control<LabelControl>(d, "lblerror").Visible;
+            });
+            Assert.True(aviso);
+            Assert.Equal(antes, Filas(Control<GridControl>(f, "gridControlAsis").DataSource));
         }
 
         [Fact]
