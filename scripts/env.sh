@@ -1,5 +1,7 @@
 # Shared by test.sh, start.sh and .ci/run: the working folder, ColegioServer and a display.
 export MONO_IOMAP=all
+# The programs read and write dates as on the Spanish Windows they were made for (dd/MM/yyyy).
+export LANG=es_ES.UTF-8
 ROOT=$(pwd)
 export WORKDIR="${WORKDIR:-$ROOT/run}"
 mkdir -p "$WORKDIR" "$ROOT/run"
