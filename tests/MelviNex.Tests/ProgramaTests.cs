@@ -56,7 +56,8 @@ namespace MelviNex.Tests
         }
 
         // Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir,
-        // then closed, out of the timer's tick so that a window alAbrir opens is seen too. Returns the windows in the order they opened.
+        // then closed, out of the timer's tick so that a window alAbrir opens is seen too.
+        // Returns the windows in the order they opened.
         static List<Form> ConDialogos(Action accion, Action<Form> alAbrir = null)
         {
             List<Form> antes = Application.OpenForms.Cast<Form>().ToList();
@@ -114,6 +115,7 @@ namespace MelviNex.Tests
             string nie = Control<TextEdit>(f, "TextNIE").Text;
             Assert.IsType<FormMessageBox>(Assert.Single(dialogos));
             Assert.Equal(11, nie.Length);
+            Assert.StartsWith("03", nie);
             DataRow fila = Fasigna(nie);
             Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
             Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
