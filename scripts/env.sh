@@ -31,7 +31,7 @@ start_colegio() {
 }
 
 stop_colegio() {
-  [ -f "$PIDS/colegio.pid" ] && kill "$(cat "$PIDS/colegio.pid")" 2>/dev/null
+  [ -f "$PIDS/colegio.pid" ] && { kill "$(cat "$PIDS/colegio.pid")" 2>/dev/null || true; }
   rm -f "$PIDS/colegio.pid"
   for _ in $(seq 1 40); do colegio_up || return 0; sleep 0.25; done
 }
