@@ -25,7 +25,7 @@ colegio_up() { (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; }
 # Starts ColegioServer on the data of $WORKDIR/data unless one is running already.
 start_colegio() {
   colegio_up && return
-  (cd "$WORKDIR" && nohup dotnet "$COLEGIO_DLL" --data "$WORKDIR/data" --scripts "$ROOT/src/Database" >"$WORKDIR/colegio.log" 2>&1 & echo $! >"$PIDS/colegio.pid")
+  (cd "$WORKDIR" && exec nohup dotnet "$COLEGIO_DLL" --data "$WORKDIR/data" --scripts "$ROOT/src/Database" >"$WORKDIR/colegio.log" 2>&1 & echo $! >"$PIDS/colegio.pid")
   for _ in $(seq 1 120); do colegio_up && return; sleep 0.5; done
   echo "ColegioServer did not start; see $WORKDIR/colegio.log" >&2; return 1
 }
