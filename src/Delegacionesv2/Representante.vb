@@ -15,6 +15,9 @@ Public Class PedirDatos
         certificado = myobj.certificado(lbldniper.Text)
 
         Servicios.ClientCertificates.Add(certificado)
+        For Each columna As String In {"TDNI", "DNI", "APE1", "APE2", "NUMERO", "NOMBRE", "PARENTESCO", "AUTORIZADO"}
+            If Not dt.Columns.Contains(columna) Then dt.Columns.Add(columna)
+        Next
 
         Dim dt2 As DataSet = Servicios.recuperaptutor(txtNumeroRegistro.Text)
         FormAsignaNIE.Parent = Me.Parent
@@ -54,15 +57,13 @@ Public Class PedirDatos
             End Try
             Numeroant.Text = dt2.Tables(0).Rows(0).Item("NUMERO")
             nom.Text = dt2.Tables(0).Rows(0).Item("NOMBRE")
-            Comarentt.SelectedValue = dt.Rows(0).Item("PARENTESCO")
+            Comarentt.SelectedValue = dt2.Tables(0).Rows(0).Item("PARENTESCO")
             If dt2.Tables(0).Rows(0).Item("AUTORIZADO") = "S" Then
                 CheckBox1.Checked = True
             Else
                 CheckBox1.Checked = False
             End If
             Dim tmprow As DataRow
-            ' dt must already have the TDNI, DNI, APE1, APE2, NUMERO, NOMBRE, PARENTESCO and
-            ' AUTORIZADO columns.
             tmprow = dt.NewRow
             tmprow.Item("TDNI") = tipo
             tmprow.Item("DNI") = DNI.Text

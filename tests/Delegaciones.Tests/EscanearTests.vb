@@ -44,7 +44,7 @@ Public Class EscanearTests
 
         Assert.Equal(2, New PdfReader(escaneado).NumberOfPages)
         Assert.Equal(2, paginas)
-        Assert.StartsWith("E/" & Date.Now.Year & "/", numero)
+        Assert.Matches("^E-[0-9]+/" & Date.Now.Year & "$", numero)
         Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
               cmd As New SqlCommand("SELECT Resumen FROM REGES.dbo.RegistroEntradaFicha WHERE NumeroRegistro = @n", cn)
             cmd.Parameters.AddWithValue("@n", numero)

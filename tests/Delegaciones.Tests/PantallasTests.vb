@@ -53,7 +53,7 @@ Public Class PantallasTests
         Entrar().BtnBusquedaNIE.PerformClick()
         Dim busqueda As FormbusquedaNIE = My.Forms.FormbusquedaNIE
 
-        busqueda.TextBox1.Text = "2026-000001"
+        busqueda.TextBox1.Text = "03260000001"
         Dim numero As String = Nothing
         Dim existe As List(Of Form) = ConDialogos(Sub() busqueda.Button1.PerformClick(),
                                                   Sub(f) numero = CType(f, FormAsignaNIEBusqueda).Numeroant.Text)

@@ -66,8 +66,17 @@ Friend Module Programa
     End Sub
 
     ''' <summary>
+    ''' The text of a message box (Mono keeps it in the form's msgbox_text); another window's title.
+    ''' </summary>
+    Public Function Mensaje(ByVal f As Form) As String
+        Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(campo Is Nothing, f.Text, CStr(campo.GetValue(f)))
+    End Function
+
+    ''' <summary>
     ''' Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir, then
-    ''' closed. Returns the windows in the order they opened.
+    ''' closed, and disposed at the end (a dialog left to the finalizer fails there under Mono).
+    ''' Returns the windows in the order they opened.
     ''' </summary>
     Public Function ConDialogos(ByVal accion As Action, Optional ByVal alAbrir As Action(Of Form) = Nothing) As List(Of Form)
         Dim antes As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
@@ -94,6 +103,9 @@ Friend Module Programa
         Finally
             reloj.Stop()
         End Try
+        For Each f As Form In abiertos
+            If Not f.IsDisposed Then f.Dispose()
+        Next
         If fallo IsNot Nothing Then Throw fallo
         Return abiertos
     End Function

@@ -1,0 +1,87 @@
+Imports System.Data.SqlClient
+Imports Delegacionesv2
+
+''' <summary>
+''' Requesting a new NIE in FormAsignaNIE, opened from the start form.
+''' </summary>
+Public Class NuevoNIETests
+    Private Function NuevoNIE() As FormAsignaNIE
+        Dim inicio As FormInicio = Entrar()
+        ActualizarTablas(inicio)
+        inicio.BtnNuevoNIE.PerformClick()
+        Dim nie As FormAsignaNIE = My.Forms.FormAsignaNIE
+        nie.RadioGroup1.EditValue = "C"
+        nie.Txtape1.Text = "MORA"
+        nie.txtnombre1.Text = "LUIS"
+        nie.tipod.Text = "D"
+        nie.txtcif.Text = "12345678Z"
+        nie.Checkaut.Checked = True
+        nie.TextProced.Text = "DIVORCIO"
+        Return nie
+    End Function
+
+    Private Function Servidor(ByVal sql As String, ByVal valor As String) As Object
+        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
+              cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddWithValue("@v", valor)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Pedir_NIE_lo_da_el_colegio_y_queda_anotado_en_el_envio_local()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+
+        ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Dim registro As String = nie.txtRegistro.Text
+        Assert.Matches("^03[0-9]{9}$", registro)
+        Assert.Equal("MORA", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Dim envio As DataRow = New connabog().createdatasetdeleg(
+            "SELECT TOP 1 NIE, NUMERO FROM FASIGNA_ENVIO ORDER BY CLAVEUNICA DESC").Tables(0).Rows(0)
+        Assert.Equal(registro, envio("NIE"))
+        Assert.Equal(CInt(nie.numeronie.Text), CInt(envio("NUMERO")))
+        Assert.True(nie.BtnSolicitud.Enabled)
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Extranjeria_con_nacionalidad_espanola_no_se_envia()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.RadioGroup1.EditValue = "E"
+        nie.FechaG.Text = Date.Today.ToShortDateString()
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Assert.Equal("", nie.txtRegistro.Text)
+        Assert.Contains("Extranjeria no puede ser Español", Mensaje(Assert.Single(avisos)))
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub La_pareja_del_casado_se_pide_al_colegio_con_el_NIE_dado()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.EstCivil.SelectedValue = "S"
+        Assert.False(nie.Butpareja.Enabled)
+        nie.EstCivil.SelectedValue = "C"
+        Assert.True(nie.Butpareja.Enabled)
+        ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Dim avisos As New List(Of Form)
+        ConDialogos(Sub() nie.Butpareja.PerformClick(),
+                    Sub(f)
+                        Dim pareja As PedirDatos = CType(f, PedirDatos)
+                        pareja.DNI.Text = "11111111H"
+                        pareja.ape1.Text = "ROSA"
+                        pareja.nom.Text = "EVA"
+                        pareja.CheckBox1.Checked = True
+                        avisos = ConDialogos(Sub() pareja.Button1.PerformClick())
+                    End Sub)
+
+        Assert.Equal("Petición registrada", Mensaje(Assert.Single(avisos)))
+        Assert.Equal("ROSA", Servidor("SELECT DEFENDIDOAP1 FROM FPETICIONES WHERE IDEXP = @v", nie.txtRegistro.Text))
+        Assert.Equal("11111111H", Assert.Single(nie.dtrepresentante.Rows)("DNI"))
+        nie.Close()
+    End Sub
+End Class
