@@ -398,9 +398,9 @@ Namespace Delegacionesv2
             txtpobla.Refresh()
             txtprovi.Text = bcp.prov
             txtprovi.Refresh()
-            LblMunicipio.Text = bcp.muni
+            LblMunicipio.Text = bcp.codigoineb
             LblMunicipio.Refresh()
-            LblCodigoINE.Text = bcp.codigoineb
+            LblCodigoINE.Text = bcp.muni
             LblCodigoINE.Refresh()
 
         End Sub

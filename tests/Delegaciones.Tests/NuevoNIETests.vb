@@ -84,4 +84,39 @@ Public Class NuevoNIETests
         Assert.Equal("11111111H", Assert.Single(nie.dtrepresentante.Rows)("DNI"))
         nie.Close()
     End Sub
+
+    Private Sub Elegir(ByVal tabla As DataGridView, ByVal codigo As String, ByVal evento As String)
+        tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = codigo).Cells(0)
+        GetType(Control).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tabla, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub El_codigo_postal_elegido_rellena_poblacion_y_municipio()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+
+        ConDialogos(Sub() nie.btcp.PerformClick(), Sub(f) Elegir(CType(f, buscaCP).DataGridView1, "11630", "OnClick"))
+
+        Assert.Equal("11630", nie.txtcp.Text)
+        Assert.Equal("ARCOS DE LA FRONTERA", nie.txtpobla.Text)
+        Assert.Equal("11006", nie.LblMunicipio.Text)
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub El_juzgado_se_elige_entre_los_del_partido()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        Dim nombres As New List(Of String)
+
+        ConDialogos(Sub() nie.Buttonjuzga.PerformClick(),
+                    Sub(f)
+                        Dim tabla As DataGridView = CType(f, buscaJuzgado7).DataGridView1
+                        nombres = tabla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToList()
+                        Elegir(tabla, "101", "OnDoubleClick")
+                    End Sub)
+
+        Assert.All(nombres, Sub(n) Assert.Contains("ARCOS", n))
+        Assert.Equal("101", nie.Tribunal.Text)
+        Assert.Equal("JUZGADO DE INSTRUCCION 1 ARCOS", nie.Texttribu.Text)
+        nie.Close()
+    End Sub
 End Class
