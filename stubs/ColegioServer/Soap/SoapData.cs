@@ -84,7 +84,7 @@ public static class SoapData
 
     private static string FileName(string name) => name.Trim().Split('\\', '/').Last();
 
-    /// <summary>The next FASIGNA number and its NIE: "03", the year (yy), the number in six digits.</summary>
+    /// <summary>The next FASIGNA number and its NIE: "03", the year (yy), the number in seven digits.</summary>
     public static (int Numero, string Nie) NewNie()
     {
         int numero = Convert.ToInt32(Scalar("CABOGADOS3", "SELECT MAX(NUMERO) FROM FASIGNA") ?? 0) + 1;

@@ -1,0 +1,76 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports Delegacionesv2
+
+''' <summary>
+''' An existing NIE, found in FormbusquedaNIE and opened in FormAsignaNIEBusqueda.
+''' </summary>
+Public Class BusquedaNIETests
+    Implements IDisposable
+
+    Private ReadOnly carpetaAnterior As String = Environment.CurrentDirectory
+
+    ''' <summary>
+    ''' The documents are written to the program's Windows paths, under the working folder.
+    ''' </summary>
+    Public Sub New()
+        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), carpetaAnterior)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = carpetaAnterior
+    End Sub
+
+    Private Sub Abrir(ByVal registro As String, ByVal alAbrir As Action(Of FormAsignaNIEBusqueda))
+        Entrar().BtnBusquedaNIE.PerformClick()
+        Dim busqueda As FormbusquedaNIE = My.Forms.FormbusquedaNIE
+        busqueda.TextBox1.Text = registro
+        ConDialogos(Sub() busqueda.Button1.PerformClick(),
+                    Sub(f)
+                        Dim nie As FormAsignaNIEBusqueda = CType(f, FormAsignaNIEBusqueda)
+                        Assert.Empty(ConDialogos(Sub() nie.CtSkinetButtonRound1.PerformClick()))
+                        alAbrir(nie)
+                    End Sub)
+        busqueda.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Cambiar_el_apellido_lo_actualiza_en_el_colegio()
+        Dim avisos As New List(Of Form)
+        Abrir("03260000002", Sub(nie)
+                                 nie.Txtape1.Focus()
+                                 nie.Txtape1.Text = "LOBO"
+                                 nie.Txtape1.Modified = True
+                                 nie.txtape2.Focus()
+                                 avisos = ConDialogos(Sub() nie.BtnNuevoReg.PerformClick())
+                             End Sub)
+
+        Assert.Equal("Registro Actualizado", Mensaje(Assert.Single(avisos)))
+        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
+              cmd As New SqlCommand("SELECT DEFENDIDOAPE1, DEFENDIDO FROM FASIGNA WHERE REGISTRO = '03260000002'", cn)
+            cn.Open()
+            Using r As SqlDataReader = cmd.ExecuteReader()
+                r.Read()
+                Assert.Equal("LOBO", r.GetString(0))
+                Assert.StartsWith("LOBO", r.GetString(1))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Un_documento_del_NIE_se_descarga_del_colegio()
+        Dim fichero As String = "c:\delegaciones\tmp1.pdf"
+        File.Delete(fichero)
+        Dim documentos As Integer
+        Abrir("03260000002", Sub(nie)
+                                 Dim tabla As DataGridView = nie.DataGridView1
+                                 documentos = tabla.Rows.Count
+                                 tabla.CurrentCell = tabla.Rows(0).Cells("ARCHIVO")
+                                 GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                     Invoke(tabla, {New DataGridViewCellEventArgs(tabla.CurrentCell.ColumnIndex, 0)})
+                             End Sub)
+
+        Assert.Equal(1, documentos)
+        Assert.Equal(New ServDelegaciones.Delegaciones().bajarfichero("E2026000003.pdf"), File.ReadAllBytes(fichero))
+    End Sub
+End Class
