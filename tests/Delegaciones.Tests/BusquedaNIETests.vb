@@ -6,21 +6,6 @@ Imports Delegacionesv2
 ''' An existing NIE, found in FormbusquedaNIE and opened in FormAsignaNIEBusqueda.
 ''' </summary>
 Public Class BusquedaNIETests
-    Implements IDisposable
-
-    Private ReadOnly carpetaAnterior As String = Environment.CurrentDirectory
-
-    ''' <summary>
-    ''' The documents are written to the program's Windows paths, under the working folder.
-    ''' </summary>
-    Public Sub New()
-        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), carpetaAnterior)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = carpetaAnterior
-    End Sub
-
     Private Sub Abrir(ByVal registro As String, ByVal alAbrir As Action(Of FormAsignaNIEBusqueda))
         Entrar().BtnBusquedaNIE.PerformClick()
         Dim busqueda As FormbusquedaNIE = My.Forms.FormbusquedaNIE

@@ -42,12 +42,14 @@ Friend Module Programa
     ''' Mono's settings provider finds the configuration through the entry assembly, which the
     ''' test runner's domain lacks; the program's settings are copied in from this domain's file.
     ''' In this domain the first SOAP call swaps the configuration for System.Web's, so the
-    ''' peticiones class reads its connection string now.
+    ''' peticiones class reads its connection string now. The program runs from the working folder
+    ''' (WORKDIR of test.sh), which holds its Windows paths; the runner starts in the test assembly's.
     ''' </summary>
     Private Sub LeerAjustes()
         Static leidos As Boolean
         If leidos Then Return
         leidos = True
+        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), Environment.CurrentDirectory)
         Dim seccion = CType(ConfigurationManager.GetSection("applicationSettings/My.MySettings"), ClientSettingsSection)
         For Each ajuste As SettingElement In seccion.Settings
             My.MySettings.Default(ajuste.Name) = ajuste.Value.ValueXml.InnerText

@@ -1,0 +1,58 @@
+Imports System.Data.SqlClient
+Imports Delegacionesv2
+
+''' <summary>
+''' Internet NIE requests in FormPeticionesInternet: approve, deny, correct a field.
+''' </summary>
+Public Class PeticionesTests
+    Private Function Peticion(ByVal clave As Integer) As FormPeticionesInternet
+        Entrar().BtnPeticiones.PerformClick()
+        Dim peticiones As FormPeticionesInternet = My.Forms.FormPeticionesInternet
+        Dim tabla As DataGridView = peticiones.DataGridView2
+        tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("PDF")
+        Return peticiones
+    End Function
+
+    Private Function Colegio(ByVal campo As String, ByVal clave As Integer) As Object
+        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
+              cmd As New SqlCommand("SELECT " & campo & " FROM CABOGADOS.dbo.FPETICIONNIESINTERNET WHERE CLAVEUNICA = @c", cn)
+            cmd.Parameters.AddWithValue("@c", clave)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Answers the questions: the matter asked first, then Yes to the confirmation.</summary>
+    Private Sub Responder(ByVal f As Form)
+        If TypeOf f Is FormPreguntaAcepta Then CType(f, FormPreguntaAcepta).RadioMareria.SelectedIndex = 1
+        If TypeOf f Is FormPreguntaDeniega Then CType(f, FormPreguntaDeniega).Textcausadenegacion.Text = "PETICION DUPLICADA"
+        f.DialogResult = If(TypeOf f Is FormPregunta, DialogResult.Yes, DialogResult.OK)
+    End Sub
+
+    <Fact>
+    Public Sub Aprobar_da_el_NIE_y_muestra_su_PDF()
+        Dim peticiones As FormPeticionesInternet = Peticion(3)
+        Dim filas As Integer = peticiones.DataGridView2.Rows.Count
+
+        Dim dialogos As List(Of Form) = ConDialogos(Sub() peticiones.Aprobar.PerformClick(), AddressOf Responder)
+
+        Assert.Equal({GetType(FormPreguntaAcepta), GetType(FormPregunta)}, dialogos.Select(Function(f) f.GetType()))
+        Assert.Equal("A", Colegio("APROBADODENEGADO", 3))
+        Assert.Equal("P+5", Colegio("(SELECT MATERIA FROM CABOGADOS3.dbo.FASIGNA F WHERE F.REGISTRO = FPETICIONNIESINTERNET.REGISTRO)", 3))
+        Assert.True(peticiones.Visor1.PdfViewer1.PageCount > 0)
+        Assert.Equal(filas - 1, peticiones.DataGridView2.Rows.Count)
+        peticiones.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Denegar_guarda_la_causa()
+        Dim peticiones As FormPeticionesInternet = Peticion(4)
+
+        ConDialogos(Sub() peticiones.Denegar.PerformClick(), AddressOf Responder)
+
+        Assert.Equal("D", Colegio("APROBADODENEGADO", 4))
+        Assert.Equal("PETICION DUPLICADA", Colegio("CAUSADENEGACION", 4))
+        Assert.False(peticiones.Aprobar.Enabled)
+        peticiones.Close()
+    End Sub
+End Class
