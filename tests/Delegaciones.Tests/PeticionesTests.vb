@@ -55,4 +55,19 @@ Public Class PeticionesTests
         Assert.False(peticiones.Aprobar.Enabled)
         peticiones.Close()
     End Sub
+
+    <Fact>
+    Public Sub Aplicar_cambia_el_codigo_postal_y_rechaza_un_tribunal_que_no_existe()
+        Dim peticiones As FormPeticionesInternet = Peticion(1)
+        peticiones.Tribunal.Text = "X99"
+        peticiones.txtcp.Text = "11300"
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() peticiones.Aplicar.PerformClick())
+
+        Assert.Equal({"Dato ERRONEO - No Cambiado", "Dato Cambiado"}, avisos.Select(AddressOf Mensaje))
+        Assert.Equal("LA LINEA DE LA CONCEPCION", peticiones.txtpobla.Text)
+        Assert.Equal("11300", Colegio("DEFENDIDOCP", 1))
+        Assert.Equal("901", Colegio("TRIBUNAL", 1))
+        peticiones.Close()
+    End Sub
 End Class
