@@ -413,6 +413,7 @@ Partial Class FormGuardias
         '
         'DataGridView2
         '
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView2.Location = New System.Drawing.Point(2, 90)
         Me.DataGridView2.Name = "DataGridView2"

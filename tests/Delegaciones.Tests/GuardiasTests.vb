@@ -1,0 +1,52 @@
+Imports System.Data.SqlClient
+Imports Delegacionesv2
+
+''' <summary>
+''' Duty assistances declared on the internet, approved or denied in FormGuardias.
+''' </summary>
+Public Class GuardiasTests
+    Private Function Asistencia(ByVal clave As Integer) As FormGuardias
+        Entrar().BtnGuardias.PerformClick()
+        Dim guardias As FormGuardias = My.Forms.FormGuardias
+        Dim tabla As DataGridView = guardias.DataGridView2
+        tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("FECHAASISTENCIA")
+        Return guardias
+    End Function
+
+    Private Function Colegio(ByVal sql As String, ByVal clave As Integer) As Object
+        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
+              cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddWithValue("@c", clave)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Aprobar_la_asistencia_la_quita_de_las_pendientes()
+        Dim guardias As FormGuardias = Asistencia(2)
+        Dim filas As Integer = guardias.DataGridView2.Rows.Count
+
+        Dim preguntas As List(Of Form) = ConDialogos(Sub() guardias.Aprobar.PerformClick(), Sub(f) f.DialogResult = DialogResult.Yes)
+
+        Assert.IsType(Of FormPregunta)(Assert.Single(preguntas))
+        Assert.Equal("A", Colegio("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @c", 2))
+        Assert.Equal(filas - 1, guardias.DataGridView2.Rows.Count)
+        guardias.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Denegar_la_asistencia_avisa_al_letrado_de_la_causa()
+        Dim guardias As FormGuardias = Asistencia(3)
+
+        ConDialogos(Sub() guardias.Denegar.PerformClick(),
+                    Sub(f)
+                        If TypeOf f Is FormPreguntaDeniega Then CType(f, FormPreguntaDeniega).Textcausadenegacion.Text = "FUERA DE GUARDIA"
+                        f.DialogResult = If(TypeOf f Is FormPregunta, DialogResult.Yes, DialogResult.OK)
+                    End Sub)
+
+        Assert.Equal("D", Colegio("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @c", 3))
+        Assert.Contains("FUERA DE GUARDIA", CStr(Colegio("SELECT TEXTO FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE DESTINO = 'pruiz@example.org' AND TEXTO LIKE 'Asistencia ' + CAST(@c AS varchar(10)) + '%'", 3)))
+        guardias.Close()
+    End Sub
+End Class
