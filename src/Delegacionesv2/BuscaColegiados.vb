@@ -36,6 +36,9 @@ Public Class BuscaColegiados
                 cif = CStr(dsbusquedacoelgido.Tables(0).Rows(0).Item("CIF"))
                 codigcoleg = CStr(dsbusquedacoelgido.Tables(0).Rows(0).Item("codigo"))
                 nomcoleg = CStr(dsbusquedacoelgido.Tables(0).Rows(0).Item("nombre"))
+                ' The caller copies the labels, as the grid path fills them.
+                ncoleg.Text = codigcoleg
+                nombre.Text = nomcoleg
                 Me.Close()
             Else
                 DataGridView1.Visible = True
