@@ -58,4 +58,17 @@ Public Class BusquedaNIETests
         Assert.Equal(1, documentos)
         Assert.Equal(New ServDelegaciones.Delegaciones().bajarfichero("E2026000003.pdf"), File.ReadAllBytes(fichero))
     End Sub
+
+    <Fact>
+    Public Sub El_representante_que_consta_se_muestra_y_no_se_anade_otro()
+        Dim dni As String = Nothing, anadir As Boolean = True
+        Abrir("03260000001", Sub(nie) ConDialogos(Sub() nie.Button2.PerformClick(),
+                                                  Sub(f)
+                                                      dni = CType(f, PedirDatos).DNI.Text
+                                                      anadir = CType(f, PedirDatos).Button1.Enabled
+                                                  End Sub))
+
+        Assert.Equal("88888888Y", dni)
+        Assert.False(anadir)
+    End Sub
 End Class
