@@ -41,7 +41,7 @@ namespace MelviNex.Tests
             menu.Show();
             menu.Controls.OfType<SimpleButton>().Single(b => b.Text == "Consulta de NIE").PerformClick();
             FormNies nies = Application.OpenForms.OfType<FormNies>().Single();
-            ((TextBox)nies.Controls.Find("TextBusNIE", true).Single()).Text = "2026-000001";
+            ((TextBox)nies.Controls.Find("TextBusNIE", true).Single()).Text = "03260000001";
             nies.BtnBuscarNIE.PerformClick();
             nies.BtnImpform.PerformClick();
 

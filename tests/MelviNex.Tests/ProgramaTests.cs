@@ -136,14 +136,14 @@ namespace MelviNex.Tests
         [Fact]
         public void ConsultaDeNieGuardaLoModificado()
         {
-            Form f = Consulta("2026-000001");
+            Form f = Consulta("03260000001");
             Control<SimpleButton>(f, "BtnModificar").PerformClick();
             Control<TextEdit>(f, "texNunintFam").Text = "2";
             Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
             Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 1;
             Control<TextBox>(f, "TextObserva").Text = "CAMBIO DE DOMICILIO";
             Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
-            Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("2026-000001")["OBSERVA"]);
+            Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("03260000001")["OBSERVA"]);
             Assert.False(Control<SimpleButton>(f, "BtnAceptar").Enabled);
         }
 
@@ -458,14 +458,14 @@ namespace MelviNex.Tests
                 Control<TextEdit>(d, "textbusca").Text = "11111111H";
                 Control<SimpleButton>(d, "simpleButton1").PerformClick();
             });
-            Assert.Equal("2026-000001", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("03260000001", Control<TextEdit>(f, "TextNIE").Text);
             Assert.Equal("PEREZ", Control<TextEdit>(f, "TextApellido1").Text);
         }
 
         [Fact]
         public void UnNieQueNoExisteSeAvisaYDejaLaFichaEnBlanco()
         {
-            Form f = Consulta("2026-000001");
+            Form f = Consulta("03260000001");
             Control<TextBox>(f, "TextBusNIE").Text = "03269999999";
             Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick()));
             Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
@@ -519,7 +519,7 @@ namespace MelviNex.Tests
         public void ConsultaDeNieMuestraElExpediente()
         {
             Form f = Abre("Consulta de NIE");
-            Control<TextBox>(f, "TextBusNIE").Text = "2026-000001";
+            Control<TextBox>(f, "TextBusNIE").Text = "03260000001";
             Control<SimpleButton>(f, "BtnBuscarNIE").PerformClick();
             Assert.Equal("1", Control<TextEdit>(f, "TextNumero").Text);
         }
