@@ -293,7 +293,7 @@ namespace MelviNex.Tests
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
             Control<SimpleButton>(f, "BtnHisto").PerformClick();
             DataTable lista = (DataTable)Control<GridControl>(f, "gridControlWeb").DataSource;
-            Assert.Equal(new[] { "MORA", "VEGA" }, lista.Rows.Cast<DataRow>().Select(r => r["DEFENDIDOAPE1"].ToString()).OrderBy(a => a));
+            Assert.Equal(new[] { "DIAZ", "MORA", "RUIZ", "VEGA" }, lista.Rows.Cast<DataRow>().Select(r => r["DEFENDIDOAPE1"].ToString()).OrderBy(a => a));
         }
 
         [Fact]
