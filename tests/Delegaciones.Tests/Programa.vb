@@ -42,12 +42,14 @@ Friend Module Programa
     ''' Mono's settings provider finds the configuration through the entry assembly, which the
     ''' test runner's domain lacks; the program's settings are copied in from this domain's file.
     ''' In this domain the first SOAP call swaps the configuration for System.Web's, so the
-    ''' peticiones class reads its connection string now.
+    ''' peticiones class reads its connection string now. The program runs from the working folder
+    ''' (WORKDIR of test.sh), which holds its Windows paths; the runner starts in the test assembly's.
     ''' </summary>
     Private Sub LeerAjustes()
         Static leidos As Boolean
         If leidos Then Return
         leidos = True
+        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), Environment.CurrentDirectory)
         Dim seccion = CType(ConfigurationManager.GetSection("applicationSettings/My.MySettings"), ClientSettingsSection)
         For Each ajuste As SettingElement In seccion.Settings
             My.MySettings.Default(ajuste.Name) = ajuste.Value.ValueXml.InnerText
@@ -66,8 +68,17 @@ Friend Module Programa
     End Sub
 
     ''' <summary>
+    ''' The text of a message box (Mono keeps it in the form's msgbox_text); another window's title.
+    ''' </summary>
+    Public Function Mensaje(ByVal f As Form) As String
+        Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(campo Is Nothing, f.Text, CStr(campo.GetValue(f)))
+    End Function
+
+    ''' <summary>
     ''' Runs accion; each modal window it opens (dialog or message box) is handed to alAbrir, then
-    ''' closed. Returns the windows in the order they opened.
+    ''' closed, and disposed at the end (a dialog left to the finalizer fails there under Mono).
+    ''' Returns the windows in the order they opened.
     ''' </summary>
     Public Function ConDialogos(ByVal accion As Action, Optional ByVal alAbrir As Action(Of Form) = Nothing) As List(Of Form)
         Dim antes As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
@@ -94,6 +105,9 @@ Friend Module Programa
         Finally
             reloj.Stop()
         End Try
+        For Each f As Form In abiertos
+            If Not f.IsDisposed Then f.Dispose()
+        Next
         If fallo IsNot Nothing Then Throw fallo
         Return abiertos
     End Function
