@@ -100,6 +100,11 @@ public class DelegacionesCsService
         return pdf;
     }
 
+    /// <summary>The same as Docastream for the document file ficherodoc.</summary>
+    [OperationContract(Action = Ns + "registrardoc")]
+    [return: XmlElement("registrardocResult", DataType = "base64Binary")]
+    public byte[] registrardoc(RegistroSalidaFicha ficha, string nie, string ficherodoc, string palabra) => Docastream(ficherodoc, nie, ficha);
+
     [OperationContract(Action = Ns + "NiePDF")]
     [return: XmlElement("NiePDFResult", DataType = "base64Binary")]
     public byte[] NiePDF(string clave, string nie) => SoapData.NiePdf(nie);
