@@ -37,7 +37,7 @@ Public Class PantallasTests
         nie.Checkmenor.Checked = True
         nie.txtRegistro.Text = ""
         Dim sinNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick())
-        nie.txtRegistro.Text = "03-2026-000001"
+        nie.txtRegistro.Text = "03260000001"
         Dim tipos As Integer = -1
         Dim conNIE As List(Of Form) = ConDialogos(Sub() nie.Btrepre.PerformClick(),
                                                   Sub(f) tipos = CType(f, PedirDatos).tipodoccombo.Items.Count)
