@@ -85,3 +85,7 @@ INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strN
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
   VALUES (1, 2, '14PV', '202612', '2026-12-06', 103, 1, 0, 0);
+-- The assistance behind internet request 5 (MORA), on lawyer 102's duty of 2 December.
+INSERT INTO tblGuardiasAsistencias (idGuardiasAsistencias, idGuardias, strApellido1, strApellido2,
+  strNombre, strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
+  VALUES (5, 2, 'MORA', 'GIL', 'PABLO', 'G', 'H', 'J', '1', '88888888Y', '', '2026-12-02');

@@ -614,9 +614,8 @@ namespace MelviNex
 			DataSet j = c.CreateDataSetremoto(sql);
 			if (j.Tables[0].Rows.Count > 0)
 			{
-				// The number typed before the search is kept, and it is put back after poneracero
-				// clears the form.
-				String nta = TextNumero.Text;
+				// The case's number is put back after poneracero clears the form.
+				String nta = j.Tables[0].Rows[0]["NUMERO"].ToString();
 				TextNumero.Refresh();
 				claveunica = int.Parse(j.Tables[0].Rows[0]["CLAVEUNICA"].ToString());
 				poneracero();

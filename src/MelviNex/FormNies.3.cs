@@ -56,6 +56,7 @@ namespace MelviNex
                     formRepresentante.tipo = "C";
                     formRepresentante.LblTitulo.Text = "Familiares";
                     formRepresentante.ShowDialog();
+                    NumeroOld.Text = formRepresentante.Numeroold.Text;
                 }
                 else
                 {
@@ -87,6 +88,7 @@ namespace MelviNex
                     formRepresentante.Numeroold.Text = NumeroOld.Text;
                     formRepresentante.LblTitulo.Text = "Pareja/cónyuge";
                     formRepresentante.ShowDialog();
+                    NumeroOld.Text = formRepresentante.Numeroold.Text;
                 }
                 else
                 {
@@ -118,6 +120,7 @@ namespace MelviNex
                     formRepresentante.tipo = "C";
                     formRepresentante.LblTitulo.Text = "Representante";
                     formRepresentante.ShowDialog();
+                    NumeroOld.Text = formRepresentante.Numeroold.Text;
                 }
                 
                 else

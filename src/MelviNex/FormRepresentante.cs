@@ -28,7 +28,7 @@ namespace MelviNex
                 try
                 { comando = " INSERT INTO BRADETOR3.[dbo].[FASIGNAFAMILIARES] ([NUMERO],[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO]) " +
                     " SELECT " + Convert.ToInt32(lblnumero.Text) + " ,[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO] " +
-                    " FROM [BRADETOR3].[dbo].[FASIGNAREPRESENTANTELEGAL] where numero=" + Convert.ToInt32(Numeroold.Text);
+                    " FROM [BRADETOR3].[dbo].[FASIGNAFAMILIARES] where numero=" + Convert.ToInt32(Numeroold.Text);
                     cnn.ExecSql(comando);
                 }
                 catch (Exception ex)
@@ -39,7 +39,7 @@ namespace MelviNex
                 {
                     comando = " INSERT INTO BRADETOR3.[dbo].[FASIGNAPAREJA] ([NUMERO],[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO])" +
                         " SELECT " + Convert.ToInt32(lblnumero.Text) + " ,[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO]" +
-                        " FROM [BRADETOR3].[dbo].[FASIGNAFAMILIARES] where NUMERO=" + Convert.ToInt32(Numeroold.Text);
+                        " FROM [BRADETOR3].[dbo].[FASIGNAPAREJA] where NUMERO=" + Convert.ToInt32(Numeroold.Text);
                     cnn.ExecSql(comando);
                 }
                 catch (Exception ex)
@@ -50,7 +50,7 @@ namespace MelviNex
                 {
                     comando = " INSERT INTO BRADETOR3.[dbo].[FASIGNAREPRESENTANTELEGAL] ([NUMERO],[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO])" +
                         " SELECT " + Convert.ToInt32(lblnumero.Text) + " ,[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO] " +
-                        " FROM [BRADETOR3].[dbo].[FASIGNAPAREJA] where numero=" + Convert.ToInt32(Numeroold.Text);
+                        " FROM [BRADETOR3].[dbo].[FASIGNAREPRESENTANTELEGAL] where numero=" + Convert.ToInt32(Numeroold.Text);
                     cnn.ExecSql(comando);
                 }
                 catch (Exception ex)

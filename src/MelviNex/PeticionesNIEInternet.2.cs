@@ -177,7 +177,7 @@ namespace MelviNex
                 if (nief == "S")
                 {
 
-                    ActualizarFasigna("", numero, niefa, civilp, tmateria, int.Parse(nuevo));
+                    ActualizarFasigna("", numero, niefa, civilp, tmateria, int.Parse(strClave));
                 }
                 else
                 {
@@ -186,7 +186,7 @@ namespace MelviNex
                         string[] numNie = Ca.Numero_NIE(qrynie).ToString().Split(Convert.ToChar(","));
                         niefa = numNie[0];
                         numero = numNie[1];
-                        insertarFA(numero, niefa, civilp, tmateria, nuevo);
+                        insertarFA(numero, niefa, civilp, tmateria, strClave);
 
                     }
                     catch (Exception)
@@ -207,6 +207,7 @@ namespace MelviNex
                 if (tmateria == "E")
                 {
                    tribunal = "UPDATE bradetor3.dbo.fasigna set JURISDICCION='E', TRIBUNAL='915',SITUACION='12', FECHASITUACION='"+DateTime.Now.ToShortDateString()+"' Where NUMERO=" + numero;
+                   Ca.ExecSql(tribunal);
                 }
                 qrynie = "Select Claveunica , numero,registro, DEFENDIDOAPE1, DEFENDIDOAPE2, DEFENDIDONOMBRE1,DEFENDIDONIF,NACIONALIDAD,LETRADO1 from bradetor3.dbo.fasigna  WHERE numero=" + numero;
 
@@ -285,7 +286,7 @@ namespace MelviNex
                     
                 }
 
-                ActualizarGuardiasAsistencias(nuevo, pdfname);
+                ActualizarGuardiasAsistencias(niefa, pdfname);
 
                 //imprime pdf
 
@@ -324,7 +325,8 @@ namespace MelviNex
                     
                 }
 
-                string qrynuevas = "SELECT  [idGuardias],[strPartidoCyrobex],dtmFecha FROM [PROCAC].[dbo].[tblGuardias] where [idGuardias] =" + strClave;
+                string idGuardias = Ca.CreateDataSet("SELECT idGuardias FROM PROCAC.dbo.tblGuardiasAsistencias WHERE idGuardiasAsistencias = @valor", new System.Data.SqlClient.SqlParameter("@valor", int.Parse(nuevo))).Tables[0].Rows[0][0].ToString();
+                string qrynuevas = "SELECT  [idGuardias],[strPartidoCyrobex],dtmFecha FROM [PROCAC].[dbo].[tblGuardias] where [idGuardias] =" + idGuardias;
                 DataSet dsnuevasasistencias = Ca.CreateDataSet(qrynuevas);
                 string partidoicac = dsnuevasasistencias.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
                 string gfecha = "";
@@ -623,7 +625,7 @@ INNER JOIN (
                  nuevonombre = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
             }
           
-            strsql = strsql + ", DEFENDIDOD='" + nuevonombre + "' ";
+            strsql = strsql + ", DEFENDIDO='" + nuevonombre + "' ";
 
 
 
@@ -632,7 +634,7 @@ INNER JOIN (
             //EDITAR LABELS
                 gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOAPE1", txtApe1.Text);
                 
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOD", nuevonombre);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDO", nuevonombre);
 
             }
         }

@@ -25,7 +25,7 @@ namespace MelviNex
                 // this value needs no EscapaSql.
                 String cad="DEFENDIDOAPE2='" + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + "'";
                 string af;
-                // DEFENDIDOD is rebuilt as "APE1 APE2, NOMBRE" or, with no second surname, "APE1,
+                // DEFENDIDO is rebuilt as "APE1 APE2, NOMBRE" or, with no second surname, "APE1,
                 // NOMBRE". It must stay in step with the name parts it is made from.
                 if (TxtApe2.Text.Length > 0)
                 {
@@ -35,12 +35,12 @@ namespace MelviNex
                 {
                     af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
                 }
-                cad = cad + ", DEFENDIDOD='" + af + "' ";
+                cad = cad + ", DEFENDIDO='" + af + "' ";
                 ActualizaBBDD(cad);
                 // The grid gets the raw text, not the stripped one, so the grid and the database
                 // can differ until the row is reloaded.
                 gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOAPE2", TxtApe2.Text);
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOD", af);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDO", af);
             }
         }
         private void TxtNom_KeyDown(object sender, KeyEventArgs e)
@@ -59,13 +59,13 @@ namespace MelviNex
                 {
                     af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
                 }
-                cad = cad + ", DEFENDIDOD='" + af + "' ";
+                cad = cad + ", DEFENDIDO='" + af + "' ";
                 ActualizaBBDD(cad);
                 // Here the refresh runs before the cell values are set, unlike TxtApe2_KeyDown, so
                 // the grid shows them only once it repaints.
                 gridControlWeb.RefreshDataSource();
                 gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDONOMBRE1", TxtNom.Text);
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOD", af);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDO", af);
             }
         }
         private void TxtDni_KeyDown(object sender, KeyEventArgs e)
@@ -175,8 +175,7 @@ namespace MelviNex
                 // B". EditValue must not be null, or ToString throws.
                 String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
-                // The composed address is stored in DEFENDIDOD, the same column the name handlers
-                // fill. Whichever handler runs last decides its value.
+                // The composed address is stored in DEFENDIDOD.
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
                 gridControlWeb.RefreshDataSource();
@@ -202,15 +201,13 @@ namespace MelviNex
             string cad;
             if (e.KeyCode == Keys.Enter)
             {
-                // Pressing Enter in the street-number box saves NOMBREVIA, not a number column.
-                // Only the number inside DEFENDIDOD reflects the new value.
-                cad = "NOMBREVIA='" + EscapaSql(TxtNombreVia.Text) + "'";
+                cad = "NUMEROCALLE='" + EscapaSql(TxtNcalle.Text) + "'";
                 String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
                 gridControlWeb.RefreshDataSource();
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "NOMBREVIA", TxtNombreVia.Text);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "NUMEROCALLE", TxtNcalle.Text);
             }
         }
         private void TxtLetra_KeyDown(object sender, KeyEventArgs e)
@@ -403,14 +400,14 @@ namespace MelviNex
             {
                 Fd = "";
             }
-            // "D" means already denied. "True" is what ToString gives for an approved flag.
+            // "D" means already denied, "A" already approved.
             // Anything else, including a null cell caught as "", counts as still pending.
             if (Fd == "D")
             {
                 MessageBox.Show("Esta Petición ya esta DENEGADA ", "DENEGAR PETICION NIE",MessageBoxButtons.OK);
                 return;
             }
-            else if (Fd == "True")
+            else if (Fd == "A")
             {
                 if (MessageBox.Show("Está Petición estaba APROBADA, está seguro de DENEGARLA? ", "DENEGAR PETICION NIE", MessageBoxButtons.YesNo) == DialogResult.Yes)
                 {

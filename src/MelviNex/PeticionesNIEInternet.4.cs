@@ -648,6 +648,7 @@ namespace MelviNex
             gridLookUpEditTvia.Properties.DisplayMember = "NOMBRE";
             gridLookUpEditTvia.Properties.ValueMember = "Abreviatura";
             gridLookUpEditTvia.Size = new Size(129, 20);
+            gridLookUpEditTvia.KeyDown += gridLookUpEditTvia_KeyDown;
             gridLookUpEditTvia.TabIndex = 56;
             fTIPOVIABindingSource.DataMember = "FTIPOVIA";
             fTIPOVIABindingSource.DataSource = dataSetCabogados;

@@ -185,6 +185,12 @@ namespace MelviNex.Tests
             DataRow nuevo = Fasigna(Control<TextEdit>(f, "TextNIE").Text);
             Assert.Equal("22222222J", nuevo["DEFENDIDONIF"]);
             Assert.Equal("MODIFICACION DE MEDIDAS", nuevo["PRETENSION"]);
+            // The people of the case are copied once, each into its own table.
+            ConDialogos(() => Control<SimpleButton>(f, "BtnFamiliares").PerformClick());
+            ConDialogos(() => Control<SimpleButton>(f, "BtnRepresentante").PerformClick());
+            ConnAbog c = new ConnAbog();
+            Assert.Equal("GOMEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAFAMILIARES WHERE NUMERO = " + nuevo["NUMERO"]).Tables[0].Rows.Cast<DataRow>().Single()[0]);
+            Assert.Empty(c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAPAREJA WHERE NUMERO = " + nuevo["NUMERO"]).Tables[0].Rows);
         }
 
         [Fact]
@@ -283,6 +289,44 @@ namespace MelviNex.Tests
             Assert.Equal("P+5", nie["MATERIA"]);
             Assert.Equal(sms + 1, Mensajes("SMS").Rows.Count);
             Assert.Equal(pendientes - 1, vista.RowCount);
+        }
+
+        [Fact]
+        public void AprobarComoExtranjeriaLaPasaAlTribunalDeExtranjeriaYDaSuNieALaAsistencia()
+        {
+            Form f = Abre("Peticiones de NIE por internet");
+            DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)Control<GridControl>(f, "gridControlWeb").MainView;
+            vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CLAVEUNICA").ToString() == "5");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d =>
+            {
+                if (d is FormCivilPenal civilPenal) civilPenal.RadioMareria.SelectedIndex = 3;
+                d.DialogResult = d is FormCivilPenal ? DialogResult.OK : DialogResult.Yes;
+            });
+            ConnAbog c = new ConnAbog();
+            string registro = c.CreateDataSet("SELECT REGISTRO FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 5").Tables[0].Rows[0][0].ToString();
+            DataRow nie = Fasigna(registro);
+            Assert.Equal("915", nie["TRIBUNAL"]);
+            Assert.Equal("12", nie["SITUACION"]);
+            Assert.Equal(registro, c.CreateDataSet("SELECT strNIE FROM PROCAC.dbo.tblGuardiasAsistencias WHERE idGuardiasAsistencias = 5").Tables[0].Rows[0][0]);
+            Assert.Equal(new DateTime(2026, 12, 2), Convert.ToDateTime(c.CreateDataSet("SELECT Fecha_Asistencia FROM VUNICA.dbo.ASIGNANIE WHERE NIE = '" + registro + "'").Tables[0].Rows[0][0]).Date);
+        }
+
+        [Fact]
+        public void IntroEnUnDatoDeLaPeticionLoGuarda()
+        {
+            Form f = Abre("Peticiones de NIE por internet", "1");
+            DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)Control<GridControl>(f, "gridControlWeb").MainView;
+            vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CLAVEUNICA").ToString() == "4");
+            Control<TextEdit>(f, "TxtApe2").Text = "SANZ";
+            Control<TextEdit>(f, "TxtNcalle").Text = "9";
+            Control<GridLookUpEdit>(f, "gridLookUpEditTvia").EditValue = "AV";
+            foreach (string campo in new[] { "TxtApe2", "TxtNcalle", "gridLookUpEditTvia" })
+                typeof(Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(Control<Control>(f, campo), new object[] { new KeyEventArgs(Keys.Enter) });
+            DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 4").Tables[0].Rows[0];
+            Assert.Equal("DIAZ SANZ, ROSA", peticion["DEFENDIDO"]);
+            Assert.Equal("9", peticion["NUMEROCALLE"].ToString());
+            Assert.Equal("AV", peticion["TIPOVIA"]);
+            Assert.StartsWith("AV BAJANº 9", peticion["DEFENDIDOD"].ToString());
         }
 
         [Fact]
@@ -460,6 +504,18 @@ namespace MelviNex.Tests
             });
             Assert.Equal("03260000001", Control<TextEdit>(f, "TextNIE").Text);
             Assert.Equal("PEREZ", Control<TextEdit>(f, "TextApellido1").Text);
+        }
+
+        [Fact]
+        public void UnNieSeBuscaPorSuFecha()
+        {
+            Form f = Abre("Consulta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "BtnFecha").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "20/11/2026";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("03260000002", Control<TextEdit>(f, "TextNIE").Text);
         }
 
         [Fact]
