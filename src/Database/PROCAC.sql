@@ -65,7 +65,7 @@ INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strA
   VALUES (1, 1, '9', '202612', '2026-12-02', 102, 2, 0, 0);
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
-  VALUES (1, 'SANZ', 'LOPEZ', 'CARLOS', 'P', 'H', 'J', '1', '66666666Q', '', '2026-12-01');
+  VALUES (1, 'SANZ', 'LOPEZ', 'CARLOS', 'P', 'H', 'J', 'D', '66666666Q', '', '2026-12-01');
 -- La Linea's roster by place (14PG, ConnAbog.listaLaLinea): its list, a duty and its assistances.
 INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
   blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14PG', 'LA LINEA POR LUGAR', 2, 1, 1, 1, 1);
@@ -77,10 +77,10 @@ INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strA
   VALUES (1, 2, '14PG', '202612', '2026-12-05', 103, 1, 0, 2);
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
-  VALUES (3, 'ROMERO', 'VIDAL', 'LUIS', 'G', 'H', 'J', '1', '99999999R', '', '2026-12-05');
+  VALUES (3, 'ROMERO', 'VIDAL', 'LUIS', 'G', 'H', 'J', 'D', '99999999R', '', '2026-12-05');
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
-  VALUES (3, 'NUÑEZ', 'CANO', 'EVA', 'G', 'M', 'P', '1', '10000000X', '', '2026-12-05');
+  VALUES (3, 'NUÑEZ', 'CANO', 'EVA', 'G', 'M', 'P', 'D', '10000000X', '', '2026-12-05');
 -- The same lawyer on La Linea's other duty (14PV) the next day: FormListasTrimestre lists both.
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
@@ -88,4 +88,4 @@ INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strA
 -- The assistance behind internet request 5 (MORA), on lawyer 102's duty of 2 December.
 INSERT INTO tblGuardiasAsistencias (idGuardiasAsistencias, idGuardias, strApellido1, strApellido2,
   strNombre, strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
-  VALUES (5, 2, 'MORA', 'GIL', 'PABLO', 'G', 'H', 'J', '1', '88888888Y', '', '2026-12-02');
+  VALUES (5, 2, 'MORA', 'GIL', 'PABLO', 'G', 'H', 'J', 'D', '88888888Y', '', '2026-12-02');

@@ -69,7 +69,7 @@ Public Class FormGuardias
         Dim certificadodig As Security.Cryptography.X509Certificates.X509Certificate2
 
         ' Each status gets its own confirmation; answering no exits before any service call.
-        If Textaprar = "N" Then
+        If Textaprar = "D" Then
             If abogsas.Pregunta("Esta asistencia estaba DENEGADA, ¿está seguro de APROBARLA?" & DatosaMostrarEnPreguntas(), False) = False Then
 
                 Exit Sub

@@ -65,6 +65,7 @@ Public Class FormPeticionesInternet
     ''' a missing or null column leaves that editor as it was and the rest still load.
     ''' </summary>
     Private Sub DataGridView2_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView2.SelectionChanged
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Dim conexion As New connabog
         Dim pdf As String = DataGridView2.CurrentRow.Cells("PDF").Value
         Dim servicio As New lormevo.Asigna
@@ -385,9 +386,9 @@ Public Class FormPeticionesInternet
                 If fpregun.RadioMareria.SelectedIndex = 0 Then texto = "P-5"
                 If fpregun.RadioMareria.SelectedIndex = 1 Then texto = "P+5"
                 If fpregun.RadioMareria.SelectedIndex = 2 Then texto = "G"
-                ' "N" asks to confirm approving a previously denied request. "A" asks to confirm
+                ' "D" asks to confirm approving a previously denied request. "A" asks to confirm
                 ' sending the data again. Anything else gets the plain confirmation.
-                If relent = "N" Then
+                If relent = "D" Then
                     If Not conexion.Pregunta("Esta petición de NIE estaba DENEGADA, ¿está seguro de APROBARLA?" & DatosaMostrarEnPreguntas(), False) Then
                         Exit Sub
                     End If

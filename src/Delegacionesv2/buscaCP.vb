@@ -58,9 +58,10 @@ Public Class buscaCP
                         codigoineb = datasetmun.Tables(0).Rows(0).Item("CODIGOINE")
                         FormAsignaNIE.LblCodigoINE.Text = datasetmun.Tables(0).Rows(0).Item("CODPROV")
                         muni = datasetmun.Tables(0).Rows(0).Item("CODPROV")
-                        Dim sql2 As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" + Strings.Left(codigocp.Text, 2) + "'"
+                        Dim sql2 As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" + Strings.Left(codigocp, 2) + "'"
                         Dim dataset2 As DataSet = connmun.createdatasetdeleg(sql2)
                         If dataset2.Tables(0).Rows.Count > 0 Then
+                            prov = dataset2.Tables(0).Rows(0).Item(0)
                             FormAsignaNIE.txtprovi.Text = prov
                             FormAsignaNIE.txtprovi.Refresh()
                         End If
@@ -97,9 +98,10 @@ Public Class buscaCP
                         codigoineb = datasetmun.Tables(0).Rows(0).Item("CODIGOINE")
                         FormAsignaNIE.LblCodigoINE.Text = datasetmun.Tables(0).Rows(0).Item("CODPROV")
                         muni = datasetmun.Tables(0).Rows(0).Item("CODPROV")
-                        Dim sql2 As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" + Strings.Left(codigocp.Text, 2) + "'"
+                        Dim sql2 As String = "Select POB_DES,CODIGOINE,CODPROV from FMPPOB where pob_cod='" + Strings.Left(codigocp, 2) + "'"
                         Dim dataset2 As DataSet = connmun.createdatasetdeleg(sql2)
                         If dataset2.Tables(0).Rows.Count > 0 Then
+                            prov = dataset2.Tables(0).Rows(0).Item(0)
                             FormAsignaNIE.txtprovi.Text = prov
                             FormAsignaNIE.txtprovi.Refresh()
                         End If

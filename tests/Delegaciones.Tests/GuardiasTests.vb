@@ -23,6 +23,20 @@ Public Class GuardiasTests
     End Function
 
     <Fact>
+    Public Sub El_historico_lista_las_asistencias_de_las_fechas_con_su_detalle()
+        Entrar().BtnGuardias.PerformClick()
+        Dim guardias As FormGuardias = My.Forms.FormGuardias
+        guardias.DateTimedesde.Value = New Date(2026, 12, 9)
+        guardias.DateTimehasta.Value = New Date(2026, 12, 31)
+
+        guardias.Histo.PerformClick()
+
+        Assert.Equal(3, guardias.DataGridView2.Rows.Count)
+        Assert.False(guardias.DataGridView1.Columns("claveunica").Visible)
+        guardias.Close()
+    End Sub
+
+    <Fact>
     Public Sub Aprobar_la_asistencia_la_quita_de_las_pendientes()
         Dim guardias As FormGuardias = Asistencia(2)
         Dim filas As Integer = guardias.DataGridView2.Rows.Count

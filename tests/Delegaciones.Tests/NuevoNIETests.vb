@@ -13,7 +13,7 @@ Public Class NuevoNIETests
         nie.RadioGroup1.EditValue = "C"
         nie.Txtape1.Text = "MORA"
         nie.txtnombre1.Text = "LUIS"
-        nie.tipod.Text = "D"
+        nie.combotipodoc.SelectedValue = "D"
         nie.txtcif.Text = "12345678Z"
         nie.Checkaut.Checked = True
         nie.TextProced.Text = "DIVORCIO"
@@ -99,6 +99,7 @@ Public Class NuevoNIETests
         Assert.Equal("11630", nie.txtcp.Text)
         Assert.Equal("ARCOS DE LA FRONTERA", nie.txtpobla.Text)
         Assert.Equal("11006", nie.LblMunicipio.Text)
+        Assert.Equal("CADIZ", nie.txtprovi.Text)
         nie.Close()
     End Sub
 

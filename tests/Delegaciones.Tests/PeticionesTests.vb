@@ -45,6 +45,19 @@ Public Class PeticionesTests
     End Sub
 
     <Fact>
+    Public Sub El_historico_lista_las_peticiones_de_las_fechas()
+        Entrar().BtnPeticiones.PerformClick()
+        Dim peticiones As FormPeticionesInternet = My.Forms.FormPeticionesInternet
+        peticiones.DateTimedesde.Value = New Date(2026, 12, 2)
+        peticiones.DateTimehasta.Value = New Date(2026, 12, 31)
+
+        peticiones.SimpleButton1.PerformClick()
+
+        Assert.Equal(4, peticiones.DataGridView2.Rows.Count)
+        peticiones.Close()
+    End Sub
+
+    <Fact>
     Public Sub Denegar_guarda_la_causa()
         Dim peticiones As FormPeticionesInternet = Peticion(4)
 

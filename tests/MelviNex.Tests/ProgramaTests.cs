@@ -82,7 +82,7 @@ namespace MelviNex.Tests
         static void Rellena(Form f)
         {
             Control<LookUpEdit>(f, "comboMateria").EditValue = "P";
-            Control<LookUpEdit>(f, "Combotipodoc").EditValue = "1";
+            Control<LookUpEdit>(f, "Combotipodoc").EditValue = "D";
             Control<TextEdit>(f, "TextNombre").Text = "LUIS";
             Control<TextEdit>(f, "TextApellido1").Text = "MARTIN";
             Control<RadioGroup>(f, "RadioSExo").SelectedIndex = 0;
@@ -249,7 +249,7 @@ namespace MelviNex.Tests
             Form f = Consulta("03260000002");
             List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnRepresentante").PerformClick(), d =>
             {
-                Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "1";
+                Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "D";
                 Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue = "T";
                 Control<TextEdit>(d, "texDNI").Text = "12345678Z";
                 Control<TextEdit>(d, "texApe1").Text = "lopez";
@@ -411,7 +411,7 @@ namespace MelviNex.Tests
                 Control<ComboBoxEdit>(d, "comboBoxEditEspec").SelectedIndex = 0;
                 Control<RadioGroup>(d, "RadioSExo").SelectedIndex = 1;
                 Control<RadioGroup>(d, "radioGroupLugar").SelectedIndex = 0;
-                Control<LookUpEdit>(d, "Combotipodoc").EditValue = "1";
+                Control<LookUpEdit>(d, "Combotipodoc").EditValue = "D";
                 Control<SimpleButton>(d, "simpleButton1").PerformClick();
             });
             DataTable asistencias = (DataTable)Control<GridControl>(f, "gridControlAsis").DataSource;
