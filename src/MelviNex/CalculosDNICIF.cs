@@ -51,9 +51,8 @@ namespace MelviNex
                 control = int.Parse( temp2.ToString().Substring((temp2.ToString().Length - 1), 1));
                 control = 10 - control;
                 if (control == 10) control = 0;
-                // The numeric check is tested first. When control is 0 and res is not "0",
-                // letraNif[-1] throws and the catch returns false.
-                if (res == control.ToString() || res == letraNif[control-1]) return true;
+                // The numeric check is tested first; the letters run A (1) to I (9), and J (0).
+                if (res == control.ToString() || res == letraNif[(control + 9) % 10]) return true;
                 return false;
             }
             catch (Exception)

@@ -174,9 +174,9 @@ namespace MelviNex
                     // The number is shown before the query runs, so it stays visible even when no
                     // record is found.
                     textEditNcoleg.Text = numero;
-                    foreach (Control control in xtraTabPageDatos.Controls)
+                    foreach (Control grupo in xtraTabPageDatos.Controls) foreach (Control control in grupo.Controls)
                     {
-                        if (control is TextEdit)
+                        if (control is TextEdit && control != textEditNcoleg)
                         {
                             control.Text = "";
                         }

@@ -116,6 +116,7 @@ namespace MelviNex
             ConnAbog DS = new ConnAbog();
             DevExpress.XtraGrid.Views.Grid.GridView dataRowView = sender as DevExpress.XtraGrid.Views.Grid.GridView;
             var View = sender as DevExpress.XtraGrid.Views.Grid.GridView;
+            if (View.FocusedColumn != colidLetrado) return;
            
             View.CloseEditor();
            

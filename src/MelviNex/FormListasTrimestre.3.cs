@@ -39,7 +39,7 @@ namespace MelviNex
             if (comboPartido.SelectedIndex == 0)//"algeciras
                 partido = " WHERE (tblGuardias.strPartidoCyrobex LIKE '9%') AND (tblGuardias.strPartidoCyrobex <> '9AE')";
             else
-                partido = " WHERE (tblGuardias.strPartidoCyrobex LIKE '14%') or (tblGuardias.strPartidoCyrobex LIKE '7%')";
+                partido = " WHERE ((tblGuardias.strPartidoCyrobex LIKE '14%') or (tblGuardias.strPartidoCyrobex LIKE '7%'))";
 
             // No leading space is needed because every month clause ends with ')'; sorting by
             // district then date keeps each district's shifts together.
@@ -77,10 +77,9 @@ namespace MelviNex
                 // The date comes back as dd/mm/yyyy text and is parsed with the current culture,
                 // so the form expects a day-first locale.
                 fecha1 = DateTime.Parse(datos.Tables[0].Rows[i]["FECHA"].ToString()).ToShortDateString();
-                // fecha2 and fecha3 are equal, so the day before is simply listed twice in the
-                // query.
+                // fecha2 and fecha3 are the day before and the day after.
                 fecha2 = DateTime.Parse(datos.Tables[0].Rows[i]["FECHA"].ToString()).AddDays(-1).ToShortDateString();
-                fecha3 = DateTime.Parse(datos.Tables[0].Rows[i]["FECHA"].ToString()).AddDays(-1).ToShortDateString();
+                fecha3 = DateTime.Parse(datos.Tables[0].Rows[i]["FECHA"].ToString()).AddDays(1).ToShortDateString();
 
 
                 wladm = " and idLetrado ="+idlet;

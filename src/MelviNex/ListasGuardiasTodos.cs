@@ -163,7 +163,6 @@ namespace MelviNex
             // current culture, so the day-first order only holds where that culture is day-first.
             dd = "01/" + amess.ToString().PadLeft(2, '0') + "/" + auno;
             DateTime fecha = DateTime.Parse(dd);
-            // The month name is computed here but not used further in this method.
             string mesess = fecha.ToString("MMMM");
 
             ListasGuardias listasg = new ListasGuardias();
@@ -177,6 +176,7 @@ namespace MelviNex
             listasg.lblTelefono.DataBindings.Add("Text", listasg.DataSource, "strMovil");
             // Rows[0] throws when the month has no duties, so printing needs at least one matching
             // row.
+            listasg.LblDeleg.Text = "GUARDIAS DEL MES DE " + mesess.ToUpper() + " DE " + auno;
             listasg.LblLinea2.Text = "PARTIDO DE " + ds.Tables[0].Rows[0]["strNombre"];
             listasg.CreateDocument();
             ReportPrintTool imp = new ReportPrintTool(listasg, false);

@@ -477,6 +477,9 @@ namespace MelviNex.Tests
             Assert.Equal("14PV", repetida["Partido_DUP"]);
             Assert.Equal("14PG", repetida["Partido"]);
             Assert.Equal("05/12/2026", repetida["FECHA"]);
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 0;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Equal(0, Filas(Control<GridControl>(f, "gridControlLista").DataSource));
         }
 
         [Fact]
@@ -637,6 +640,9 @@ namespace MelviNex.Tests
             Control<TextEdit>(f, "TextBusCol").Text = "101";
             Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
             Assert.Equal("GOMEZ SANCHEZ, ANTONIO", Control<TextEdit>(f, "textEditNomComp").Text);
+            Control<TextEdit>(f, "TextBusCol").Text = "999";
+            Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
+            Assert.Equal("", Control<TextEdit>(f, "textEditNomComp").Text);
         }
 
         [Fact]
@@ -652,6 +658,7 @@ namespace MelviNex.Tests
         [InlineData("X1234567L", true)]
         [InlineData("B12345674", true)]
         [InlineData("B12345675", false)]
+        [InlineData("Q0000000J", true)]
         [InlineData("", false)]
         public void ValidaNifCifNie(string documento, bool valido)
         {
