@@ -575,7 +575,7 @@ sigue:
                 conn.ExecSqldeleg(dnidefenddo)
             End If
 
-            If InStr(fichareg.Resumen, "Declaración") <> 0 Then
+            If InStr(fichareg.Resumen, "Solicitud J.G.") <> 0 Then
                 dnidefenddo = "UPDATE Fasigna_Envio set DECLARACION='" & numeroSql & "' where NIE='" & nieSql & "'"
                 conn.ExecSqldeleg(dnidefenddo)
             End If

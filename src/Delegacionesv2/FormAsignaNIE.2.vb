@@ -380,7 +380,7 @@ Partial Public Class FormAsignaNIE
                 End If
 
                 LCTIPO = "P"
-            Case "PE"
+            Case "PE", "Penitenciario"
                 LCcomisaria = "E"
                 LCTIPO = "P"
             Case "Violencia Penal"

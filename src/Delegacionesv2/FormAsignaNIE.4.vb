@@ -109,7 +109,7 @@ Partial Public Class FormAsignaNIE
                 DirCN = ComboTipovia.SelectedValue
                 X1.TIPOVIA = LblTipoVia.Text.ToUpper.Trim
                 X1.NOMBREVIA = txtdomicilio.Text.ToUpper.Trim
-                DirCN = DirCN & txtdomicilio.Text.ToUpper.Trim
+                DirCN = DirCN & " " & txtdomicilio.Text.ToUpper.Trim
                 If Not String.IsNullOrEmpty(TXTnumcalle.Text) Then DirCN = DirCN & " Nº " & SoloNumeros(TXTnumcalle.Text) : X1.NUMEROCALLE = SoloNumeros(TXTnumcalle.Text)
                 If Not String.IsNullOrEmpty(TXTEscalera.Text) Then DirCN = DirCN & " ESC " & SoloNumeros(TXTEscalera.Text) : X1.ESCALERA = SoloNumeros(TXTEscalera.Text)
                 If Not String.IsNullOrEmpty(TXTPiso.Text) Then DirCN = DirCN & " " & SoloNumeros(TXTPiso.Text) & "º" : X1.PISO = SoloNumeros(TXTPiso.Text)
@@ -122,7 +122,7 @@ Partial Public Class FormAsignaNIE
                 End Try
 
                 X1.MUNICIPIOINE = LblMunicipio.Text
-                X1.CODIGOPROC = LblCodigoINE.Text
+                X1.PROVINCIAINE = LblCodigoINE.Text
 
                 Try
                     X1.DEFENDIDOCP = txtcp.Text
@@ -193,7 +193,7 @@ Partial Public Class FormAsignaNIE
                     Case "P+5"
                         If X1.VIOLENCIA = "S" Then QMAT2 = "G" Else QMAT2 = "P+5"
                         QJURI2 = "P"
-                    Case "PE" : QMAT2 = "E" : QJURI2 = "P"
+                    Case "PE", "Penitenciario" : QMAT2 = "E" : QJURI2 = "P"
                     Case "Civil"
                         QJURI2 = "C"
                         If X1.VIOLENCIA = "S" Then QMAT2 = "V" Else QMAT2 = "C"

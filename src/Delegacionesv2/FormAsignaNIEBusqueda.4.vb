@@ -244,8 +244,8 @@ Partial Public Class FormAsignaNIEBusqueda
 
 
             Try
-                ' Only "S" ticks the box. A null value throws and leaves the box as it was.
-                If datos.Tables(0).Rows(0)("VIOLENCIA") = "S" Then
+                ' "S", or "99" for a man, ticks the box. A null value throws and leaves the box as it was.
+                If datos.Tables(0).Rows(0)("VIOLENCIA") = "S" Or datos.Tables(0).Rows(0)("VIOLENCIA") = "99" Then
                     violencia.Checked = True
                 Else
                     violencia.Checked = False
@@ -553,6 +553,10 @@ Partial Public Class FormAsignaNIEBusqueda
                 TXTnumcalle.Text = datos.Tables(0).Rows(0)("NUMEROCALLE")
             Catch ex As Exception
 
+            End Try
+            Try
+                TXTLetra.Text = datos.Tables(0).Rows(0)("LETRA")
+            Catch ex As Exception
             End Try
 
             Try

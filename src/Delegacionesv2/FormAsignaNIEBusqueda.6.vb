@@ -233,9 +233,9 @@ Partial Public Class FormAsignaNIEBusqueda
         txtpobla.Refresh()
         txtprovi.Text = tribufm.prov
         txtprovi.Refresh()
-        LblMunicipio.Text = tribufm.muni
+        LblMunicipio.Text = tribufm.codigoineb
         LblMunicipio.Refresh()
-        LblCodigoINE.Text = tribufm.codigoineb
+        LblCodigoINE.Text = tribufm.muni
         LblCodigoINE.Refresh()
     End Sub
 

@@ -95,7 +95,7 @@ Partial Class PedirDatos
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(137, 17)
         Me.Label5.TabIndex = 129
-        Me.Label5.Text = "Regimen Económico"
+        Me.Label5.Text = "Parentesco"
         '
         'Label21
         '

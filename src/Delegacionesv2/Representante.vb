@@ -34,7 +34,7 @@ Public Class PedirDatos
         tipodoccombo.SelectedText = tipo
 
 
-        Dim sqlcombo1 As String = "select codigo,texto from FREGIMENECO order by claveunica desc"
+        Dim sqlcombo1 As String = "select codigo,texto from FPARENTESCO order by claveunica desc"
 
         Dim dscombo1 As DataSet = myobj.createdatasetdeleg(sqlcombo1)
 

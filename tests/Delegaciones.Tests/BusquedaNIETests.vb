@@ -61,14 +61,17 @@ Public Class BusquedaNIETests
 
     <Fact>
     Public Sub El_representante_que_consta_se_muestra_y_no_se_anade_otro()
-        Dim dni As String = Nothing, anadir As Boolean = True
+        Dim dni As String = Nothing, parentesco As Object = Nothing, anadir As Boolean = True
+        ActualizarTablas(Entrar())
         Abrir("03260000001", Sub(nie) ConDialogos(Sub() nie.Button2.PerformClick(),
                                                   Sub(f)
                                                       dni = CType(f, PedirDatos).DNI.Text
+                                                      parentesco = CType(f, PedirDatos).Comarentt.SelectedValue
                                                       anadir = CType(f, PedirDatos).Button1.Enabled
                                                   End Sub))
 
         Assert.Equal("88888888Y", dni)
+        Assert.Equal("P", parentesco)
         Assert.False(anadir)
     End Sub
 End Class

@@ -32,12 +32,17 @@ Public Class NuevoNIETests
     <Fact>
     Public Sub Pedir_NIE_lo_da_el_colegio_y_queda_anotado_en_el_envio_local()
         Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.ComboTipovia.SelectedValue = "CL"
+        nie.txtdomicilio.Text = "REAL"
+        nie.LblCodigoINE.Text = "11"
 
         ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
 
         Dim registro As String = nie.txtRegistro.Text
         Assert.Matches("^03[0-9]{9}$", registro)
         Assert.Equal("MORA", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Assert.Equal("CL REAL", Servidor("SELECT DEFENDIDOD FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Assert.Equal("11", Servidor("SELECT PROVINCIAINE FROM FASIGNA WHERE REGISTRO = @v", registro))
         Dim envio As DataRow = New connabog().createdatasetdeleg(
             "SELECT TOP 1 NIE, NUMERO FROM FASIGNA_ENVIO ORDER BY CLAVEUNICA DESC").Tables(0).Rows(0)
         Assert.Equal(registro, envio("NIE"))
