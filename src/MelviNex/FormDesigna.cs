@@ -125,10 +125,7 @@ public class FormDesigna : DevExpress.XtraEditors.XtraForm
                      "Or bradetor3.dbo.FASIGNA.SITUACION Is Not Null " +
                      "or bradetor3.dbo.FASIGNA.SITUACION <>'INS') AND (SITUACION <> 'P' and SITUACION <> 'F')) order by defendido";
             DataSet dsa = conn.CreateDataSet(sql1);
-            if (dsa.Tables[0].Rows.Count > 0)
-            {
-                gridControl1.DataSource = dsa.Tables[0];
-            }
+            gridControl1.DataSource = dsa.Tables[0];
         }
 
         private void BtnPrintEj_Click(object sender, EventArgs e)

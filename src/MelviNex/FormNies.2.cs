@@ -573,9 +573,8 @@ namespace MelviNex
 				// Clears the form before filling it, so fields this case leaves untouched do not
 				// keep values from the previous case.
 				poneracero();
-				// TextNumero shows REGISTRO while carga receives NUMERO. It must not be empty, or
-				// carga does nothing.
-				TextNumero.Text = j.Tables[0].Rows[0]["REGISTRO"].ToString();
+				// TextNumero gets NUMERO before carga, which does nothing while it is empty.
+				TextNumero.Text = j.Tables[0].Rows[0]["NUMERO"].ToString();
 				TextNumero.Refresh();
 				carga(j.Tables[0].Rows[0]["NUMERO"].ToString());
 				BtnAceptar.Visible = true;
@@ -660,8 +659,8 @@ namespace MelviNex
 				DataSet j = c.CreateDataSetremoto(sql);
 				if (j.Tables[0].Rows.Count > 0)
 				{
-					// This search shows NUMERO in TextNumero, not REGISTRO. claveunica is not set
-					// here.
+					// This search shows NUMERO in TextNumero, not REGISTRO.
+					claveunica = clave;
 					TextNumero.Text = j.Tables[0].Rows[0]["NUMERO"].ToString();
 					TextNumero.Refresh();
 					carga(j.Tables[0].Rows[0]["NUMERO"].ToString());

@@ -889,6 +889,7 @@ namespace MelviNex
                                     string r = "SELECT [CLAVEUNICA]   FROM [CABOGADOS3].[dbo].[FASIGNA] where numero=" + TextNumero.Text;
                                     DataSet dsetclave = ConnA.CreateDataSetremoto(r);
                                     int clave = int.Parse(dsetclave.Tables[0].Rows[0]["CLAVEUNICA"].ToString());
+                                    lblclaveu.Text = clave.ToString();
 
                                     if (CheckAUto.Checked)
                                     {

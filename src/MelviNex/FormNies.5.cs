@@ -194,7 +194,7 @@ namespace MelviNex
                     escan.fichareg.Seguridad = 3;
                     if (textTipoCP.Text == "C") { escan.fichareg.TipoDocumento = 10; }
                     if (textTipoCP.Text == "P") { escan.fichareg.TipoDocumento = 11;
-                        escan.fichareg.Resumen = "DNI 2 - " + TextNIE.Text;
+                        escan.fichareg.Resumen = "DNI DEFENDIDO - " + TextNIE.Text;
                     }
                     if (textTipoCP.Text == "E") { escan.fichareg.TipoDocumento = 13; }
                     escan.fichareg.TipoDocumento = 16;
@@ -312,7 +312,7 @@ namespace MelviNex
                     if (textTipoCP.Text == "P") { escan.fichareg.TipoDocumento = 11;
                         escan.fichareg.Resumen = "Peticion NIE - " + TextNIE.Text;
                     }
-                    if (textTipoCP.Text == "E") { escan.fichareg.TipoDocumento = 11; }
+                    if (textTipoCP.Text == "E") { escan.fichareg.TipoDocumento = 13; }
                     escan.fichareg.TipoFichero = 1;
                     escan.fichareg.TipoOrigen = 1;
                     escan.fichareg.TipoRemitente = 2;

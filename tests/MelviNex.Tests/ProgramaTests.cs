@@ -119,6 +119,7 @@ namespace MelviNex.Tests
             DataRow fila = Fasigna(nie);
             Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
             Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
+            Assert.Equal(fila["CLAVEUNICA"].ToString(), Control<LabelControl>(f, "lblclaveu").Text);
             Assert.Equal(1, new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0].Rows.Count);
         }
 
@@ -507,6 +508,20 @@ namespace MelviNex.Tests
             });
             Assert.Equal("03260000001", Control<TextEdit>(f, "TextNIE").Text);
             Assert.Equal("PEREZ", Control<TextEdit>(f, "TextApellido1").Text);
+            Assert.Equal("1", Control<TextEdit>(f, "TextNumero").Text);
+        }
+
+        [Fact]
+        public void UnNieSeBuscaPorElNombreDelDefendido()
+        {
+            Form f = Abre("Consulta de NIE");
+            ConDialogos(() => Control<SimpleButton>(f, "Btndefen").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "PEREZ GARCIA";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal("03260000001", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal(11, ((FormNies)f).claveunica);
         }
 
         [Fact]
@@ -594,6 +609,10 @@ namespace MelviNex.Tests
             Assert.Equal("03260000002", Assert.Single(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>())["REGISTRO"]);
             Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
             Assert.Equal(1, Assert.Single(Application.OpenForms.OfType<VisorPDF2>()).visor1.PageCount);
+            Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2025, 1, 1);
+            Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2025, 1, 31);
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Equal(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
         }
 
         [Theory]

@@ -28,7 +28,8 @@ public class AsignaService
     [return: XmlElement("ficheropdfResult", DataType = "base64Binary")]
     public byte[] ficheropdf(string fileName) => SoapData.LoadFile(fileName);
 
-    /// <summary>Approves request CLAVEUNICA: its case gets a NIE (a new one, or the one it had) and the NIE's PDF is answered.</summary>
+    /// <summary>Approves request CLAVEUNICA: its case gets a NIE (a new one, or the one it had) and the NIE's PDF is answered.
+    /// Approving an approved request again passes its data on to its case again.</summary>
     [OperationContract(Action = Ns + "/ALTAdpeticiones")]
     [return: XmlElement("ALTAdpeticionesResult", DataType = "base64Binary")]
     public byte[] ALTAdpeticiones(ref int CLAVEUNICA, string MATERIA, string LETRADO, ref string cifpet)
@@ -36,16 +37,24 @@ public class AsignaService
         var p = SoapData.Row("CABOGADOS", "SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = @p0", CLAVEUNICA)
             ?? throw new ArgumentException("No existe la petición " + CLAVEUNICA);
         string nie = Convert.ToString(p["REGISTRO"]);
-        if (p["APROBADODENEGADO"] as string != "A" || SoapData.Row("CABOGADOS3", "SELECT NUMERO FROM FASIGNA WHERE REGISTRO = @p0", nie) == null)
+        bool aprobada = p["APROBADODENEGADO"] as string == "A" && SoapData.Row("CABOGADOS3", "SELECT NUMERO FROM FASIGNA WHERE REGISTRO = @p0", nie) != null;
+        var values = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+        foreach (DataColumn c in p.Table.Columns) values[c.ColumnName] = p[c];
+        values["MATERIA"] = MATERIA;
+        if (int.TryParse(LETRADO, out int letrado)) values["LETRADO1"] = letrado;
+        if (aprobada)
+        {
+            var columns = SoapData.Query("CABOGADOS3", "SELECT * FROM FASIGNA WHERE 1 = 0").Tables[0].Columns;
+            var names = values.Keys.Where(k => columns.Contains(k) && !new[] { "CLAVEUNICA", "NUMERO", "REGISTRO" }.Contains(k.ToUpperInvariant())).ToList();
+            SoapData.Exec("CABOGADOS3", "UPDATE FASIGNA SET " + string.Join(", ", names.Select((n, i) => n + " = @p" + i)) + " WHERE REGISTRO = @p" + names.Count,
+                names.Select(n => values[n]).Append(nie).ToArray());
+        }
+        else
         {
             var (numero, nuevo) = SoapData.NewNie();
             nie = nuevo;
-            var values = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
-            foreach (DataColumn c in p.Table.Columns) values[c.ColumnName] = p[c];
             values["NUMERO"] = numero;
             values["REGISTRO"] = nie;
-            values["MATERIA"] = MATERIA;
-            if (int.TryParse(LETRADO, out int letrado)) values["LETRADO1"] = letrado;
             SoapData.Insert("CABOGADOS3", "FASIGNA", values);
             if (p["MENOR"] as string == "S")
                 SoapData.Exec("CABOGADOS3", "INSERT INTO FASIGNAREPRESENTANTELEGAL (NUMERO, TDNI, DNI, APE1, APE2, NOMBRE, PARENTESCO, AUTORIZACION) "
