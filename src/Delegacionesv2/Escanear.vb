@@ -270,7 +270,7 @@ Public Class Escanear
         comenzarEscaneado()
     End Sub
 
-    Private Sub tsbEtiqueta_Click_1(sender As Object, e As EventArgs) Handles tsbEtiqueta.ItemClick
+    Private Sub tsbEtiqueta_Click_1(sender As Object, e As EventArgs)
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.Print()

@@ -342,7 +342,7 @@ Partial Public Class FormAsignaNIE
                     End If
                 Else
                     Try
-                        If TextProced.Text.Length > 40 Then
+                        If TextNumproced.Text.Length > 40 Then
                             X1.PROCEDIMIE = TextNumproced.Text.Substring(0, 39)
                         Else
                             X1.PROCEDIMIE = TextNumproced.Text

@@ -144,7 +144,7 @@ Namespace Delegacionesv2
             End If
 
             Try
-                If Me.RadioGroup4.SelectedIndex = 0 Or Me.RadioGroup4.SelectedIndex < 4 Then
+                If Me.RadioGroup4.SelectedIndex >= 0 And Me.RadioGroup4.SelectedIndex < 4 Then
 
                 Else
                     mensajerror = mensajerror & " Error Demandate/denunciado Obligatorio "

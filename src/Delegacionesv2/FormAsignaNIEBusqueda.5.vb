@@ -306,7 +306,7 @@ Partial Public Class FormAsignaNIEBusqueda
                 modificados = modificados + " OBSERVAINT='" + Me.TextObservaINT.Text.Replace("'", "''") + "',"
                 cambioproc = "S"
             End Try
-            If InStr(modificados, "OBSERVA") = 0 Then
+            If InStr(modificados, " OBSERVA=") = 0 Then
                 Try
                     If Me.TextObservaPDF.Text <> datos.Tables(0).Rows(0)("OBSERVA") Then
                         modificados = modificados + " OBSERVA='" + Me.TextObservaPDF.Text.Replace("'", "''") + "',"
@@ -327,6 +327,7 @@ Partial Public Class FormAsignaNIEBusqueda
                             autos = Replace(autos, ".00", "")
                             autos = Replace(autos, "/20", "/")
                             autos = autos.TrimStart("0")
+                            modificados = modificados + " NUMEROPROC='" + autos.Replace("'", "''") + "',"
                         End If
                     Else
                         If String.IsNullOrEmpty(Me.txtautos.Text) = False Then

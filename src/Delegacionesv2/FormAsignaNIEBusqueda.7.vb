@@ -179,7 +179,7 @@ Partial Public Class FormAsignaNIEBusqueda
             End Try
 
             Dim pathpdf As String = "c:\delegaciones\tmp1.pdf"
-            input.Write(The_input, 0, The_input.Length)
+            File.WriteAllBytes(pathpdf, The_input)
             input.Close()
             input = Nothing
 
@@ -221,7 +221,7 @@ Partial Public Class FormAsignaNIEBusqueda
             End Try
 
             Dim pathpdf As String = "c:\delegaciones\tmp1.pdf"
-            input.Write(The_input, 0, The_input.Length)
+            File.WriteAllBytes(pathpdf, The_input)
             input.Close()
             input = Nothing
 

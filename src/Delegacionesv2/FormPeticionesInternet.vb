@@ -328,12 +328,12 @@ Public Class FormPeticionesInternet
             Catch ex As Exception
             End Try
             Try
-                LblCodigoINE.Text = DataGridView2.CurrentRow.Cells("MUNICIPIOINE").Value
+                LblCodigoINE.Text = DataGridView2.CurrentRow.Cells("PROVINCIAINE").Value
                 LblCodigoINE.Refresh()
             Catch ex As Exception
             End Try
             Try
-                LblMunicipio.Text = DataGridView2.CurrentRow.Cells("PROVINCIAINE").Value
+                LblMunicipio.Text = DataGridView2.CurrentRow.Cells("MUNICIPIOINE").Value
                 LblMunicipio.Refresh()
             Catch ex As Exception
             End Try
@@ -496,7 +496,7 @@ Public Class FormPeticionesInternet
             ' Nothing is sent when conexion.AboEmpty returns True for the reason.
             If Not conexion.AboEmpty(causadenega) Then
                 texto1 = DatosaMostrarEnPreguntas() & vbCr & vbCr & "Causa denegaci¾n : " & causadenega
-                If Not conexion.Pregunta("Está seguro de DENEGAR esta petición de NIE?" & DatosaMostrarEnPreguntas(), False) Then Exit Sub
+                If Not conexion.Pregunta("Está seguro de DENEGAR esta petición de NIE?" & texto1, False) Then Exit Sub
 
                 Dim servicio As New lormevo.Asigna
                 Dim certifi As Security.Cryptography.X509Certificates.X509Certificate2

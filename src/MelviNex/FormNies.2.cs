@@ -22,6 +22,7 @@ namespace MelviNex
         {
             
                 if (numero == "0") { numero = TextNumero.Text; }
+                texFechaSent.Text = "";
                 ConnAbog c = new ConnAbog();
 
                 // The guard looks at TextNumero even when a number is passed in. That is why the
@@ -323,6 +324,11 @@ namespace MelviNex
 					try
 					{
 						TexNIG.Text = s.Tables[0].Rows[0]["NIG"].ToString();
+					}
+					catch (Exception) { }
+					try
+					{
+						TextDNIContrario.Text = s.Tables[0].Rows[0]["CONTRARIO"].ToString();
 					}
 					catch (Exception) { }
 					try

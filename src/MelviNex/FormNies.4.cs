@@ -450,6 +450,16 @@ namespace MelviNex
                         validacionObligatorios = "Faltan datos Nº FAMILIARES";
 
                     }
+                    try
+                    {
+                        if (textFechaNacim.Text.Length > 0)
+                        {
+                            fasig.FECHANACIMIENTO = DateTime.Parse(textFechaNacim.Text);
+                            consensql = consensql + ",FECHANACIMIENTO";
+                            consensqlinsert = consensqlinsert + ",'" + EscaparSql(textFechaNacim.Text) + "'";
+                        }
+                    }
+                    catch (Exception) { }
 
                     try
                     {
@@ -890,6 +900,7 @@ namespace MelviNex
                                     DataSet dsetclave = ConnA.CreateDataSetremoto(r);
                                     int clave = int.Parse(dsetclave.Tables[0].Rows[0]["CLAVEUNICA"].ToString());
                                     lblclaveu.Text = clave.ToString();
+                                    claveunica = clave;
 
                                     if (CheckAUto.Checked)
                                     {

@@ -326,8 +326,8 @@ namespace MelviNex
                     // left unchanged.
                     if (cb.Tables[0].Rows.Count > 0)
                     {
-                        // The INE province, INE town and town and province names are set only in
-                        // the grid. The UPDATE below writes just DEFENDIDOCP.
+                        // The INE province, INE town and town and province names go with the code.
+                        cad += ", PROVINCIAINE='" + EscapaSql(cb.Tables[0].Rows[0]["CODPROV"].ToString()) + "', MUNICIPIOINE='" + EscapaSql(cb.Tables[0].Rows[0]["CODIGOINE"].ToString()) + "', DEFENDIDOP='" + EscapaSql(s2) + "', DEFENDIDOPROVI='" + EscapaSql(s1) + "'";
                         gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "PROVINCIAINE", cb.Tables[0].Rows[0]["CODPROV"].ToString());
                         gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "MUNICIPIOINE", cb.Tables[0].Rows[0]["CODIGOINE"].ToString());
                         gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOP", s2);

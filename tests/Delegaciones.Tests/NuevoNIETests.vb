@@ -17,6 +17,7 @@ Public Class NuevoNIETests
         nie.txtcif.Text = "12345678Z"
         nie.Checkaut.Checked = True
         nie.TextProced.Text = "DIVORCIO"
+        nie.RadioGroup4.SelectedIndex = 0
         Return nie
     End Function
 
@@ -48,6 +49,18 @@ Public Class NuevoNIETests
         Assert.Equal(registro, envio("NIE"))
         Assert.Equal(CInt(nie.numeronie.Text), CInt(envio("NUMERO")))
         Assert.True(nie.BtnSolicitud.Enabled)
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Sin_demandante_o_denunciado_no_se_envia()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.RadioGroup4.SelectedIndex = -1
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Assert.Equal("", nie.txtRegistro.Text)
+        Assert.Contains("Demandate/denunciado Obligatorio", Mensaje(Assert.Single(avisos)))
         nie.Close()
     End Sub
 

@@ -79,6 +79,7 @@ Public Class PeticionesTests
 
         Assert.Equal({"Dato ERRONEO - No Cambiado", "Dato Cambiado"}, avisos.Select(AddressOf Mensaje))
         Assert.Equal("LA LINEA DE LA CONCEPCION", peticiones.txtpobla.Text)
+        Assert.Equal("11", peticiones.LblCodigoINE.Text)
         Assert.Equal("11300", Colegio("DEFENDIDOCP", 1))
         Assert.Equal("901", Colegio("TRIBUNAL", 1))
         peticiones.Close()

@@ -110,6 +110,7 @@ namespace MelviNex.Tests
         {
             Form f = Abre("Alta de NIE");
             Rellena(f);
+            Control<TextEdit>(f, "textFechaNacim").Text = "01/02/1980";
             Control<CheckEdit>(f, "CheckAUto").Checked = true;
             List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick());
             string nie = Control<TextEdit>(f, "TextNIE").Text;
@@ -120,6 +121,8 @@ namespace MelviNex.Tests
             Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
             Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
             Assert.Equal(fila["CLAVEUNICA"].ToString(), Control<LabelControl>(f, "lblclaveu").Text);
+            Assert.Equal(Convert.ToInt32(fila["CLAVEUNICA"]), ((FormNies)f).claveunica);
+            Assert.Equal(new DateTime(1980, 2, 1), Convert.ToDateTime(fila["FECHANACIMIENTO"]));
             Assert.Equal(1, new ConnAbog().CreateDataSet("SELECT * FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = @nie", new System.Data.SqlClient.SqlParameter("@nie", nie)).Tables[0].Rows.Count);
         }
 
@@ -181,7 +184,6 @@ namespace MelviNex.Tests
             Control<TextEdit>(f, "texNunintFam").Text = "3";
             Control<TextBox>(f, "TextPretension").Text = "MODIFICACION DE MEDIDAS";
             Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
-            Control<RadioGroup>(f, "RadioRegeco").SelectedIndex = 1;
             ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick(), d => d.DialogResult = DialogResult.Yes);
             DataRow nuevo = Fasigna(Control<TextEdit>(f, "TextNIE").Text);
             Assert.Equal("22222222J", nuevo["DEFENDIDONIF"]);
@@ -321,12 +323,14 @@ namespace MelviNex.Tests
             Control<TextEdit>(f, "TxtApe2").Text = "SANZ";
             Control<TextEdit>(f, "TxtNcalle").Text = "9";
             Control<GridLookUpEdit>(f, "gridLookUpEditTvia").EditValue = "AV";
-            foreach (string campo in new[] { "TxtApe2", "TxtNcalle", "gridLookUpEditTvia" })
+            Control<TextEdit>(f, "TxtCP").Text = "11201";
+            foreach (string campo in new[] { "TxtApe2", "TxtNcalle", "gridLookUpEditTvia", "TxtCP" })
                 typeof(Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(Control<Control>(f, campo), new object[] { new KeyEventArgs(Keys.Enter) });
             DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 4").Tables[0].Rows[0];
             Assert.Equal("DIAZ SANZ, ROSA", peticion["DEFENDIDO"]);
             Assert.Equal("9", peticion["NUMEROCALLE"].ToString());
             Assert.Equal("AV", peticion["TIPOVIA"]);
+            Assert.Equal("ALGECIRAS", peticion["DEFENDIDOP"]);
             Assert.StartsWith("AV BAJANº 9", peticion["DEFENDIDOD"].ToString());
         }
 
