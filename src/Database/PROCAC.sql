@@ -33,20 +33,21 @@ CREATE TABLE tblGuardiasAsistenciasWeb (idGuardiasAsistenciasWeb integer PRIMARY
   strEspecialidad varchar(50), strSexo varchar(1), strLugar varchar(1), strTDNI varchar(2),
   strDNI varchar(15), strObservaciones varchar(500));
 
-INSERT INTO tblPartidos (strPartidos, strNombre) VALUES ('9', 'ALGECIRAS');
-INSERT INTO tblPartidos (strPartidos, strNombre) VALUES ('14', 'LA LINEA');
-INSERT INTO tblPartidos (strPartidos, strNombre) VALUES ('1', 'ARCOS');
+-- A district's id is its code, as the requests name it (PARTIDO).
+INSERT INTO tblPartidos (idPartidos, strPartidos, strNombre) VALUES (9, '9', 'ALGECIRAS');
+INSERT INTO tblPartidos (idPartidos, strPartidos, strNombre) VALUES (14, '14', 'LA LINEA');
+INSERT INTO tblPartidos (idPartidos, strPartidos, strNombre) VALUES (1, '1', 'ARCOS');
 INSERT INTO tblJurisdiccion (strNombre) VALUES ('PENAL');
 INSERT INTO tblJurisdiccion (strNombre) VALUES ('CIVIL');
 INSERT INTO tblJurisdiccion (strNombre) VALUES ('EXTRANJERIA');
 INSERT INTO tblTurnoEspecializado (strDescripcion) VALUES ('GUARDIA GENERAL');
 INSERT INTO tblTurnoEspecializado (strDescripcion) VALUES ('VIOLENCIA DE GENERO');
 INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
-  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('9', 'ALGECIRAS GUARDIA', 1, 1, 1, 1, 1);
+  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('9', 'ALGECIRAS GUARDIA', 9, 1, 1, 1, 1);
 INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
-  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('9VG', 'ALGECIRAS VIOLENCIA', 1, 2, 1, 1, 1);
+  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('9VG', 'ALGECIRAS VIOLENCIA', 9, 2, 1, 1, 1);
 INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
-  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14', 'LA LINEA GUARDIA', 2, 1, 1, 1, 1);
+  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14', 'LA LINEA GUARDIA', 14, 1, 1, 1, 1);
 INSERT INTO tblGuardiasCabecera (blnPublicado) VALUES (1);
 INSERT INTO tblGuardiasLetrados (strPartidoCyrobex, intSecuencia, idLetrado, strTelefono, strMovil,
   blnAgosto, intContAsistencias, intContRechazadasTelefono, intContRechazadas, dtmFechaAlta)
@@ -59,22 +60,22 @@ INSERT INTO tblGuardiasLetrados (strPartidoCyrobex, intSecuencia, idLetrado, str
   VALUES ('14', 1, 102, '956000102', '600000102', 0, 0, 0, 0, '2026-01-01');
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
-  VALUES (1, 1, '9', '202612', '2026-12-01', 101, 1, 0, 1);
+  VALUES (1, 9, '9', '202612', '2026-12-01', 101, 1, 0, 1);
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
-  VALUES (1, 1, '9', '202612', '2026-12-02', 102, 2, 0, 0);
+  VALUES (1, 9, '9', '202612', '2026-12-02', 102, 2, 0, 0);
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
   VALUES (1, 'SANZ', 'LOPEZ', 'CARLOS', 'P', 'H', 'J', 'D', '66666666Q', '', '2026-12-01');
 -- La Linea's roster by place (14PG, ConnAbog.listaLaLinea): its list, a duty and its assistances.
 INSERT INTO tblPartidosCyrobex (strPartidoCyrobex, strNombre, idPartidos, idTurnoEspecializado,
-  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14PG', 'LA LINEA POR LUGAR', 2, 1, 1, 1, 1);
+  blnPagaGuardia, blnSedeGeneraLista, intNumeroGuardias) VALUES ('14PG', 'LA LINEA POR LUGAR', 14, 1, 1, 1, 1);
 INSERT INTO tblGuardiasLetrados (strPartidoCyrobex, intSecuencia, idLetrado, strTelefono, strMovil,
   blnAgosto, intContAsistencias, intContRechazadasTelefono, intContRechazadas, dtmFechaAlta)
   VALUES ('14PG', 1, 103, '956000103', '600000103', 0, 2, 0, 0, '2026-01-01');
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
-  VALUES (1, 2, '14PG', '202612', '2026-12-05', 103, 1, 0, 2);
+  VALUES (1, 14, '14PG', '202612', '2026-12-05', 103, 1, 0, 2);
 INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strNombre,
   strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
   VALUES (3, 'ROMERO', 'VIDAL', 'LUIS', 'G', 'H', 'J', 'D', '99999999R', '', '2026-12-05');
@@ -84,7 +85,7 @@ INSERT INTO tblGuardiasAsistencias (idGuardias, strApellido1, strApellido2, strN
 -- The same lawyer on La Linea's other duty (14PV) the next day: FormListasTrimestre lists both.
 INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha,
   idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias)
-  VALUES (1, 2, '14PV', '202612', '2026-12-06', 103, 1, 0, 0);
+  VALUES (1, 14, '14PV', '202612', '2026-12-06', 103, 1, 0, 0);
 -- The assistance behind internet request 5 (MORA), on lawyer 102's duty of 2 December.
 INSERT INTO tblGuardiasAsistencias (idGuardiasAsistencias, idGuardias, strApellido1, strApellido2,
   strNombre, strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)

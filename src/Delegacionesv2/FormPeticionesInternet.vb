@@ -147,6 +147,7 @@ Public Class FormPeticionesInternet
             Try
 
                 REgEco.Items.Add(DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value)
+                REgEco.Text = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value
                 REgEco.Refresh()
                 petiones.REGIMENECONOMICO = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value
             Catch er As Exception
@@ -587,9 +588,8 @@ Public Class FormPeticionesInternet
         Catch ex As Exception
 
         End Try
-        ' 13 is the full length of the mask "00000.00/0000" with literals included, for example
-        ' "12345.67/0001".
-        If txtautos.Text.Trim.Length = 13 Then
+        ' Only a complete number of the mask "00000.00/0000" is sent, for example "12345.67/0001".
+        If txtautos.MaskCompleted Then
             If txtautos.Text = petiones.NUMEROAUTOS Then
             Else
                 relent = servicio.actualizadatos(fasActual, txtautos.Text, "numeroproc")

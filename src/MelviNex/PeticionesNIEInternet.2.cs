@@ -581,6 +581,8 @@ INNER JOIN (
             gridLookUpEditTipoProc.EditValue = id["TIPOPROCEDIMIENTO"].ToString();
           
             ConnAbog Ca = new ConnAbog();
+            TextAperep.Text = TextApe2rep.Text = TextNOMRep.Text = TextDNIRep.Text = "";
+            checkMenoresaut.Checked = false;
             if (id["MENOR"].ToString() == "S")
             {
                 checkEditMenor.Checked = true;
@@ -590,6 +592,9 @@ INNER JOIN (
                 {
                    
                     TextAperep.Text = dspr.Tables[0].Rows[0]["APE1"].ToString();
+                    TextNOMRep.Text = dspr.Tables[0].Rows[0]["NOMBRE"].ToString();
+                    TextDNIRep.Text = dspr.Tables[0].Rows[0]["DNI"].ToString();
+                    checkMenoresaut.Checked = dspr.Tables[0].Rows[0]["Autorizacion"].ToString() == "S";
                     try
                     {
                         TextApe2rep.Text = dspr.Tables[0].Rows[0]["APE2"].ToString();

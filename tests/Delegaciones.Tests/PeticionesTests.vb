@@ -70,6 +70,14 @@ Public Class PeticionesTests
     End Sub
 
     <Fact>
+    Public Sub Aplicar_sin_cambios_no_envia_nada()
+        Dim peticiones As FormPeticionesInternet = Peticion(2)
+
+        Assert.Empty(ConDialogos(Sub() peticiones.Aplicar.PerformClick()))
+        peticiones.Close()
+    End Sub
+
+    <Fact>
     Public Sub Aplicar_cambia_el_codigo_postal_y_rechaza_un_tribunal_que_no_existe()
         Dim peticiones As FormPeticionesInternet = Peticion(1)
         peticiones.Tribunal.Text = "X99"
@@ -81,6 +89,8 @@ Public Class PeticionesTests
         Assert.Equal("LA LINEA DE LA CONCEPCION", peticiones.txtpobla.Text)
         Assert.Equal("11", peticiones.LblCodigoINE.Text)
         Assert.Equal("11300", Colegio("DEFENDIDOCP", 1))
+        Assert.Equal("11022", Colegio("MUNICIPIOINE", 1))
+        Assert.Equal("G", peticiones.REgEco.Text)
         Assert.Equal("901", Colegio("TRIBUNAL", 1))
         peticiones.Close()
     End Sub

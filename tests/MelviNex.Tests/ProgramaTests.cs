@@ -673,6 +673,7 @@ namespace MelviNex.Tests
         {
             Form f = Abre("Peticiones de NIE por internet");
             Assert.NotEqual(0, Filas(Control<GridControl>(f, "gridControlWeb").DataSource));
+            Assert.Equal("ALGECIRAS", Control<GridLookUpEdit>(f, "gridLookUpEditPartido").Text);
         }
 
         [Theory]

@@ -92,7 +92,8 @@ public class AsignaService
             case "DEFENDIDOCP":
                 answer = Convert.ToString(SoapData.Scalar("CABOGADOS", "SELECT POB_DES FROM FMPPOB WHERE POB_COD = @p0", valor));
                 if (answer.Length == 0) return "KO";
-                SoapData.Exec("CABOGADOS", "UPDATE FPETICIONNIESINTERNET SET DEFENDIDOP = @p0 WHERE CLAVEUNICA = @p1", answer, clave);
+                SoapData.Exec("CABOGADOS", "UPDATE FPETICIONNIESINTERNET SET DEFENDIDOP = @p0, PROVINCIAINE = (SELECT CODPROV FROM FMPPOB WHERE POB_COD = @p2), "
+                    + "MUNICIPIOINE = (SELECT CODIGOINE FROM FMPPOB WHERE POB_COD = @p2) WHERE CLAVEUNICA = @p1", answer, clave, valor);
                 break;
             case "NUMEROPROC":
                 campo = "NUMEROAUTOS";
