@@ -1092,7 +1092,7 @@ Partial Class FormAsignaNIE
         Me.txtautos.Name = "txtautos"
         Me.txtautos.Size = New System.Drawing.Size(104, 21)
         Me.txtautos.TabIndex = 4
-        Me.txtautos.TextMaskFormat = System.Windows.Forms.MaskFormat.ExcludePromptAndLiterals
+        Me.txtautos.TextMaskFormat = System.Windows.Forms.MaskFormat.IncludePromptAndLiterals
         '
         'txtnig
         '

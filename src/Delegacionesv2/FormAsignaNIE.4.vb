@@ -126,6 +126,7 @@ Partial Public Class FormAsignaNIE
 
                 Try
                     X1.DEFENDIDOCP = txtcp.Text
+                    X1.DEFENDIDOP = txtpobla.Text
                 Catch ex As Exception
                     X1.DEFENDIDOCP = ""
                 End Try
@@ -230,7 +231,7 @@ Partial Public Class FormAsignaNIE
                 Try
                     CP1 = Replace(txtautos.Text, "_____, __ / ____", "")
                     CP1 = Replace(CP1, "_", "")
-                    CP1 = Replace(CP1, ", ", ".")
+                    CP1 = Replace(CP1, ",", ".")
                     If CP1.Length > 2 Then
                         Dim A1, A2, A3 As String  ' 0000.00/0000
                         Dim Pos1, Pos2, Pos3 As Integer

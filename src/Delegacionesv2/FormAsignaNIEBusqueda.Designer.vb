@@ -438,7 +438,7 @@ Partial Class FormAsignaNIEBusqueda
         Me.txtautos.Name = "txtautos"
         Me.txtautos.Size = New System.Drawing.Size(104, 21)
         Me.txtautos.TabIndex = 67
-        Me.txtautos.TextMaskFormat = System.Windows.Forms.MaskFormat.ExcludePromptAndLiterals
+        Me.txtautos.TextMaskFormat = System.Windows.Forms.MaskFormat.IncludePromptAndLiterals
         '
         'txtnig
         '

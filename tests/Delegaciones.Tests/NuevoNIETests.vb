@@ -36,6 +36,7 @@ Public Class NuevoNIETests
         nie.ComboTipovia.SelectedValue = "CL"
         nie.txtdomicilio.Text = "REAL"
         nie.LblCodigoINE.Text = "11"
+        nie.txtpobla.Text = "ALGECIRAS"
 
         ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
 
@@ -44,11 +45,27 @@ Public Class NuevoNIETests
         Assert.Equal("MORA", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("CL REAL", Servidor("SELECT DEFENDIDOD FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("11", Servidor("SELECT PROVINCIAINE FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Assert.Equal("ALGECIRAS", Servidor("SELECT DEFENDIDOP FROM FASIGNA WHERE REGISTRO = @v", registro))
         Dim envio As DataRow = New connabog().createdatasetdeleg(
             "SELECT TOP 1 NIE, NUMERO FROM FASIGNA_ENVIO ORDER BY CLAVEUNICA DESC").Tables(0).Rows(0)
         Assert.Equal(registro, envio("NIE"))
         Assert.Equal(CInt(nie.numeronie.Text), CInt(envio("NUMERO")))
         Assert.True(nie.BtnSolicitud.Enabled)
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Un_NIE_penal_se_pide_con_su_numero_de_autos()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.RadioGroup1.EditValue = "P"
+        nie.txtautos.Text = "00120,05/2026"
+        nie.FechaG.Text = Date.Today.ToShortDateString()
+        nie.txtnig.Text = "1100443P20260000123"
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Assert.True(nie.txtRegistro.Text.Length > 0, String.Join(" | ", avisos.Select(AddressOf Mensaje)))
+        Assert.Equal("00120.05/2026", Servidor("SELECT NUMEROAUTOS FROM FASIGNA WHERE REGISTRO = @v", nie.txtRegistro.Text))
         nie.Close()
     End Sub
 
