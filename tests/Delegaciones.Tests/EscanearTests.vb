@@ -8,20 +8,12 @@ Imports iTextSharp.text.pdf
 ''' Scanning a document into the entry register, in the scanning window as the screens open it.
 ''' </summary>
 Public Class EscanearTests
-    Implements IDisposable
-
-    Private ReadOnly carpetaAnterior As String = Environment.CurrentDirectory
-
     ''' <summary>
     ''' The runner makes the test assembly's folder the current one; the program's Windows paths are
-    ''' under its working folder (WORKDIR of test.sh).
+    ''' under its working folder (WORKDIR of test.sh), where the other tests run too.
     ''' </summary>
     Public Sub New()
-        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), carpetaAnterior)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = carpetaAnterior
+        Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), Environment.CurrentDirectory)
     End Sub
 
     <Fact>
