@@ -340,10 +340,11 @@ Namespace Delegacionesv2
         Private Sub txtape2_LostFocus(sender As Object, e As EventArgs) Handles txtape2.LostFocus
             If Len(txtape2.Text) > 0 Then
                 ' The label is "APE1 APE2, NOMBRE", upper-cased and trimmed, rebuilt from all
-                ' three fields: "a", "b ", "c" gives "A B, C". It is not rebuilt when this field
-                ' is left empty, so a cleared surname can still show in the label.
+                ' three fields: "a", "b ", "c" gives "A B, C"; with this field empty, "A, C".
                 lblnombre.Text = Txtape1.Text.ToUpper.Trim & " " & txtape2.Text.ToUpper.Trim & ", " & txtnombre1.Text.ToUpper.Trim
                 lblnombre.Refresh()
+            Else
+                lblnombre.Text = Txtape1.Text.ToUpper.Trim & ", " & txtnombre1.Text.ToUpper.Trim
             End If
         End Sub
 

@@ -455,7 +455,7 @@ Public Class FormPeticionesInternet
     Private Function DatosaMostrarEnPreguntas() As String
         ' Shows the approve/deny date from fechaa, not the request date, for the confirmation
         ' prompts.
-        Return vbCr & vbCr & "Fecha : " & fechaa.Text & vbCr & "Prodedimiento : " & txtautos.Text & vbCr & "Letrado : " & Letrado.Text & " " & vbCr & "Defendido : " & Txtape1.Text & txtape2.Text & ", " & txtnombre1.Text
+        Return vbCr & vbCr & "Fecha : " & fechaa.Text & vbCr & "Prodedimiento : " & txtautos.Text & vbCr & "Letrado : " & Letrado.Text & " " & vbCr & "Defendido : " & Txtape1.Text & " " & txtape2.Text & ", " & txtnombre1.Text
     End Function
 
     Private Sub Denegar_Click(sender As Object, e As EventArgs) Handles Denegar.Click

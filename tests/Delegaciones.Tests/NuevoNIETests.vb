@@ -37,6 +37,10 @@ Public Class NuevoNIETests
         nie.txtdomicilio.Text = "REAL"
         nie.LblCodigoINE.Text = "11"
         nie.txtpobla.Text = "ALGECIRAS"
+        For Each ape2 As String In {"RUIZ", ""}
+            nie.txtape2.Text = ape2
+            GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nie.txtape2, {EventArgs.Empty})
+        Next
 
         ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
 
@@ -46,6 +50,7 @@ Public Class NuevoNIETests
         Assert.Equal("CL REAL", Servidor("SELECT DEFENDIDOD FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("11", Servidor("SELECT PROVINCIAINE FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("ALGECIRAS", Servidor("SELECT DEFENDIDOP FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Assert.Equal("MORA, LUIS", Servidor("SELECT DEFENDIDO FROM FASIGNA WHERE REGISTRO = @v", registro))
         Dim envio As DataRow = New connabog().createdatasetdeleg(
             "SELECT TOP 1 NIE, NUMERO FROM FASIGNA_ENVIO ORDER BY CLAVEUNICA DESC").Tables(0).Rows(0)
         Assert.Equal(registro, envio("NIE"))
