@@ -275,11 +275,6 @@ namespace MelviNex
 					catch (Exception) { throw; }
 					try
 					{
-						RadioSExo.EditValue = s.Tables[0].Rows[0]["SEXO"].ToString();
-					}
-					catch (Exception) { }
-					try
-					{
 						TextPais.EditValue = s.Tables[0].Rows[0]["NACIONALIDAD"].ToString();
 						TextPais.Refresh();
 						String f = "SELECT [CLAVEUNICA],[Codigo],[NombrePais],[CodigoNumerico] FROM [CABOGADOS3].[dbo].[FPAIS_ISO] Where Codigo=" + Literal(TextPais.Text);

@@ -506,8 +506,7 @@ namespace MelviNex
 
         private void comboMateria_EditValueChanged(object sender, EventArgs e)
         {
-            // "P-5" selects the "P" type and jurisdiction. "C" sets only the type, and comboJuris1
-            // keeps its value.
+            // "P-5" selects the "P" type and jurisdiction, "C" the "C" ones.
             if ((comboMateria.EditValue).ToString()=="P-5")
             {
                 textTipoCP.Text = "P";
@@ -519,6 +518,7 @@ namespace MelviNex
             {
                 textTipoCP.Text = "C";
                 textTipoCP.Refresh();
+                comboJuris1.EditValue = "C";
                 comboJuris1.Refresh();
             }
         }

@@ -591,6 +591,9 @@ namespace MelviNex.Tests
         {
             Form f = Abre("Alta de NIE");
             Assert.NotEqual(0, Filas(Control<LookUpEdit>(f, "comboMateria").Properties.DataSource));
+            foreach (string materia in new[] { "P-5", "C" })
+                Control<LookUpEdit>(f, "comboMateria").EditValue = materia;
+            Assert.Equal("C", Control<LookUpEdit>(f, "comboJuris1").EditValue);
         }
 
         [Fact]
