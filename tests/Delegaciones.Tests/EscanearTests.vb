@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Text
 Imports Delegacionesv2
@@ -36,12 +35,7 @@ Public Class EscanearTests
 
         Assert.Equal(2, New PdfReader(escaneado).NumberOfPages)
         Assert.Equal(2, paginas)
-        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand("SELECT Resumen FROM REGES.dbo.RegistroEntradaFicha WHERE NumeroRegistro = @n", cn)
-            cmd.Parameters.AddWithValue("@n", numero)
-            cn.Open()
-            Assert.Equal("Contrato letrado - 101", cmd.ExecuteScalar())
-        End Using
+        Assert.Equal("Contrato letrado - 101", Servidor("SELECT Resumen FROM REGES.dbo.RegistroEntradaFicha WHERE NumeroRegistro = @v", numero))
         Dim recibo As FileInfo = New DirectoryInfo(Path.GetTempPath()).GetFiles("recibo*.pdf").
             Where(Function(r) r.LastWriteTime >= desde).OrderBy(Function(r) r.LastWriteTime).Last()
         Dim contenido As String = Encoding.ASCII.GetString(New PdfReader(recibo.FullName).GetPageContent(1))

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Delegacionesv2
 
 ''' <summary>
@@ -11,15 +10,6 @@ Public Class GuardiasTests
         Dim tabla As DataGridView = guardias.DataGridView2
         tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("FECHAASISTENCIA")
         Return guardias
-    End Function
-
-    Private Function Colegio(ByVal sql As String, ByVal clave As Integer) As Object
-        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand(sql, cn)
-            cmd.Parameters.AddWithValue("@c", clave)
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
     End Function
 
     <Fact>
@@ -44,7 +34,7 @@ Public Class GuardiasTests
         Dim preguntas As List(Of Form) = ConDialogos(Sub() guardias.Aprobar.PerformClick(), Sub(f) f.DialogResult = DialogResult.Yes)
 
         Assert.IsType(Of FormPregunta)(Assert.Single(preguntas))
-        Assert.Equal("A", Colegio("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @c", 2))
+        Assert.Equal("A", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 2))
         Assert.Equal(filas - 1, guardias.DataGridView2.Rows.Count)
         guardias.Close()
     End Sub
@@ -59,8 +49,8 @@ Public Class GuardiasTests
                         f.DialogResult = If(TypeOf f Is FormPregunta, DialogResult.Yes, DialogResult.OK)
                     End Sub)
 
-        Assert.Equal("D", Colegio("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @c", 3))
-        Assert.Contains("FUERA DE GUARDIA", CStr(Colegio("SELECT TEXTO FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE DESTINO = 'pruiz@example.org' AND TEXTO LIKE 'Asistencia ' + CAST(@c AS varchar(10)) + '%'", 3)))
+        Assert.Equal("D", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 3))
+        Assert.Contains("FUERA DE GUARDIA", CStr(Servidor("SELECT TEXTO FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE DESTINO = 'pruiz@example.org' AND TEXTO LIKE 'Asistencia ' + CAST(@v AS varchar(10)) + '%'", 3)))
         guardias.Close()
     End Sub
 End Class

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Delegacionesv2
 
 ''' <summary>
@@ -19,15 +18,6 @@ Public Class NuevoNIETests
         nie.TextProced.Text = "DIVORCIO"
         nie.RadioGroup4.SelectedIndex = 0
         Return nie
-    End Function
-
-    Private Function Servidor(ByVal sql As String, ByVal valor As String) As Object
-        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand(sql, cn)
-            cmd.Parameters.AddWithValue("@v", valor)
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
     End Function
 
     <Fact>

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Delegacionesv2
 
 ''' <summary>
@@ -14,12 +13,7 @@ Public Class PeticionesTests
     End Function
 
     Private Function Colegio(ByVal campo As String, ByVal clave As Integer) As Object
-        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand("SELECT " & campo & " FROM CABOGADOS.dbo.FPETICIONNIESINTERNET WHERE CLAVEUNICA = @c", cn)
-            cmd.Parameters.AddWithValue("@c", clave)
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
+        Return Servidor("SELECT " & campo & " FROM CABOGADOS.dbo.FPETICIONNIESINTERNET WHERE CLAVEUNICA = @v", clave)
     End Function
 
     ''' <summary>Answers the questions: the matter asked first, then Yes to the confirmation.</summary>

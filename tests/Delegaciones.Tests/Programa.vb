@@ -1,4 +1,5 @@
 Imports System.Configuration
+Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Security.Cryptography.X509Certificates
 Imports Delegacionesv2
@@ -110,5 +111,15 @@ Friend Module Programa
         Next
         If fallo IsNot Nothing Then Throw fallo
         Return abiertos
+    End Function
+
+    ''' <summary>The first value a query gives on the association's server, with @v bound to valor.</summary>
+    Public Function Servidor(ByVal sql As String, ByVal valor As Object) As Object
+        Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
+              cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddWithValue("@v", valor)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
     End Function
 End Module
