@@ -44,7 +44,7 @@ public class AsignaService
         if (int.TryParse(LETRADO, out int letrado)) values["LETRADO1"] = letrado;
         if (aprobada)
         {
-            var columns = SoapData.Query("CABOGADOS3", "SELECT * FROM FASIGNA WHERE 1 = 0").Tables[0].Columns;
+            var columns = SoapData.Columns("CABOGADOS3", "FASIGNA");
             var names = values.Keys.Where(k => columns.Contains(k) && !new[] { "CLAVEUNICA", "NUMERO", "REGISTRO" }.Contains(k.ToUpperInvariant())).ToList();
             SoapData.Exec("CABOGADOS3", "UPDATE FASIGNA SET " + string.Join(", ", names.Select((n, i) => n + " = @p" + i)) + " WHERE REGISTRO = @p" + names.Count,
                 names.Select(n => values[n]).Append(nie).ToArray());

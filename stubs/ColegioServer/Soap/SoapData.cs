@@ -46,10 +46,13 @@ public static class SoapData
         return SqlEngine.Shared.Execute(db, sql, parameters);
     }
 
+    /// <summary>The columns of a table.</summary>
+    public static DataColumnCollection Columns(string db, string table) => Query(db, "SELECT * FROM " + table + " WHERE 1 = 0").Tables[0].Columns;
+
     /// <summary>Inserts the values whose names are columns of the table, with the next CLAVEUNICA; returns it.</summary>
     public static int Insert(string db, string table, IDictionary<string, object> values)
     {
-        var columns = Query(db, "SELECT * FROM " + table + " WHERE 1 = 0").Tables[0].Columns;
+        var columns = Columns(db, table);
         var row = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         foreach (var v in values)
             if (columns.Contains(v.Key) && !v.Key.Equals("CLAVEUNICA", StringComparison.OrdinalIgnoreCase)) row[v.Key] = v.Value;
