@@ -90,3 +90,7 @@ INSERT INTO tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strA
 INSERT INTO tblGuardiasAsistencias (idGuardiasAsistencias, idGuardias, strApellido1, strApellido2,
   strNombre, strEspecialidad, strSexo, strLugar, strTDNI, strDNI, strObservaciones, dtmFechaAlta)
   VALUES (5, 2, 'MORA', 'GIL', 'PABLO', 'G', 'H', 'J', 'D', '88888888Y', '', '2026-12-02');
+-- Its NIE, given when the request was made: case number 3, reserved in CABOGADOS3 FASIGNA under
+-- the assistance; approving the request fills that case in (request 1's assistance has none).
+INSERT INTO tblGuardiasAsistenciasNIE (idGuardias, idGuardiasAsistencias, strNIE, dtmFecha, Numero)
+  VALUES (2, 5, '03260000003', '2026-12-04', 3);

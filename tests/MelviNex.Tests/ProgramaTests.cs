@@ -279,6 +279,8 @@ namespace MelviNex.Tests
             int pendientes = vista.RowCount;
             Assert.Equal(1, Control<DevExpress.XtraPdfViewer.PdfViewer>(f, "pdfViewer1").PageCount);
             int sms = Mensajes("SMS").Rows.Count;
+            // Request 1's assistance has no NIE yet: the approval makes the next case itself.
+            int ultimo = Convert.ToInt32(new ConnAbog().CreateDataSet("SELECT MAX(NUMERO) FROM CABOGADOS3.dbo.FASIGNA").Tables[0].Rows[0][0]);
             List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d =>
             {
                 if (d is FormCivilPenal civilPenal) civilPenal.RadioMareria.SelectedIndex = 1;
@@ -288,6 +290,9 @@ namespace MelviNex.Tests
             DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 1").Tables[0].Rows[0];
             Assert.Equal("A", peticion["APROBADODENEGADO"]);
             DataRow nie = Fasigna(peticion["REGISTRO"].ToString());
+            Assert.Equal(ultimo + 1, Convert.ToInt32(nie["NUMERO"]));
+            Assert.Equal(ultimo + 1, Convert.ToInt32(peticion["FASIGNANUMERO"]));
+            Assert.Equal(1, Convert.ToInt32(nie["FASINTENDEFCLAVEUNICA"]));
             Assert.Equal("SANZ", nie["DEFENDIDOAPE1"]);
             Assert.Equal("P+5", nie["MATERIA"]);
             Assert.Equal(sms + 1, Mensajes("SMS").Rows.Count);
@@ -307,6 +312,7 @@ namespace MelviNex.Tests
             });
             ConnAbog c = new ConnAbog();
             string registro = c.CreateDataSet("SELECT REGISTRO FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 5").Tables[0].Rows[0][0].ToString();
+            Assert.Equal("03260000003", registro);  // the NIE its assistance was given
             DataRow nie = Fasigna(registro);
             Assert.Equal("915", nie["TRIBUNAL"]);
             Assert.Equal("12", nie["SITUACION"]);

@@ -109,19 +109,13 @@ public class DelegacionesCsService
     [return: XmlElement("NiePDFResult", DataType = "base64Binary")]
     public byte[] NiePDF(string clave, string nie) => SoapData.NiePdf(nie);
 
-    /// <summary>The NIE and FASIGNA number of an assistance: the ones it was given, or new ones, reserved in FASIGNA under the assistance.</summary>
+    /// <summary>The NIE and FASIGNA number already given to an assistance; null when none.</summary>
     [OperationContract(Action = Ns + "ObtenerNIEyNumero")]
     [return: XmlElement("ObtenerNIEyNumeroResult")]
     public GuardiasAsistenciaInfo ObtenerNIEyNumero(int idGuardiasAsistencias)
     {
         var given = SoapData.Row("PROCAC", "SELECT strNIE, Numero FROM tblGuardiasAsistenciasNIE WHERE idGuardiasAsistencias = @p0", idGuardiasAsistencias);
-        if (given != null) return new GuardiasAsistenciaInfo { strNIE = Convert.ToString(given["strNIE"]), numero = Convert.ToInt32(given["Numero"]) };
-        var (numero, nie) = SoapData.NewNie();
-        SoapData.Insert("CABOGADOS3", "FASIGNA", new Dictionary<string, object> { ["NUMERO"] = numero, ["REGISTRO"] = nie, ["FECHA"] = DateTime.Now.Date, ["FASINTENDEFCLAVEUNICA"] = idGuardiasAsistencias });
-        var idGuardias = SoapData.Scalar("PROCAC", "SELECT idGuardias FROM tblGuardiasAsistencias WHERE idGuardiasAsistencias = @p0", idGuardiasAsistencias);
-        SoapData.Exec("PROCAC", "INSERT INTO tblGuardiasAsistenciasNIE (idGuardias, idGuardiasAsistencias, strNIE, dtmFecha, Numero) VALUES (@p0, @p1, @p2, @p3, @p4)",
-            idGuardias, idGuardiasAsistencias, nie, DateTime.Now, numero);
-        return new GuardiasAsistenciaInfo { strNIE = nie, numero = numero };
+        return given == null ? null : new GuardiasAsistenciaInfo { strNIE = Convert.ToString(given["strNIE"]), numero = Convert.ToInt32(given["Numero"]) };
     }
 
     [OperationContract(Action = Ns + "bajarfichero")]
