@@ -558,12 +558,14 @@ namespace MelviNex.Tests
 
         const string Usuario = "PRUEBA PRUEBA USUARIO - 12345678Z";
 
-        // Runs accion with the user's certificate in the store, as after the log-in.
-        static void ConCertificado(Action accion)
+        // Runs accion with the user's certificate in the store, as after the log-in; or with the
+        // certificate of a file of tests/certs.
+        static void ConCertificado(Action accion, string fichero = null)
         {
             string cer = Path.Combine(Path.GetTempPath(), "melvinex-prueba.cer");
-            Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + Usuario + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
-            X509Certificate2 certificado = new X509Certificate2(cer);
+            if (fichero == null)
+                Process.Start(new ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -keyout /dev/null -outform DER -out " + cer + " -subj \"/CN=" + Usuario + "\"") { UseShellExecute = false, RedirectStandardError = true }).WaitForExit();
+            X509Certificate2 certificado = new X509Certificate2(fichero == null ? cer : Path.Combine(AppDomain.CurrentDomain.BaseDirectory, fichero));
             X509Store store = new X509Store(StoreName.My, StoreLocation.CurrentUser);
             store.Open(OpenFlags.ReadWrite);
             store.Add(certificado);
@@ -612,16 +614,30 @@ namespace MelviNex.Tests
         }
 
         [Fact]
-        public void DesignacionesListaLosExpedientesDelPeriodoYJuntaSusCartasAlJuzgado()
+        public void ElUsuarioDeAlgecirasEntraYDesignacionesListaLosExpedientesDelPeriodoYJuntaSusCartasAlJuzgadoYAlLetrado()
         {
-            Form f = Abre("Designaciones");
+            ConCertificado(() =>
+            {
+                FormMenuInicio inicio = new FormMenuInicio();
+                inicio.Show();
+                Control<ComboBoxEdit>(inicio, "comboBoxEditCert").SelectedItem = "USUARIO DE ALGECIRAS - 87654321X";
+                Assert.Empty(ConDialogos(() => Control<SimpleButton>(inicio, "BtnAceptar").PerformClick()));
+            }, "prueba-algeciras.cer");
+            Assert.Single(Application.OpenForms.OfType<FormMenuP>()).Controls.OfType<SimpleButton>().Single(b => b.Text == "Designaciones").PerformClick();
+            Form f = Assert.Single(Application.OpenForms.OfType<FormDesigna>());
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
             Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 1;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.Equal("03260000002", Assert.Single(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>())["REGISTRO"]);
             Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
-            Assert.Equal(1, Assert.Single(Application.OpenForms.OfType<VisorPDF2>()).visor1.PageCount);
+            Control<SimpleButton>(f, "BtnImpLetrado").PerformClick();
+            // Each print shows its letters joined in a viewer: the court's, then the lawyer's.
+            VisorPDF2[] visores = Application.OpenForms.OfType<VisorPDF2>().ToArray();
+            string[] cartas = visores.Select(v => System.Text.Encoding.GetEncoding(28591).GetString(v.visor1.DocumentBytes)).ToArray();
+            Assert.Equal(new[] { 1, 1 }, visores.Select(v => v.visor1.PageCount));
+            Assert.DoesNotContain("(Designacion al letrado)", cartas[0]);
+            Assert.Contains("(Designacion al letrado)", cartas[1]);
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2025, 1, 1);
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2025, 1, 31);
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
