@@ -423,6 +423,7 @@ Namespace Delegacionesv2
         ''' </summary>
         Private Sub RadioGroup1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles RadioGroup1.SelectedIndexChanged
             materiac.Items.Clear()
+            FechaG.Enabled = Me.RadioGroup1.EditValue = "P" Or Me.RadioGroup1.EditValue = "E"
             If Me.RadioGroup1.EditValue = "E" Then
                 materiac.Items.Add("Extranjeria")
                 materiac.SelectedIndex = 0

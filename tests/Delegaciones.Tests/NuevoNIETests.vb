@@ -53,6 +53,7 @@ Public Class NuevoNIETests
     Public Sub Un_NIE_penal_se_pide_con_su_numero_de_autos()
         Dim nie As FormAsignaNIE = NuevoNIE()
         nie.RadioGroup1.EditValue = "P"
+        Assert.True(nie.FechaG.Enabled)
         nie.txtautos.Text = "00120,05/2026"
         nie.FechaG.Text = Date.Today.ToShortDateString()
         nie.txtnig.Text = "1100443P20260000123"
