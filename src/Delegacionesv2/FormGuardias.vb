@@ -95,7 +95,7 @@ Public Class FormGuardias
             If s = "OK" Then
                 ' The row is removed only on an "OK" reply, so any other reply leaves it on screen
                 ' to try again.
-                DataGridView2.Rows.Remove(Me.DataGridView2.CurrentRow)
+                CType(Me.DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
             Else
                 MsgBox("ERROR")
             End If
@@ -179,7 +179,7 @@ Public Class FormGuardias
                         ' The reason and the row's LETRADO value are sent along with the key.
                         Dim s As String = servicio.deniegaGuardias(claveunica, partidot, DataGridView2.CurrentRow.Cells("LETRADO").Value)
                         If s = "OK" Then
-                            DataGridView2.Rows.Remove(Me.DataGridView2.CurrentRow)
+                            CType(Me.DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
                         Else
                             MsgBox("ERROR")
                         End If

@@ -442,7 +442,7 @@ Public Class FormPeticionesInternet
                         Visor1.PdfViewer1.Print()
                         ' The row leaves the list only if the call, load and print all finished
                         ' without an exception.
-                        DataGridView2.Rows.Remove(DataGridView2.CurrentRow)
+                        CType(DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
                     Catch ex As Exception
                         MsgBox(ex.ToString)
                     End Try
@@ -508,7 +508,7 @@ Public Class FormPeticionesInternet
                     ' The returned bytes are not used. The row is removed only when the call does
                     ' not throw.
                     Dim objeto2 As Byte() = servicio.BAJAdpeticiones(fasActual, causadenega, Letrado.Text, dnipersonal.Text)
-                    DataGridView2.Rows.Remove(DataGridView2.CurrentRow)
+                    CType(DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try

@@ -28,14 +28,15 @@ Public Class GuardiasTests
 
     <Fact>
     Public Sub Aprobar_la_asistencia_la_quita_de_las_pendientes()
-        Dim guardias As FormGuardias = Asistencia(2)
+        Dim guardias As FormGuardias = Asistencia(1)
         Dim filas As Integer = guardias.DataGridView2.Rows.Count
 
         Dim preguntas As List(Of Form) = ConDialogos(Sub() guardias.Aprobar.PerformClick(), Sub(f) f.DialogResult = DialogResult.Yes)
 
         Assert.IsType(Of FormPregunta)(Assert.Single(preguntas))
-        Assert.Equal("A", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 2))
+        Assert.Equal("A", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 1))
         Assert.Equal(filas - 1, guardias.DataGridView2.Rows.Count)
+        Assert.DoesNotContain(guardias.DataGridView2.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("CLAVEUNICA").Value) = 1)
         guardias.Close()
     End Sub
 

@@ -12,6 +12,10 @@ Public Class PeticionesTests
         Return peticiones
     End Function
 
+    Private Function Claves(ByVal peticiones As FormPeticionesInternet) As List(Of Integer)
+        Return peticiones.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("CLAVEUNICA").Value)).ToList()
+    End Function
+
     Private Function Colegio(ByVal campo As String, ByVal clave As Integer) As Object
         Return Servidor("SELECT " & campo & " FROM CABOGADOS.dbo.FPETICIONNIESINTERNET WHERE CLAVEUNICA = @v", clave)
     End Function
@@ -26,7 +30,7 @@ Public Class PeticionesTests
     <Fact>
     Public Sub Aprobar_da_el_NIE_y_muestra_su_PDF()
         Dim peticiones As FormPeticionesInternet = Peticion(3)
-        Dim filas As Integer = peticiones.DataGridView2.Rows.Count
+        Dim antes As List(Of Integer) = Claves(peticiones)
 
         Dim dialogos As List(Of Form) = ConDialogos(Sub() peticiones.Aprobar.PerformClick(), AddressOf Responder)
 
@@ -34,7 +38,7 @@ Public Class PeticionesTests
         Assert.Equal("A", Colegio("APROBADODENEGADO", 3))
         Assert.Equal("P+5", Colegio("(SELECT MATERIA FROM CABOGADOS3.dbo.FASIGNA F WHERE F.REGISTRO = FPETICIONNIESINTERNET.REGISTRO)", 3))
         Assert.True(peticiones.Visor1.PdfViewer1.PageCount > 0)
-        Assert.Equal(filas - 1, peticiones.DataGridView2.Rows.Count)
+        Assert.Equal(antes.Where(Function(c) c <> 3), Claves(peticiones))
         peticiones.Close()
     End Sub
 
