@@ -212,13 +212,13 @@ Partial Public Class FormAsignaNIEBusqueda
 
             End Try
             Try
-                If Me.txtfijo.Text <> datos.Tables(0).Rows(0)("DEFENDIDOFIJO") Then
+                If Me.txtfijo.Text <> datos.Tables(0).Rows(0)("DEFENDIDOFIJO") & "" Then
                     modificados = modificados + " DEFENDIDOFIJO='" + Me.txtfijo.Text.Replace("'", "''") + "',"
                 End If
-                If Me.txtmovil.Text <> datos.Tables(0).Rows(0)("DEFENDIDOMOVIL") Then
+                If Me.txtmovil.Text <> datos.Tables(0).Rows(0)("DEFENDIDOMOVIL") & "" Then
                     modificados = modificados + " DEFENDIDOMOVIL='" + Me.txtmovil.Text.Replace("'", "''") + "',"
                 End If
-                If Me.txtemail.Text <> datos.Tables(0).Rows(0)("DEFENEMAIL") Then
+                If Me.txtemail.Text <> datos.Tables(0).Rows(0)("DEFENEMAIL") & "" Then
                     modificados = modificados + " DEFENEMAIL='" + Me.txtemail.Text.Replace("'", "''") + "',"
                 End If
             Catch ex As Exception

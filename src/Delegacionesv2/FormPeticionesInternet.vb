@@ -61,8 +61,8 @@ Public Class FormPeticionesInternet
     End Sub
 
     ''' <summary>
-    ''' Reloads the PDF and fills every editor from the current row. Each field has its own Try, so
-    ''' a missing or null column leaves that editor as it was and the rest still load.
+    ''' Reloads the PDF and fills every editor from the current row, a null cell as empty. Each field
+    ''' has its own Try, so a missing column leaves that editor as it was and the rest still load.
     ''' </summary>
     Private Sub DataGridView2_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView2.SelectionChanged
         If DataGridView2.CurrentRow Is Nothing Then Exit Sub
@@ -80,7 +80,7 @@ Public Class FormPeticionesInternet
             Dim objetomemoria As System.IO.Stream = New IO.MemoryStream(objeto2, 0, objeto2.Length)
             Visor1.PdfViewer1.LoadDocument(objetomemoria)
 
-            txtfecha.Text = DataGridView2.CurrentRow.Cells("Fecha").Value
+            txtfecha.Text = DataGridView2.CurrentRow.Cells("Fecha").Value & ""
             ' Only direct children of the form are visited. The editors inside the group controls
             ' are set field by field below.
             For Each ctrl As Object In Me.Controls
@@ -96,9 +96,9 @@ Public Class FormPeticionesInternet
             Next
             Try
 
-                txtRegistro.Text = DataGridView2.CurrentRow.Cells("Registro").Value
+                txtRegistro.Text = DataGridView2.CurrentRow.Cells("Registro").Value & ""
                 txtRegistro.Refresh()
-                petiones.REGISTRO = DataGridView2.CurrentRow.Cells("Registro").Value
+                petiones.REGISTRO = DataGridView2.CurrentRow.Cells("Registro").Value & ""
             Catch ex As Exception
 
             End Try
@@ -109,20 +109,20 @@ Public Class FormPeticionesInternet
             Catch ex As Exception
             End Try
             Try
-                aprob.Text = DataGridView2.CurrentRow.Cells("APROBADODENEGADO").Value
+                aprob.Text = DataGridView2.CurrentRow.Cells("APROBADODENEGADO").Value & ""
                 aprob.Refresh()
-                petiones.APROBADODENEGADO = DataGridView2.CurrentRow.Cells("APROBADODENEGADO").Value
+                petiones.APROBADODENEGADO = DataGridView2.CurrentRow.Cells("APROBADODENEGADO").Value & ""
             Catch ex As Exception
             End Try
             Try
-                fechaa.Text = DataGridView2.CurrentRow.Cells("FECHAAPRUEBADENIEGA").Value
+                fechaa.Text = DataGridView2.CurrentRow.Cells("FECHAAPRUEBADENIEGA").Value & ""
                 fechaa.Refresh()
                 petiones.FECHAAPRUEBADENIEGA = DataGridView2.CurrentRow.Cells("FECHAAPRUEBADENIEGA").Value
             Catch ex As Exception
             End Try
 
             Try
-                EstCivil.Text = DataGridView2.CurrentRow.Cells("ESTADOCIVIL").Value
+                EstCivil.Text = DataGridView2.CurrentRow.Cells("ESTADOCIVIL").Value & ""
                 EstCivil.Refresh()
             Catch ex As Exception
             End Try
@@ -147,36 +147,36 @@ Public Class FormPeticionesInternet
             Try
 
                 REgEco.Items.Add(DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value)
-                REgEco.Text = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value
+                REgEco.Text = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value & ""
                 REgEco.Refresh()
-                petiones.REGIMENECONOMICO = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value
+                petiones.REGIMENECONOMICO = DataGridView2.CurrentRow.Cells("REGIMENECONOMICO").Value & ""
             Catch er As Exception
 
             End Try
 
             Try
-                txtnombre1.Text = DataGridView2.CurrentRow.Cells("DEFENDIDONOMBRE1").Value
+                txtnombre1.Text = DataGridView2.CurrentRow.Cells("DEFENDIDONOMBRE1").Value & ""
                 txtnombre1.Refresh()
-                petiones.DEFENDIDONOMBRE1 = DataGridView2.CurrentRow.Cells("DEFENDIDONOMBRE1").Value
+                petiones.DEFENDIDONOMBRE1 = DataGridView2.CurrentRow.Cells("DEFENDIDONOMBRE1").Value & ""
             Catch ex As Exception
             End Try
             Try
-                Txtape1.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value
+                Txtape1.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value & ""
                 Txtape1.Refresh()
-                petiones.DEFENDIDOAPE1 = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value
+                petiones.DEFENDIDOAPE1 = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value & ""
             Catch ex As Exception
             End Try
             Try
-                txtape2.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE2").Value
+                txtape2.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE2").Value & ""
                 txtape2.Refresh()
-                petiones.DEFENDIDOAPE2 = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE2").Value
+                petiones.DEFENDIDOAPE2 = DataGridView2.CurrentRow.Cells("DEFENDIDOAPE2").Value & ""
             Catch ex As Exception
             End Try
             Try
-                Tribunal.Text = DataGridView2.CurrentRow.Cells("tribunal").Value
+                Tribunal.Text = DataGridView2.CurrentRow.Cells("tribunal").Value & ""
 
                 Tribunal.Refresh()
-                petiones.TRIBUNAL = DataGridView2.CurrentRow.Cells("tribunal").Value
+                petiones.TRIBUNAL = DataGridView2.CurrentRow.Cells("tribunal").Value & ""
                 Texttribu.Text = conexion.buscatribuna(Tribunal.Text)
                 Texttribu.Refresh()
             Catch ex As Exception
@@ -194,81 +194,81 @@ Public Class FormPeticionesInternet
 
             End Try
             Try
-                Letrado.Text = DataGridView2.CurrentRow.Cells("LETRADO1").Value
+                Letrado.Text = DataGridView2.CurrentRow.Cells("LETRADO1").Value & ""
                 Letrado.Refresh()
                 petiones.LETRADO1 = DataGridView2.CurrentRow.Cells("LETRADO1").Value
 
             Catch ex As Exception
             End Try
             Try
-                txtcif.Text = DataGridView2.CurrentRow.Cells("DEFENDIDONIF").Value
+                txtcif.Text = DataGridView2.CurrentRow.Cells("DEFENDIDONIF").Value & ""
                 txtcif.Refresh()
             Catch ex As Exception
             End Try
             Try
                 ComboTipovia.SelectedValue = DataGridView2.CurrentRow.Cells("TIPOVIA").Value
                 ComboTipovia.Refresh()
-                petiones.TIPOVIA = DataGridView2.CurrentRow.Cells("TIPOVIA").Value
+                petiones.TIPOVIA = DataGridView2.CurrentRow.Cells("TIPOVIA").Value & ""
             Catch ex As Exception
             End Try
             Try
-                txtdomicilio.Text = DataGridView2.CurrentRow.Cells("NOMBREVIA").Value
+                txtdomicilio.Text = DataGridView2.CurrentRow.Cells("NOMBREVIA").Value & ""
                 txtdomicilio.Refresh()
-                petiones.NOMBREVIA = DataGridView2.CurrentRow.Cells("NOMBREVIA").Value
+                petiones.NOMBREVIA = DataGridView2.CurrentRow.Cells("NOMBREVIA").Value & ""
             Catch ex As Exception
             End Try
             Try
-                TXTnumcalle.Text = DataGridView2.CurrentRow.Cells("NUMEROCALLE").Value
+                TXTnumcalle.Text = DataGridView2.CurrentRow.Cells("NUMEROCALLE").Value & ""
                 TXTnumcalle.Refresh()
                 petiones.NUMEROCALLE = DataGridView2.CurrentRow.Cells("NUMEROCALLE").Value
             Catch ex As Exception
             End Try
             Try
-                TXTLetra.Text = DataGridView2.CurrentRow.Cells("LETRA").Value
+                TXTLetra.Text = DataGridView2.CurrentRow.Cells("LETRA").Value & ""
                 TXTLetra.Refresh()
-                petiones.LETRA = DataGridView2.CurrentRow.Cells("LETRA").Value
+                petiones.LETRA = DataGridView2.CurrentRow.Cells("LETRA").Value & ""
             Catch ex As Exception
             End Try
             Try
-                TXTEscalera.Text = DataGridView2.CurrentRow.Cells("ESCALERA").Value
+                TXTEscalera.Text = DataGridView2.CurrentRow.Cells("ESCALERA").Value & ""
                 TXTEscalera.Refresh()
                 petiones.ESCALERA = DataGridView2.CurrentRow.Cells("ESCALERA").Value
             Catch ex As Exception
             End Try
 
             Try
-                TXTPiso.Text = DataGridView2.CurrentRow.Cells("PISO").Value
+                TXTPiso.Text = DataGridView2.CurrentRow.Cells("PISO").Value & ""
                 TXTPiso.Refresh()
                 petiones.PISO = DataGridView2.CurrentRow.Cells("PISO").Value
             Catch ex As Exception
             End Try
             Try
-                TXTPuerta.Text = DataGridView2.CurrentRow.Cells("PUERTA").Value
+                TXTPuerta.Text = DataGridView2.CurrentRow.Cells("PUERTA").Value & ""
                 TXTPuerta.Refresh()
                 petiones.PISO = DataGridView2.CurrentRow.Cells("PUERTA").Value
             Catch ex As Exception
             End Try
             Try
-                TXTOtros.Text = DataGridView2.CurrentRow.Cells("OTROS").Value
+                TXTOtros.Text = DataGridView2.CurrentRow.Cells("OTROS").Value & ""
                 TXTOtros.Refresh()
-                petiones.OTROS = DataGridView2.CurrentRow.Cells("OTROS").Value
+                petiones.OTROS = DataGridView2.CurrentRow.Cells("OTROS").Value & ""
             Catch ex As Exception
             End Try
             Try
-                txtcp.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOCP").Value
+                txtcp.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOCP").Value & ""
                 txtcp.Refresh()
-                petiones.DEFENDIDOCP = DataGridView2.CurrentRow.Cells("DEFENDIDOCP").Value
+                petiones.DEFENDIDOCP = DataGridView2.CurrentRow.Cells("DEFENDIDOCP").Value & ""
             Catch ex As Exception
             End Try
             Try
-                txtpobla.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOP").Value
+                txtpobla.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOP").Value & ""
                 txtpobla.Refresh()
-                petiones.DEFENDIDOP = DataGridView2.CurrentRow.Cells("DEFENDIDOP").Value
+                petiones.DEFENDIDOP = DataGridView2.CurrentRow.Cells("DEFENDIDOP").Value & ""
             Catch ex As Exception
             End Try
             Try
                 combotipodoc.Items.Add(DataGridView2.CurrentRow.Cells("DEFENDIDOTIPODOC").Value)
-                combotipodoc.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOTIPODOC").Value
+                combotipodoc.Text = DataGridView2.CurrentRow.Cells("DEFENDIDOTIPODOC").Value & ""
             Catch ex As Exception
             End Try
             ' Leer menor Rellena Tutor
@@ -284,7 +284,7 @@ Public Class FormPeticionesInternet
                     Try
                         ' Builds "APE1 APE2, NOMBRE". Each part has its own Try, so a missing APE2
                         ' still lets the name be appended.
-                        txtTutor.Text = DataGridView2.CurrentRow.Cells("APE1").Value
+                        txtTutor.Text = DataGridView2.CurrentRow.Cells("APE1").Value & ""
                         txtTutor.Refresh()
                         Try
                             txtTutor.Text = txtTutor.Text & " " & DataGridView2.CurrentRow.Cells("APE2").Value
@@ -303,7 +303,7 @@ Public Class FormPeticionesInternet
                         Try
                             ' For a minor the tutor's DNI replaces the defendant's NIF shown
                             ' above. Aprobar_Click validates whatever this box holds.
-                            txtcif.Text = DataGridView2.CurrentRow.Cells("DNI").Value
+                            txtcif.Text = DataGridView2.CurrentRow.Cells("DNI").Value & ""
                             txtcif.Refresh()
 
                         Catch ex As Exception
@@ -319,8 +319,8 @@ Public Class FormPeticionesInternet
             End If
             Try
                 naciniso.SelectedValue = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value
-                naciniso.Text = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value
-                petiones.NACIONALIDAD = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value
+                naciniso.Text = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value & ""
+                petiones.NACIONALIDAD = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value & ""
             Catch ex As Exception
             End Try
             ' Runs after the tutor block, so this replaces the TDNI value chosen for a minor.
@@ -329,35 +329,35 @@ Public Class FormPeticionesInternet
             Catch ex As Exception
             End Try
             Try
-                LblCodigoINE.Text = DataGridView2.CurrentRow.Cells("PROVINCIAINE").Value
+                LblCodigoINE.Text = DataGridView2.CurrentRow.Cells("PROVINCIAINE").Value & ""
                 LblCodigoINE.Refresh()
             Catch ex As Exception
             End Try
             Try
-                LblMunicipio.Text = DataGridView2.CurrentRow.Cells("MUNICIPIOINE").Value
+                LblMunicipio.Text = DataGridView2.CurrentRow.Cells("MUNICIPIOINE").Value & ""
                 LblMunicipio.Refresh()
             Catch ex As Exception
             End Try
-            ' Any value other than "H" selects Mujer. This step has no Try of its own, so a
-            ' failure here skips NIG and autos below.
-            If DataGridView2.CurrentRow.Cells("SEXO").Value = "H" Then
+            ' Any value other than "H", an empty one too, selects Mujer. This step has no Try of its
+            ' own, so a missing SEXO column skips NIG and autos below.
+            If DataGridView2.CurrentRow.Cells("SEXO").Value & "" = "H" Then
                 sexo.SelectedIndex = 0
             Else
                 sexo.SelectedIndex = 1
             End If
             ' Aplicar_Click compares the sex against this value to decide whether to send a
             ' change.
-            petiones.SEXO = DataGridView2.CurrentRow.Cells("SEXO").Value
+            petiones.SEXO = DataGridView2.CurrentRow.Cells("SEXO").Value & ""
             Try
-                txtnig.Text = DataGridView2.CurrentRow.Cells("NIG").Value
+                txtnig.Text = DataGridView2.CurrentRow.Cells("NIG").Value & ""
                 txtnig.Refresh()
-                petiones.NIG = DataGridView2.CurrentRow.Cells("NIG").Value
+                petiones.NIG = DataGridView2.CurrentRow.Cells("NIG").Value & ""
             Catch ex As Exception
             End Try
             Try
-                txtautos.Text = DataGridView2.CurrentRow.Cells("NUMEROAUTOS").Value
+                txtautos.Text = DataGridView2.CurrentRow.Cells("NUMEROAUTOS").Value & ""
                 txtautos.Refresh()
-                petiones.NUMEROAUTOS = DataGridView2.CurrentRow.Cells("NUMEROAUTOS").Value
+                petiones.NUMEROAUTOS = DataGridView2.CurrentRow.Cells("NUMEROAUTOS").Value & ""
             Catch ex As Exception
             End Try
 

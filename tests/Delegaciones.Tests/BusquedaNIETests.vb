@@ -27,19 +27,22 @@ Public Class BusquedaNIETests
                                  nie.Txtape1.Text = "LOBO"
                                  nie.Txtape1.Modified = True
                                  nie.TextObservaPDF.Text = "NOTA"
+                                 nie.txtmovil.Text = "600111222"
+                                 nie.txtemail.Text = "maria@example.org"
                                  nie.txtape2.Focus()
                                  avisos = ConDialogos(Sub() nie.BtnNuevoReg.PerformClick())
                              End Sub)
 
         Assert.Equal("Registro Actualizado", Mensaje(Assert.Single(avisos)))
         Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand("SELECT DEFENDIDOAPE1, DEFENDIDO, OBSERVA FROM FASIGNA WHERE REGISTRO = '03260000002'", cn)
+              cmd As New SqlCommand("SELECT DEFENDIDOAPE1, DEFENDIDO, OBSERVA, DEFENDIDOMOVIL, DEFENEMAIL FROM FASIGNA WHERE REGISTRO = '03260000002'", cn)
             cn.Open()
             Using r As SqlDataReader = cmd.ExecuteReader()
                 r.Read()
                 Assert.Equal("LOBO", r.GetString(0))
                 Assert.StartsWith("LOBO", r.GetString(1))
                 Assert.Equal("NOTA", r.GetString(2))
+                Assert.Equal(New Object() {"600111222", "maria@example.org"}, {r(3), r(4)})
             End Using
         End Using
     End Sub

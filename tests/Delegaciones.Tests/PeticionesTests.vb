@@ -7,10 +7,14 @@ Public Class PeticionesTests
     Private Function Peticion(ByVal clave As Integer) As FormPeticionesInternet
         Entrar().BtnPeticiones.PerformClick()
         Dim peticiones As FormPeticionesInternet = My.Forms.FormPeticionesInternet
-        Dim tabla As DataGridView = peticiones.DataGridView2
-        tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("PDF")
+        Elegir(peticiones, clave)
         Return peticiones
     End Function
+
+    Private Sub Elegir(ByVal peticiones As FormPeticionesInternet, ByVal clave As Integer)
+        Dim tabla As DataGridView = peticiones.DataGridView2
+        tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("PDF")
+    End Sub
 
     Private Function Claves(ByVal peticiones As FormPeticionesInternet) As List(Of Integer)
         Return peticiones.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("CLAVEUNICA").Value)).ToList()
@@ -68,9 +72,12 @@ Public Class PeticionesTests
     End Sub
 
     <Fact>
-    Public Sub Aplicar_sin_cambios_no_envia_nada()
-        Dim peticiones As FormPeticionesInternet = Peticion(2)
+    Public Sub Aplicar_sin_cambios_no_envia_nada_ni_lo_de_la_peticion_anterior()
+        Dim peticiones As FormPeticionesInternet = Peticion(1)
+        peticiones.txtnig.Text = "1100443P20260000123"
+        Elegir(peticiones, 2)
 
+        Assert.Equal("_____,__/____", peticiones.txtautos.Text)
         Assert.Empty(ConDialogos(Sub() peticiones.Aplicar.PerformClick()))
         peticiones.Close()
     End Sub
