@@ -321,8 +321,8 @@ Partial Public Class FormAsignaNIEBusqueda
                 Dim autos As String
                 If Me.RadioGroup1.EditValue = "P" Then
                     If String.IsNullOrEmpty(Me.TextNumproced.Text) = True Then
-                        If String.IsNullOrEmpty(Me.txtautos.Text) = False Then
-                            autos = Replace(Me.txtautos.Text, "_", "")
+                        If String.IsNullOrEmpty(autosst) = False Then
+                            autos = Replace(autosst, "_", "")
                             autos = Replace(autos, ",", ".")
                             autos = Replace(autos, ".00", "")
                             autos = Replace(autos, "/20", "/")
@@ -330,8 +330,8 @@ Partial Public Class FormAsignaNIEBusqueda
                             modificados = modificados + " NUMEROPROC='" + autos.Replace("'", "''") + "',"
                         End If
                     Else
-                        If String.IsNullOrEmpty(Me.txtautos.Text) = False Then
-                            autos = Replace(Me.txtautos.Text, "_", "")
+                        If String.IsNullOrEmpty(autosst) = False Then
+                            autos = Replace(autosst, "_", "")
                             autos = Replace(autos, ",", ".")
                             autos = Replace(autos, ".00", "")
                             autos = Replace(autos, "/20", "/")
@@ -349,7 +349,7 @@ Partial Public Class FormAsignaNIEBusqueda
 
                 Else
                     Try
-                        autos = Replace(Me.txtautos.Text, "_", "")
+                        autos = Replace(autosst, "_", "")
                         autos = Replace(autos, ",", ".")
                         autos = Replace(autos, ".00", "")
                         autos = Replace(autos, "/20", "/")
