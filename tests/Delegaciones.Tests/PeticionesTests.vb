@@ -7,9 +7,17 @@ Public Class PeticionesTests
     Private Function Peticion(ByVal clave As Integer) As FormPeticionesInternet
         Entrar().BtnPeticiones.PerformClick()
         Dim peticiones As FormPeticionesInternet = My.Forms.FormPeticionesInternet
+        Elegir(peticiones, clave)
+        Return peticiones
+    End Function
+
+    Private Sub Elegir(ByVal peticiones As FormPeticionesInternet, ByVal clave As Integer)
         Dim tabla As DataGridView = peticiones.DataGridView2
         tabla.CurrentCell = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("CLAVEUNICA").Value) = clave).Cells("PDF")
-        Return peticiones
+    End Sub
+
+    Private Function Claves(ByVal peticiones As FormPeticionesInternet) As List(Of Integer)
+        Return peticiones.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("CLAVEUNICA").Value)).ToList()
     End Function
 
     Private Function Colegio(ByVal campo As String, ByVal clave As Integer) As Object
@@ -26,7 +34,7 @@ Public Class PeticionesTests
     <Fact>
     Public Sub Aprobar_da_el_NIE_y_muestra_su_PDF()
         Dim peticiones As FormPeticionesInternet = Peticion(3)
-        Dim filas As Integer = peticiones.DataGridView2.Rows.Count
+        Dim antes As List(Of Integer) = Claves(peticiones)
 
         Dim dialogos As List(Of Form) = ConDialogos(Sub() peticiones.Aprobar.PerformClick(), AddressOf Responder)
 
@@ -34,7 +42,7 @@ Public Class PeticionesTests
         Assert.Equal("A", Colegio("APROBADODENEGADO", 3))
         Assert.Equal("P+5", Colegio("(SELECT MATERIA FROM CABOGADOS3.dbo.FASIGNA F WHERE F.REGISTRO = FPETICIONNIESINTERNET.REGISTRO)", 3))
         Assert.True(peticiones.Visor1.PdfViewer1.PageCount > 0)
-        Assert.Equal(filas - 1, peticiones.DataGridView2.Rows.Count)
+        Assert.Equal(antes.Where(Function(c) c <> 3), Claves(peticiones))
         peticiones.Close()
     End Sub
 
@@ -64,9 +72,12 @@ Public Class PeticionesTests
     End Sub
 
     <Fact>
-    Public Sub Aplicar_sin_cambios_no_envia_nada()
-        Dim peticiones As FormPeticionesInternet = Peticion(2)
+    Public Sub Aplicar_sin_cambios_no_envia_nada_ni_lo_de_la_peticion_anterior()
+        Dim peticiones As FormPeticionesInternet = Peticion(1)
+        peticiones.txtnig.Text = "1100443P20260000123"
+        Elegir(peticiones, 2)
 
+        Assert.Equal("_____,__/____", peticiones.txtautos.Text)
         Assert.Empty(ConDialogos(Sub() peticiones.Aplicar.PerformClick()))
         peticiones.Close()
     End Sub
