@@ -388,6 +388,18 @@ namespace DevExpress.XtraEditors
             finally { binding = false; }
         }
 
+        // The list's position never chooses a row: EditValue stays null until the code or the user sets one,
+        // and a bound or refilled list shows that value again.
+        protected override bool AllowSelection => false;
+
+        protected override void SetItemsCore(System.Collections.IList value)
+        {
+            base.SetItemsCore(value);
+            bool was = binding;
+            binding = true;
+            try { Select(pending); } finally { binding = was; }
+        }
+
         object ValueOf(object item)
         {
             var vm = BaseProperties.ValueMember;
@@ -422,8 +434,9 @@ namespace DevExpress.XtraEditors
         {
             base.OnSelectedIndexChanged(e);
             if (binding) return;
+            object old = pending;
             pending = SelectedIndex >= 0 ? ValueOf(SelectedItem) : null;
-            EditValueChanged?.Invoke(this, e);
+            if (!EditHelper.SameValue(old, pending)) EditValueChanged?.Invoke(this, e);
         }
 
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); EditHelper.EnterMovesNext(this, e, EnterMoveNextControl); }

@@ -81,8 +81,9 @@ namespace MelviNex.Tests
         // Fills what a new NIE needs: the required fields and the address and court.
         static void Rellena(Form f)
         {
-            Control<LookUpEdit>(f, "comboMateria").EditValue = "P";
+            Control<LookUpEdit>(f, "comboMateria").EditValue = "P-5";
             Control<LookUpEdit>(f, "Combotipodoc").EditValue = "D";
+            Control<LookUpEdit>(f, "combotEstcivil").EditValue = "S";
             Control<TextEdit>(f, "TextNombre").Text = "LUIS";
             Control<TextEdit>(f, "TextApellido1").Text = "MARTIN";
             Control<RadioGroup>(f, "RadioSExo").SelectedIndex = 0;
@@ -109,6 +110,7 @@ namespace MelviNex.Tests
         public void AltaDeNieLoGuardaConSuNumeroYLaPeticion()
         {
             Form f = Abre("Alta de NIE");
+            Assert.Null(Control<LookUpEdit>(f, "comboJuris1").EditValue);
             Rellena(f);
             Control<TextEdit>(f, "textFechaNacim").Text = "01/02/1980";
             Control<CheckEdit>(f, "CheckAUto").Checked = true;
@@ -119,6 +121,7 @@ namespace MelviNex.Tests
             Assert.StartsWith("03", nie);
             DataRow fila = Fasigna(nie);
             Assert.Equal("MARTIN", fila["DEFENDIDOAPE1"]);
+            Assert.Equal("P", fila["JURISDICCION"]);
             Assert.Equal(101, Convert.ToInt32(fila["LETRADO1"]));
             Assert.Equal(fila["CLAVEUNICA"].ToString(), Control<LabelControl>(f, "lblclaveu").Text);
             Assert.Equal(Convert.ToInt32(fila["CLAVEUNICA"]), ((FormNies)f).claveunica);
@@ -252,6 +255,11 @@ namespace MelviNex.Tests
             Form f = Consulta("03260000002");
             List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnRepresentante").PerformClick(), d =>
             {
+                Assert.Null(Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue);
+                Assert.Null(Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue);
+                Control<TextEdit>(d, "texApe1").Text = "sin parentesco";
+                // The program reads the relationship that is not chosen and stops there.
+                Record.Exception(() => Control<SimpleButton>(d, "BtnAñadir").PerformClick());
                 Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "D";
                 Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue = "T";
                 Control<TextEdit>(d, "texDNI").Text = "12345678Z";
@@ -262,7 +270,8 @@ namespace MelviNex.Tests
             });
             Assert.IsType<FormRepresentante>(Assert.Single(dialogos));
             ConnAbog c = new ConnAbog();
-            Assert.Equal("LOPEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAREPRESENTANTELEGAL WHERE NUMERO = 2").Tables[0].Rows[0][0]);
+            Assert.Equal("LOPEZ", c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAREPRESENTANTELEGAL WHERE NUMERO = 2").Tables[0].Rows.Cast<DataRow>().Single()[0]);
+            Assert.Empty(c.CreateDataSet("SELECT APE1 FROM CABOGADOS3.dbo.FASIGNAPAREJA WHERE NUMERO = 2").Tables[0].Rows);
             Assert.Equal("12345678Z", c.CreateDataSet("SELECT DEFENDIDONIF FROM CABOGADOS3.dbo.FPETICIONES WHERE IDEXP = '03260000002'").Tables[0].Rows[0][0]);
         }
 
