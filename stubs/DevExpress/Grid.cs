@@ -392,7 +392,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (dgv != null || GridControl == null) return;
             dgv = GridControl.Grid;
             dgv.CurrentCellChanged += (s, e) => CheckFocusedRow();
-            dgv.SelectionChanged += (s, e) => Raise(() => SelectionChanged?.Invoke(this, new DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, -1)));
+            dgv.SelectionChanged += (s, e) => { if (!rebuilding) RaiseSelectionChanged(); };
             dgv.CellMouseClick += (s, e) => OnCellMouse(e, 1);
             dgv.CellMouseDoubleClick += (s, e) => OnCellMouse(e, 2);
             dgv.CellBeginEdit += OnCellBeginEdit;
@@ -417,6 +417,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
         }
+
+        void RaiseSelectionChanged() => Raise(() => SelectionChanged?.Invoke(this, new DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, -1)));
 
         void Raise(Action a)
         {
@@ -540,6 +542,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             LayoutChanged();
             lastFocused = GridControl.InvalidRowHandle;
             CheckFocusedRow();
+            if (ValidRow(FocusedRowHandle)) RaiseSelectionChanged();
         }
 
         /// <summary>Makes the DataGridView's columns from the visible GridColumns and applies the options.</summary>

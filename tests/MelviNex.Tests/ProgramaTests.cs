@@ -387,15 +387,15 @@ namespace MelviNex.Tests
         public void ListasDeGuardiasAnadeUnaGuardiaEImprimeElMes()
         {
             Form f = Guardias("Listas de guardias", "9", 12);
-            GridControl lista = Control<GridControl>(f, "gridControl1");
-            int antes = Filas(lista.DataSource);
+            DataGridView lista = Control<GridControl>(f, "gridControl1").Controls.OfType<DataGridView>().Single();
+            int antes = lista.Rows.Count;
             ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
             {
                 Control<DateEdit>(d, "dateEditFecha").EditValue = new DateTime(2026, 12, 20);
                 Control<TextEdit>(d, "textLetrado").Text = "101";
                 Control<SimpleButton>(d, "BtnAceptar").PerformClick();
             });
-            Assert.Equal(antes + 1, Filas(lista.DataSource));
+            Assert.Equal(antes + 1, lista.Rows.Count);
             Control<SimpleButton>(f, "BtnImprimir").PerformClick();
         }
 
@@ -453,7 +453,9 @@ namespace MelviNex.Tests
         [Fact]
         public void LaLineaListaCadaGuardiaPorLugar()
         {
-            Form f = Guardias("Listas de guardias", "14PG", 12);
+            Form f = Guardias("Listas de guardias", "9", 12);
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = "14PG";
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             DataTable lista = (DataTable)Control<GridControl>(f, "gridControl1").DataSource;
             Assert.Equal(new[] { "J", "P" }, lista.Rows.Cast<DataRow>().Select(r => r["Lugar"].ToString()).OrderBy(l => l));
         }
