@@ -1,22 +1,27 @@
-// Stand-in for ABCpdf 10 (WebSupergoo.ABCpdf10), which can't be had here: the licence call refuses
-// every key; a Doc reads and writes the PDF's bytes and size reduction passes the document through.
+// Stand-in for ABCpdf 10 (WebSupergoo.ABCpdf10), which can't be had here. As the library does
+// unlicensed, it refuses to work: the licence call refuses every key, so no licence is ever
+// installed, and making a Doc then throws LicenseException; nothing reads, shrinks or saves a PDF.
 using System;
-using System.IO;
+using System.ComponentModel;
 
 namespace WebSupergoo.ABCpdf10
 {
     public static class XSettings
     {
         public static bool InstallLicense(string license) => false;
+        public static bool LicenseValid => false;
     }
 
     public class Doc : IDisposable
     {
-        internal byte[] Bytes;
-        public void Read(string path) => Bytes = File.ReadAllBytes(path);
-        public void Save(string path) => File.WriteAllBytes(path, Bytes ?? throw new InvalidOperationException("No document has been read."));
-        public void Clear() => Bytes = null;
-        public void Dispose() => Clear();
+        public Doc()
+        {
+            if (!XSettings.LicenseValid) throw new LicenseException(typeof(Doc), this, "ABCpdf: no valid licence is installed.");
+        }
+        public void Read(string path) { }
+        public void Save(string path) { }
+        public void Clear() { }
+        public void Dispose() { }
     }
 }
 

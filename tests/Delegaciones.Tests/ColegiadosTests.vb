@@ -1,7 +1,8 @@
 Imports Delegacionesv2
 
 ''' <summary>
-''' Looking up a lawyer by name from FormContColegiados (BuscaColegiados).
+''' Looking up a lawyer by name from FormContColegiados (BuscaColegiados); scanning and registering
+''' a lawyer's contract there.
 ''' </summary>
 Public Class ColegiadosTests
     Private Function Buscar(ByVal texto As String, Optional ByVal alListar As Action(Of DataGridView) = Nothing) As FormContColegiados
@@ -39,6 +40,21 @@ Public Class ColegiadosTests
 
         Assert.Equal("103", colegiados.Letrado.Text)
         Assert.Equal("RUIZ MORENO, PEDRO", colegiados.Textletrado.Text)
+        colegiados.Close()
+    End Sub
+
+    <Fact>
+    Public Sub El_contrato_escaneado_se_ve_y_registrarlo_se_detiene_en_la_licencia_de_ABCpdf()
+        Entrar().BtnColegiados.PerformClick()
+        Dim colegiados As FormContColegiados = My.Forms.FormContColegiados
+        colegiados.Letrado.Text = "101"
+        colegiados.BarButtonItem1.PerformClick()
+        Dim escaneado As String = colegiados.txtFichero.Text
+
+        Assert.Equal(2, colegiados.PdfViewer1.PageCount)
+        Assert.Throws(Of ComponentModel.LicenseException)(Sub() colegiados.BarButtonItem4.PerformClick())
+        Assert.Equal("", colegiados.txtNumeroRegistro.Text)
+        Assert.Equal(escaneado, colegiados.txtFichero.Text)
         colegiados.Close()
     End Sub
 End Class

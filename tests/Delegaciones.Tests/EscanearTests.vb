@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text
 Imports Delegacionesv2
 Imports iTextSharp.text.pdf
 
@@ -15,31 +14,34 @@ Public Class EscanearTests
         Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), Environment.CurrentDirectory)
     End Sub
 
-    <Fact>
-    Public Sub El_contrato_escaneado_se_registra_y_su_recibo_lleva_el_numero()
+    ''' <summary>
+    ''' Opens the scanning window as Colegiados' "Escanear Contrato Firma Dig." does for lawyer 101,
+    ''' scans the feeder there and hands the window to enEl.
+    ''' </summary>
+    Private Sub Escanea(ByVal enEl As Action(Of Escanear))
         Entrar().BtnColegiados.PerformClick()
         Dim colegiados As FormContColegiados = My.Forms.FormContColegiados
         colegiados.Letrado.Text = "101"
-        Dim desde As Date = Date.Now.AddSeconds(-1)
-        Dim escaneado As String = Nothing, numero As String = Nothing, paginas As Integer
         ConDialogos(Sub() colegiados.BtnNuevoReg.PerformClick(),
                     Sub(f)
                         Dim esc As Escanear = CType(f, Escanear)
                         esc.TsbPDF.PerformClick()
-                        escaneado = esc.txtFichero.Text
-                        paginas = esc.PdfViewer1.PageCount
-                        ConDialogos(Sub() esc.tsbRegistrar.PerformClick())
-                        numero = esc.txtNumeroRegistro.Text
-                        ConDialogos(Sub() esc.tsbJustificante.PerformClick())
+                        enEl(esc)
                     End Sub)
+        colegiados.Close()
+    End Sub
+
+    <Fact>
+    Public Sub El_contrato_escaneado_se_ve_y_registrarlo_se_detiene_en_la_licencia_de_ABCpdf()
+        Dim escaneado As String = Nothing
+        Escanea(Sub(esc)
+                    escaneado = esc.txtFichero.Text
+                    Assert.Equal(2, esc.PdfViewer1.PageCount)
+                    Assert.Throws(Of ComponentModel.LicenseException)(Sub() esc.tsbRegistrar.PerformClick())
+                    Assert.Equal("", esc.txtNumeroRegistro.Text)
+                    Assert.Equal(escaneado, esc.txtFichero.Text)
+                End Sub)
 
         Assert.Equal(2, New PdfReader(escaneado).NumberOfPages)
-        Assert.Equal(2, paginas)
-        Assert.Equal("Contrato letrado - 101", Servidor("SELECT Resumen FROM REGES.dbo.RegistroEntradaFicha WHERE NumeroRegistro = @v", numero))
-        Dim recibo As FileInfo = New DirectoryInfo(Path.GetTempPath()).GetFiles("recibo*.pdf").
-            Where(Function(r) r.LastWriteTime >= desde).OrderBy(Function(r) r.LastWriteTime).Last()
-        Dim contenido As String = Encoding.ASCII.GetString(New PdfReader(recibo.FullName).GetPageContent(1))
-        Assert.Contains("(" & numero & ")", contenido)
-        colegiados.Close()
     End Sub
 End Class
