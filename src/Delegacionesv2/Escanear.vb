@@ -421,6 +421,7 @@ Public Class Escanear
         nombreFichero = sourceFile
 
         txtFechaRegistro.Text = Date.Now.ToString()
+        hora = CDate(txtFechaRegistro.Text).ToString("yyyyMMddHHmmss")
 
         Dim imagen() As Byte = IO.File.ReadAllBytes(nombreFichero)
 
@@ -511,6 +512,7 @@ Public Class Escanear
         nombreFichero = entrada
 
         txtFechaRegistro.Text = Date.Now.ToString()
+        hora = CDate(txtFechaRegistro.Text).ToString("yyyyMMddHHmmss")
 
         Dim imagen() As Byte = IO.File.ReadAllBytes(nombreFichero)
 

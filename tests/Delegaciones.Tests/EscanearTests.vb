@@ -31,6 +31,26 @@ Public Class EscanearTests
         colegiados.Close()
     End Sub
 
+    ''' <summary>
+    ''' A page drawn on a white sheet, as PNG: by dibujo, or by a document's own PrintPage (Mono
+    ''' prints only to CUPS printers, and with none here Print stops before the page).
+    ''' </summary>
+    Private Function Pagina(ByVal dibujo As Action(Of Drawing.Graphics)) As Byte()
+        Using hoja As New Drawing.Bitmap(850, 1100), png As New MemoryStream()
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(hoja)
+                g.Clear(Drawing.Color.White)
+                dibujo(g)
+            End Using
+            hoja.Save(png, Drawing.Imaging.ImageFormat.Png)
+            Return png.ToArray()
+        End Using
+    End Function
+
+    Private Function Pagina(ByVal doc As Drawing.Printing.PrintDocument) As Byte()
+        Return Pagina(Sub(g) GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                          Invoke(doc, {New Drawing.Printing.PrintPageEventArgs(g, Drawing.Rectangle.Empty, Drawing.Rectangle.Empty, Nothing)}))
+    End Function
+
     <Fact>
     Public Sub El_contrato_escaneado_se_ve_y_registrarlo_se_detiene_en_la_licencia_de_ABCpdf()
         Dim escaneado As String = Nothing
@@ -43,5 +63,28 @@ Public Class EscanearTests
                 End Sub)
 
         Assert.Equal(2, New PdfReader(escaneado).NumberOfPages)
+    End Sub
+
+    ''' <summary>
+    ''' Registered through Button1 ("Ver", hidden in the designer; Registrar stops at ABCpdf's
+    ''' refusal), the stamp that Sello offers to print bears the registration's date and time.
+    ''' </summary>
+    <Fact>
+    Public Sub El_sello_lleva_la_fecha_y_la_hora_del_registro()
+        Dim sello As Byte() = Nothing, esperado As Byte() = Nothing
+        Escanea(Sub(esc)
+                    esc.Button1.Visible = True
+                    esc.Button1.PerformClick()
+                    ConDialogos(Sub() esc.tsbSello.PerformClick(), Sub(d) sello = Pagina(esc.PrintDialog2.Document))
+                    Dim fecha As Date = CDate(esc.txtFechaRegistro.Text)
+                    esperado = Pagina(Sub(g)
+                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
+                                          g.DrawImage(Drawing.Image.FromFile("c:/delegaciones/escudo.png"), 475, 130)
+                                          g.DrawString(fecha.ToString("dd/MM/yyyy"), letra, Drawing.Brushes.Black, 495, 250)
+                                          g.DrawString(fecha.ToString("HH:mm:ss"), letra, Drawing.Brushes.Black, 625, 250)
+                                      End Sub)
+                End Sub)
+
+        Assert.Equal(esperado, sello)
     End Sub
 End Class
