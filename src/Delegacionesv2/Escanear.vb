@@ -277,6 +277,13 @@ Public Class Escanear
         End If
     End Sub
 
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim fuenteetiqueta As Drawing.Font = New Drawing.Font("Microsoft Sans Serif", 12)
+        e.Graphics.DrawString(txtNumeroRegistro.Text, fuenteetiqueta, Brushes.Black, 100, 100)
+        e.Graphics.DrawString(txtFechaRegistro.Text, fuenteetiqueta, Brushes.Black, 100, 125)
+        e.Graphics.DrawString(fichareg.Resumen, fuenteetiqueta, Brushes.Black, 100, 150)
+    End Sub
+
     Private Sub PrintDocument2_PrintPage_1(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         Dim imagen As Drawing.Image
         imagen = Drawing.Image.FromFile(getParametro("rutaescudo"))

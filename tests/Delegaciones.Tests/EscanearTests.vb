@@ -87,4 +87,28 @@ Public Class EscanearTests
 
         Assert.Equal(esperado, sello)
     End Sub
+
+    ''' <summary>
+    ''' The label that Etiqueta offers to print bears the register number (set as Registrar shows
+    ''' it, which stops at ABCpdf's refusal), the registration's date and time and the summary.
+    ''' </summary>
+    <Fact>
+    Public Sub La_etiqueta_lleva_el_numero_la_fecha_y_el_resumen_del_registro()
+        Dim etiqueta As Byte() = Nothing, esperado As Byte() = Nothing
+        Escanea(Sub(esc)
+                    esc.Button1.Visible = True
+                    esc.Button1.PerformClick()
+                    esc.txtNumeroRegistro.Text = "E-2026-000123"
+                    ConDialogos(Sub() esc.tsbEtiqueta.PerformClick(), Sub(d) etiqueta = Pagina(esc.PrintDialog1.Document))
+                    Dim fecha As String = esc.txtFechaRegistro.Text
+                    esperado = Pagina(Sub(g)
+                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
+                                          g.DrawString("E-2026-000123", letra, Drawing.Brushes.Black, 100, 100)
+                                          g.DrawString(fecha, letra, Drawing.Brushes.Black, 100, 125)
+                                          g.DrawString("Contrato letrado - 101", letra, Drawing.Brushes.Black, 100, 150)
+                                      End Sub)
+                End Sub)
+
+        Assert.Equal(esperado, etiqueta)
+    End Sub
 End Class
