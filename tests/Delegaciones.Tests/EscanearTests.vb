@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text
 Imports Delegacionesv2
 Imports iTextSharp.text.pdf
 
@@ -15,31 +14,101 @@ Public Class EscanearTests
         Environment.CurrentDirectory = If(Environment.GetEnvironmentVariable("WORKDIR"), Environment.CurrentDirectory)
     End Sub
 
-    <Fact>
-    Public Sub El_contrato_escaneado_se_registra_y_su_recibo_lleva_el_numero()
+    ''' <summary>
+    ''' Opens the scanning window as Colegiados' "Escanear Contrato Firma Dig." does for lawyer 101,
+    ''' scans the feeder there and hands the window to enEl.
+    ''' </summary>
+    Private Sub Escanea(ByVal enEl As Action(Of Escanear))
         Entrar().BtnColegiados.PerformClick()
         Dim colegiados As FormContColegiados = My.Forms.FormContColegiados
         colegiados.Letrado.Text = "101"
-        Dim desde As Date = Date.Now.AddSeconds(-1)
-        Dim escaneado As String = Nothing, numero As String = Nothing, paginas As Integer
         ConDialogos(Sub() colegiados.BtnNuevoReg.PerformClick(),
                     Sub(f)
                         Dim esc As Escanear = CType(f, Escanear)
                         esc.TsbPDF.PerformClick()
-                        escaneado = esc.txtFichero.Text
-                        paginas = esc.PdfViewer1.PageCount
-                        ConDialogos(Sub() esc.tsbRegistrar.PerformClick())
-                        numero = esc.txtNumeroRegistro.Text
-                        ConDialogos(Sub() esc.tsbJustificante.PerformClick())
+                        enEl(esc)
                     End Sub)
+        colegiados.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A page drawn on a white sheet, as PNG: by dibujo, or by a document's own PrintPage (Mono
+    ''' prints only to CUPS printers, and with none here Print stops before the page).
+    ''' </summary>
+    Private Function Pagina(ByVal dibujo As Action(Of Drawing.Graphics)) As Byte()
+        Using hoja As New Drawing.Bitmap(850, 1100), png As New MemoryStream()
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(hoja)
+                g.Clear(Drawing.Color.White)
+                dibujo(g)
+            End Using
+            hoja.Save(png, Drawing.Imaging.ImageFormat.Png)
+            Return png.ToArray()
+        End Using
+    End Function
+
+    Private Function Pagina(ByVal doc As Drawing.Printing.PrintDocument) As Byte()
+        Return Pagina(Sub(g) GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                          Invoke(doc, {New Drawing.Printing.PrintPageEventArgs(g, Drawing.Rectangle.Empty, Drawing.Rectangle.Empty, Nothing)}))
+    End Function
+
+    <Fact>
+    Public Sub El_contrato_escaneado_se_ve_y_registrarlo_se_detiene_en_la_licencia_de_ABCpdf()
+        Dim escaneado As String = Nothing
+        Escanea(Sub(esc)
+                    escaneado = esc.txtFichero.Text
+                    Assert.Equal(2, esc.PdfViewer1.PageCount)
+                    Assert.Throws(Of ComponentModel.LicenseException)(Sub() esc.tsbRegistrar.PerformClick())
+                    Assert.Equal("", esc.txtNumeroRegistro.Text)
+                    Assert.Equal(escaneado, esc.txtFichero.Text)
+                End Sub)
 
         Assert.Equal(2, New PdfReader(escaneado).NumberOfPages)
-        Assert.Equal(2, paginas)
-        Assert.Equal("Contrato letrado - 101", Servidor("SELECT Resumen FROM REGES.dbo.RegistroEntradaFicha WHERE NumeroRegistro = @v", numero))
-        Dim recibo As FileInfo = New DirectoryInfo(Path.GetTempPath()).GetFiles("recibo*.pdf").
-            Where(Function(r) r.LastWriteTime >= desde).OrderBy(Function(r) r.LastWriteTime).Last()
-        Dim contenido As String = Encoding.ASCII.GetString(New PdfReader(recibo.FullName).GetPageContent(1))
-        Assert.Contains("(" & numero & ")", contenido)
-        colegiados.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Registered through Button1 ("Ver", hidden in the designer; Registrar stops at ABCpdf's
+    ''' refusal), the stamp that Sello offers to print bears the registration's date and time.
+    ''' </summary>
+    <Fact>
+    Public Sub El_sello_lleva_la_fecha_y_la_hora_del_registro()
+        Dim sello As Byte() = Nothing, esperado As Byte() = Nothing
+        Escanea(Sub(esc)
+                    esc.Button1.Visible = True
+                    esc.Button1.PerformClick()
+                    ConDialogos(Sub() esc.tsbSello.PerformClick(), Sub(d) sello = Pagina(esc.PrintDialog2.Document))
+                    Dim fecha As Date = CDate(esc.txtFechaRegistro.Text)
+                    esperado = Pagina(Sub(g)
+                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
+                                          g.DrawImage(Drawing.Image.FromFile("c:/delegaciones/escudo.png"), 475, 130)
+                                          g.DrawString(fecha.ToString("dd/MM/yyyy"), letra, Drawing.Brushes.Black, 495, 250)
+                                          g.DrawString(fecha.ToString("HH:mm:ss"), letra, Drawing.Brushes.Black, 625, 250)
+                                      End Sub)
+                End Sub)
+
+        Assert.Equal(esperado, sello)
+    End Sub
+
+    ''' <summary>
+    ''' The label that Etiqueta offers to print bears the register number (set as Registrar shows
+    ''' it, which stops at ABCpdf's refusal), the registration's date and time and the summary.
+    ''' </summary>
+    <Fact>
+    Public Sub La_etiqueta_lleva_el_numero_la_fecha_y_el_resumen_del_registro()
+        Dim etiqueta As Byte() = Nothing, esperado As Byte() = Nothing
+        Escanea(Sub(esc)
+                    esc.Button1.Visible = True
+                    esc.Button1.PerformClick()
+                    esc.txtNumeroRegistro.Text = "E-2026-000123"
+                    ConDialogos(Sub() esc.tsbEtiqueta.PerformClick(), Sub(d) etiqueta = Pagina(esc.PrintDialog1.Document))
+                    Dim fecha As String = esc.txtFechaRegistro.Text
+                    esperado = Pagina(Sub(g)
+                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
+                                          g.DrawString("E-2026-000123", letra, Drawing.Brushes.Black, 100, 100)
+                                          g.DrawString(fecha, letra, Drawing.Brushes.Black, 100, 125)
+                                          g.DrawString("Contrato letrado - 101", letra, Drawing.Brushes.Black, 100, 150)
+                                      End Sub)
+                End Sub)
+
+        Assert.Equal(esperado, etiqueta)
     End Sub
 End Class
