@@ -1,7 +1,8 @@
 ' Stand-in for System.Data.OleDb.OleDbConnection with the Jet 4.0 provider (the VB part's local
 ' Access database): the work is done by SQLite through Mono.Data.Sqlite. "Data Source" names the
 ' file (backslashes become slashes, a relative path is relative to the working folder); a file
-' that does not exist is created from the schema script Delegaciones.sql (embedded resource).
+' that does not exist is created from the schema script Delegaciones.sql (embedded resource), its
+' text columns comparing case-insensitively as Jet's do.
 ' Other providers (SQLOLEDB) are not served.
 Namespace Global.System.Data.OleDb
 
@@ -69,7 +70,7 @@ Namespace Global.System.Data.OleDb
             mSqlite.ConnectionString = "Data Source=" & file & ";Version=3"
             mSqlite.Open()
             If nueva Then
-                Using s As New Global.System.IO.StreamReader(GetType(OleDbConnection).Assembly.GetManifestResourceStream("Delegaciones.sql")), cmd As New Global.Mono.Data.Sqlite.SqliteCommand(s.ReadToEnd(), mSqlite)
+                Using s As New Global.System.IO.StreamReader(GetType(OleDbConnection).Assembly.GetManifestResourceStream("Delegaciones.sql")), cmd As New Global.Mono.Data.Sqlite.SqliteCommand(Global.System.Text.RegularExpressions.Regex.Replace(s.ReadToEnd(), "varchar\(\d+\)|\btext(?=,)", "$0 COLLATE NOCASE"), mSqlite)
                     cmd.ExecuteNonQuery()
                 End Using
             End If

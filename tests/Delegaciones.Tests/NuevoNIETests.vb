@@ -149,6 +149,8 @@ Public Class NuevoNIETests
         Assert.All(nombres, Sub(n) Assert.Contains("ARCOS", n))
         Assert.Equal("101", nie.Tribunal.Text)
         Assert.Equal("JUZGADO DE INSTRUCCION 1 ARCOS", nie.Texttribu.Text)
+        nie.Tribunal.Text = "v90"
+        Assert.Equal("COMISARIA DE POLICIA ALGECIRAS", nie.Texttribu.Text)
         nie.Close()
     End Sub
 End Class
