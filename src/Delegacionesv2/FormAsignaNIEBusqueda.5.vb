@@ -83,7 +83,7 @@ Partial Public Class FormAsignaNIEBusqueda
                 End Try
 
                 Try
-                    If Me.txtdomicilio.Text <> datos.Tables(0).Rows(0)("NOMBREVIA") Then
+                    If Me.txtdomicilio.Text <> datos.Tables(0).Rows(0)("NOMBREVIA") & "" Then
 
                         modificados = modificados + " NOMBREVIA='" + Me.txtdomicilio.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
@@ -94,7 +94,7 @@ Partial Public Class FormAsignaNIEBusqueda
                     cambiadir = "S"
                 End Try
                 Try
-                    If Me.TXTnumcalle.Text <> datos.Tables(0).Rows(0)("NUMEROCALLE") Then
+                    If Me.TXTnumcalle.Text <> datos.Tables(0).Rows(0)("NUMEROCALLE") & "" Then
                         modificados = modificados + " NUMEROCALLE='" + Me.TXTnumcalle.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
@@ -104,7 +104,7 @@ Partial Public Class FormAsignaNIEBusqueda
                     cambiadir = "S"
                 End Try
                 Try
-                    If Me.TXTLetra.Text <> datos.Tables(0).Rows(0)("LETRA") Then
+                    If Me.TXTLetra.Text <> datos.Tables(0).Rows(0)("LETRA") & "" Then
                         modificados = modificados + " LETRA='" + Me.TXTLetra.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
@@ -114,7 +114,7 @@ Partial Public Class FormAsignaNIEBusqueda
                     cambiadir = "S"
                 End Try
                 Try
-                    If Me.TXTEscalera.Text <> datos.Tables(0).Rows(0)("ESCALERA") Then
+                    If Me.TXTEscalera.Text <> datos.Tables(0).Rows(0)("ESCALERA") & "" Then
                         modificados = modificados + " ESCALERA='" + Me.TXTEscalera.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
@@ -123,7 +123,7 @@ Partial Public Class FormAsignaNIEBusqueda
                     cambiadir = "S"
                 End Try
                 Try
-                    If Me.TXTPiso.Text <> datos.Tables(0).Rows(0)("PISO") Then
+                    If Me.TXTPiso.Text <> datos.Tables(0).Rows(0)("PISO") & "" Then
                         modificados = modificados + " PISO='" + Me.TXTPiso.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
@@ -133,7 +133,7 @@ Partial Public Class FormAsignaNIEBusqueda
 
                 End Try
                 Try
-                    If Me.TXTPuerta.Text <> datos.Tables(0).Rows(0)("PUERTA") Then
+                    If Me.TXTPuerta.Text <> datos.Tables(0).Rows(0)("PUERTA") & "" Then
                         modificados = modificados + " PUERTA='" + Me.TXTPuerta.Text.Trim.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
@@ -143,7 +143,7 @@ Partial Public Class FormAsignaNIEBusqueda
 
                 End Try
                 Try
-                    If Me.TXTOtros.Text <> datos.Tables(0).Rows(0)("OTROS") Then
+                    If Me.TXTOtros.Text <> datos.Tables(0).Rows(0)("OTROS") & "" Then
                         modificados = modificados + " OTROS='" + Me.TXTOtros.Text.Replace("'", "''") + "',"
                         cambiadir = "S"
                     End If
