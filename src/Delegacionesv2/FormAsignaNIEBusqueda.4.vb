@@ -76,8 +76,8 @@ Partial Public Class FormAsignaNIEBusqueda
 
             CLIENTE.ClientCertificates.Add(certs)
             ' From here on, the first row of the first table is assumed to exist. Reads outside a
-            ' Try, such as DEFENDIDOAPE1, FECHA, AUTORIZACION and MENOR, throw on a missing row or
-            ' a null value and stop the rest of the load.
+            ' Try throw on a missing row or a null FECHA and stop the rest of the load; a null
+            ' name, AUTORIZACION or MENOR reads as empty.
             datos = CLIENTE.datosfasigna(Numeroant.Text)
             Try
                 ' Districts that come in pairs share one list. The selected index follows the
@@ -229,12 +229,12 @@ Partial Public Class FormAsignaNIEBusqueda
 
 
             Try
-                RadioGroup1.EditValue = datos.Tables(0).Rows(0)("CIVILPENAL")
+                RadioGroup1.EditValue = datos.Tables(0).Rows(0)("CIVILPENAL") & ""
             Catch ex As Exception
 
             End Try
 
-            Txtape1.Text = datos.Tables(0).Rows(0)("DEFENDIDOAPE1")
+            Txtape1.Text = datos.Tables(0).Rows(0)("DEFENDIDOAPE1") & ""
             Try
                 txtape2.Text = datos.Tables(0).Rows(0)("DEFENDIDOAPE2")
 
@@ -254,9 +254,9 @@ Partial Public Class FormAsignaNIEBusqueda
             Catch ex As Exception
             End Try
 
-            txtnombre1.Text = datos.Tables(0).Rows(0)("DEFENDIDONOMBRE1")
+            txtnombre1.Text = datos.Tables(0).Rows(0)("DEFENDIDONOMBRE1") & ""
 
-            lblnombre.Text = datos.Tables(0).Rows(0)("DEFENDIDO")
+            lblnombre.Text = datos.Tables(0).Rows(0)("DEFENDIDO") & ""
 
             txtRegistro.Text = datos.Tables(0).Rows(0)("REGISTRO")
             txtfecha.Text = datos.Tables(0).Rows(0)("FECHA")
@@ -503,7 +503,7 @@ Partial Public Class FormAsignaNIEBusqueda
             Catch ex As Exception
                 niso.Text = ""
             End Try
-            If datos.Tables(0).Rows(0)("AUTORIZACION") = "S" Then
+            If datos.Tables(0).Rows(0)("AUTORIZACION") & "" = "S" Then
                 Checkaut.Checked = True
             Else
                 Checkaut.Checked = False
@@ -595,7 +595,7 @@ Partial Public Class FormAsignaNIEBusqueda
             End Try
 
 
-            If datos.Tables(0).Rows(0)("MENOR") = "S" Then
+            If datos.Tables(0).Rows(0)("MENOR") & "" = "S" Then
                 Checkmenor.Checked = True
             Else
                 Checkmenor.Checked = False

@@ -49,7 +49,7 @@ Partial Public Class FormAsignaNIEBusqueda
             Else
                 autost = "N"
             End If
-            If autost <> datos.Tables(0).Rows(0)("AUTORIZACION") Then
+            If autost <> datos.Tables(0).Rows(0)("AUTORIZACION") & "" Then
                 modificados = modificados + " AUTORIZACION='" + autost + "',"
             End If
             Try
@@ -59,13 +59,13 @@ Partial Public Class FormAsignaNIEBusqueda
             Catch ex As Exception
 
             End Try
-            If Me.combotipodoc.SelectedText <> datos.Tables(0).Rows(0)("DEFENDIDOTIPODOC") Then
+            If Me.combotipodoc.SelectedText <> datos.Tables(0).Rows(0)("DEFENDIDOTIPODOC") & "" Then
                 modificados = modificados & " DEFENDIDOTIPODOC='" & TextoSql(combotipodoc.SelectedValue) & "',"
             End If
-            If Me.txtcif.Text <> datos.Tables(0).Rows(0)("DEFENDIDONIF") Then
+            If Me.txtcif.Text <> datos.Tables(0).Rows(0)("DEFENDIDONIF") & "" Then
                 modificados = modificados + " DEFENDIDONIF='" + Me.txtcif.Text.Replace("'", "''") + "',"
             End If
-            If Me.RadioGroup3.EditValue <> datos.Tables(0).Rows(0)("SEXO") Then
+            If Me.RadioGroup3.EditValue <> datos.Tables(0).Rows(0)("SEXO") & "" Then
                 modificados = modificados & " sexo='" & TextoSql(Me.RadioGroup3.EditValue) & "',"
             End If
             Try
@@ -253,13 +253,13 @@ Partial Public Class FormAsignaNIEBusqueda
             Catch ex As Exception
                 modificados = modificados & " PRESTACIONESTIPO='" & TextoSql(Me.ComboPrestaciones.SelectedValue) & "',"
             End Try
-            If Me.Tribunal.Text <> datos.Tables(0).Rows(0)("TRIBUNAL") Then
+            If Me.Tribunal.Text <> datos.Tables(0).Rows(0)("TRIBUNAL") & "" Then
                 modificados = modificados + " TRIBUNAL='" + Me.Tribunal.Text.Replace("'", "''") + "',"
             End If
-            If Me.materiac.SelectedValue <> datos.Tables(0).Rows(0)("MATERIA") Then
+            If Me.materiac.SelectedValue <> datos.Tables(0).Rows(0)("MATERIA") & "" Then
                 modificados = modificados & " MATERIA='" & TextoSql(Me.materiac.SelectedValue) & "',"
             End If
-            If Me.RadioGroup1.EditValue <> datos.Tables(0).Rows(0)("CIVILPENAL") Then
+            If Me.RadioGroup1.EditValue <> datos.Tables(0).Rows(0)("CIVILPENAL") & "" Then
                 modificados = modificados & " CIVILPENAL='" & TextoSql(Me.RadioGroup1.EditValue) & "',"
             End If
             Dim autosst As String

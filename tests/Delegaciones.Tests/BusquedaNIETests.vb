@@ -48,6 +48,19 @@ Public Class BusquedaNIETests
     End Sub
 
     <Fact>
+    Public Sub El_NIE_reservado_sin_datos_se_abre_y_se_completa()
+        Dim avisos As New List(Of Form)
+        Abrir("03260000003", Sub(nie)
+                                 nie.Txtape1.Text = "SOTO"
+                                 nie.Txtape1.Modified = True
+                                 avisos = ConDialogos(Sub() nie.BtnNuevoReg.PerformClick())
+                             End Sub)
+
+        Assert.Equal("Registro Actualizado", Mensaje(Assert.Single(avisos)))
+        Assert.Equal("SOTO", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", "03260000003"))
+    End Sub
+
+    <Fact>
     Public Sub Un_documento_del_NIE_se_descarga_del_colegio()
         Dim fichero As String = "c:\delegaciones\tmp1.pdf"
         File.Delete(fichero)
