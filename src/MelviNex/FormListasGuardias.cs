@@ -75,6 +75,8 @@ namespace MelviNex
                     });
                 }
             }
+            idguardias = "";
+            gridControlAsis.DataSource = null;
             try
             {
                 lblcolidcabecera.Text = dsBuscaGuardias.Tables[0].Rows[0]["idGuardiasCabecera"].ToString();

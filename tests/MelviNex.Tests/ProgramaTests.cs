@@ -439,6 +439,16 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void UnMesSinGuardiasNoMuestraNiRecibeAsistencias()
+        {
+            Form f = Guardias("Listas de guardias", "9", 12);
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 0;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Null(Control<GridControl>(f, "gridControlAsis").DataSource);
+            Assert.Empty(ConDialogos(() => Control<SimpleButton>(f, "simpleButton2").PerformClick()));
+        }
+
+        [Fact]
         public void UnaAsistenciaSinLugarNoSeGuarda()
         {
             Form f = Guardias("Listas de guardias", "9", 12);
