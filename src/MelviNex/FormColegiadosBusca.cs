@@ -187,13 +187,14 @@ namespace MelviNex
                     checkEditejer.Checked = false;
                     checkEditRes.Checked = false;
                     labelControlBAJA.Visible = false;
+                    gridControlListas.DataSource = null;
+                    gridControlTurno.DataSource = null;
 
                     // The code is an int, so only digits reach the WHERE clause. Both town lookups
                     // are LEFT JOINs, so a missing match just leaves the town null.
                     string sql = "SELECT        FABOGADO.CODIGO, FABOGADO.NOMBRE, FABOGADO.DOMICILIO, FABOGADO.CPOSTAL, FABOGADO.POBLACION, FABOGADO.TELEFONO, FABOGADO.TELEFONO2, FABOGADO.BUFETE, FABOGADO.POBLACIONB,  FABOGADO.TELEFONOBU, FABOGADO.TELEFONOBU2, FABOGADO.MOVILBU, FABOGADO.FAXBUFETE, FABOGADO.EJERCIENTE, FABOGADO.MOTIVOBAJA, FABOGADO.SEXO, FABOGADO.ESTADOCIVI,  FABOGADO.RESIDENTE, FABOGADO.EMAIL, FABOGADO.FOTO, FABOGADO.NOMBRE1, FABOGADO.APE1, FABOGADO.APE2, FABOGADO.TELEFONOMOVIL, FABOGADO.EmailBufete, FABOGADO.TIPOVIA,  FABOGADO.NUMEROCALLE, FABOGADO.LETRA, FABOGADO.ESCALERA, FABOGADO.PISO, FABOGADO.PUERTA, FABOGADO.OTROS, FABOGADO.PROVINCIAINE, FABOGADO.MUNICIPIOINE,  FABOGADO.BUFETEVIA,  FMPPOB.POB_DES AS POBDIRECC, FMPPOBUFETE.POB_DES AS POBBUFETE FROM FABOGADO LEFT JOIN FMPPOB ON FABOGADO.CPOSTAL = FMPPOB.POB_COD LEFT JOIN FMPPOB AS FMPPOBUFETE ON FABOGADO.POBLACIONB = FMPPOBUFETE.POB_COD WHERE CODIGO = " + codigo;
                     DataSet datos = conexion.CreateDataSet(sql);
-                    // With no matching row, the fields cleared above stay empty and the two grids
-                    // keep the previous member's data.
+                    // With no matching row, the fields and the two grids cleared above stay empty.
                     if (datos.Tables[0].Rows.Count > 0)
                     {
                         // Only the first row is used if the query returns several.

@@ -712,6 +712,7 @@ namespace MelviNex.Tests
             Control<TextEdit>(f, "TextBusCol").Text = "999";
             Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
             Assert.Equal("", Control<TextEdit>(f, "textEditNomComp").Text);
+            Assert.Null(Control<GridControl>(f, "gridControlTurno").DataSource);
         }
 
         [Fact]
