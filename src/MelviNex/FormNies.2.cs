@@ -662,6 +662,7 @@ namespace MelviNex
 				{
 					// This search shows NUMERO in TextNumero, not REGISTRO.
 					claveunica = clave;
+					poneracero();
 					TextNumero.Text = j.Tables[0].Rows[0]["NUMERO"].ToString();
 					TextNumero.Refresh();
 					carga(j.Tables[0].Rows[0]["NUMERO"].ToString());

@@ -556,6 +556,24 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void UnNieBuscadoPorElDefendidoNoConservaElLetradoDelAnterior()
+        {
+            Form alta = Abre("Alta de NIE");
+            Rellena(alta);
+            Control<TextEdit>(alta, "TextLetrado").Text = "";
+            Control<CheckEdit>(alta, "CheckAUto").Checked = true;
+            ConDialogos(() => Control<SimpleButton>(alta, "BtnNienuevo").PerformClick());
+            Form f = Consulta("03260000001");
+            ConDialogos(() => Control<SimpleButton>(f, "Btndefen").PerformClick(), d =>
+            {
+                Control<TextEdit>(d, "textbusca").Text = "MARTIN, LUIS";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+            });
+            Assert.Equal(Control<TextEdit>(alta, "TextNIE").Text, Control<TextEdit>(f, "TextNIE").Text);
+            Assert.Equal("", Control<TextEdit>(f, "TextLetrado").Text);
+        }
+
+        [Fact]
         public void UnNieSeBuscaPorSuFecha()
         {
             Form f = Abre("Consulta de NIE");
