@@ -109,6 +109,7 @@ Partial Public Class FormAsignaNIE
                 DirCN = ComboTipovia.SelectedValue
                 X1.TIPOVIA = LblTipoVia.Text.ToUpper.Trim
                 X1.NOMBREVIA = txtdomicilio.Text.ToUpper.Trim
+                X1.LETRA = TXTLetra.Text.ToUpper.Trim
                 DirCN = DirCN & " " & txtdomicilio.Text.ToUpper.Trim
                 If Not String.IsNullOrEmpty(TXTnumcalle.Text) Then DirCN = DirCN & " Nº " & SoloNumeros(TXTnumcalle.Text) : X1.NUMEROCALLE = SoloNumeros(TXTnumcalle.Text)
                 If Not String.IsNullOrEmpty(TXTEscalera.Text) Then DirCN = DirCN & " ESC " & SoloNumeros(TXTEscalera.Text) : X1.ESCALERA = SoloNumeros(TXTEscalera.Text)

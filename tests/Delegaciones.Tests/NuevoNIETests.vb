@@ -25,6 +25,7 @@ Public Class NuevoNIETests
         Dim nie As FormAsignaNIE = NuevoNIE()
         nie.ComboTipovia.SelectedValue = "CL"
         nie.txtdomicilio.Text = "REAL"
+        nie.TXTLetra.Text = "b"
         nie.LblCodigoINE.Text = "11"
         nie.txtpobla.Text = "ALGECIRAS"
         For Each ape2 As String In {"RUIZ", ""}
@@ -38,6 +39,7 @@ Public Class NuevoNIETests
         Assert.Matches("^03[0-9]{9}$", registro)
         Assert.Equal("MORA", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("CL REAL", Servidor("SELECT DEFENDIDOD FROM FASIGNA WHERE REGISTRO = @v", registro))
+        Assert.Equal("B", Servidor("SELECT LETRA FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("11", Servidor("SELECT PROVINCIAINE FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("ALGECIRAS", Servidor("SELECT DEFENDIDOP FROM FASIGNA WHERE REGISTRO = @v", registro))
         Assert.Equal("MORA, LUIS", Servidor("SELECT DEFENDIDO FROM FASIGNA WHERE REGISTRO = @v", registro))
