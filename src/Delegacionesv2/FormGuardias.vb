@@ -213,8 +213,9 @@ Public Class FormGuardias
         DataGridView2.DataSource = dsaist.Tables(0)
         DataGridView2.Columns.Item("FASISTENCLAVEUNICA").Visible = False
         DataGridView2.Columns.Item("PDF").Visible = False
-        ' An empty result has no current row, so stop before reading one.
+        ' An empty result has no current row, so clear the previous detail and stop before reading one.
         If DataGridView2.CurrentRow Is Nothing Then
+            DataGridView1.DataSource = Nothing
             Exit Sub
         End If
         Dim vId As Integer

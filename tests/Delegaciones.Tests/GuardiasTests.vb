@@ -23,6 +23,11 @@ Public Class GuardiasTests
 
         Assert.Equal(3, guardias.DataGridView2.Rows.Count)
         Assert.False(guardias.DataGridView1.Columns("claveunica").Visible)
+        guardias.DateTimedesde.Value = New Date(2020, 1, 1)
+        guardias.DateTimehasta.Value = New Date(2020, 1, 31)
+        guardias.Histo.PerformClick()
+        Assert.Equal(0, guardias.DataGridView2.Rows.Count)
+        Assert.Empty(guardias.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow))
         guardias.Close()
     End Sub
 
