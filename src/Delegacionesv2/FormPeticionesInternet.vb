@@ -139,8 +139,8 @@ Public Class FormPeticionesInternet
             End Try
             Try
 
-                petiones.AUTORIZACION = DataGridView2.CurrentRow.Cells("AUTORIZACION").Value = "S"
-                If DataGridView2.CurrentRow.Cells("AUTORIZACION").Value = "S" Then Checkaut.Checked = True Else Checkaut.Checked = False
+                petiones.AUTORIZACION = DataGridView2.CurrentRow.Cells("AUTORIZACION").Value & "" = "S"
+                If DataGridView2.CurrentRow.Cells("AUTORIZACION").Value & "" = "S" Then Checkaut.Checked = True Else Checkaut.Checked = False
             Catch ex As Exception
 
             End Try
@@ -315,7 +315,7 @@ Public Class FormPeticionesInternet
 
                 End Try
             Else
-                If DataGridView2.CurrentRow.Cells("AUTORIZACION").Value = "S" Then Checkaut.Checked = True
+                If DataGridView2.CurrentRow.Cells("AUTORIZACION").Value & "" = "S" Then Checkaut.Checked = True
             End If
             Try
                 naciniso.SelectedValue = DataGridView2.CurrentRow.Cells("NACIONALIDAD").Value

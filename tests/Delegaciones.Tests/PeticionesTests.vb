@@ -73,11 +73,16 @@ Public Class PeticionesTests
 
     <Fact>
     Public Sub Aplicar_sin_cambios_no_envia_nada_ni_lo_de_la_peticion_anterior()
+        Entrar()
+        ' Request 2 with no authorisation recorded: the rest of its row still loads.
+        Servidor("UPDATE CABOGADOS.dbo.FPETICIONNIESINTERNET SET AUTORIZACION = NULL WHERE CLAVEUNICA = @v", 2)
         Dim peticiones As FormPeticionesInternet = Peticion(1)
         peticiones.txtnig.Text = "1100443P20260000123"
         Elegir(peticiones, 2)
 
         Assert.Equal("_____,__/____", peticiones.txtautos.Text)
+        Assert.Equal(1, peticiones.sexo.SelectedIndex)
+        Assert.False(peticiones.Checkaut.Checked)
         Assert.Empty(ConDialogos(Sub() peticiones.Aplicar.PerformClick()))
         peticiones.Close()
     End Sub
