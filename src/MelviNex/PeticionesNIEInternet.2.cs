@@ -54,6 +54,7 @@ namespace MelviNex
                     }
 
                 }
+                else return;
             }
 
 

@@ -290,6 +290,8 @@ namespace MelviNex.Tests
             int sms = Mensajes("SMS").Rows.Count;
             // Request 1's assistance has no NIE yet: the approval makes the next case itself.
             int ultimo = Convert.ToInt32(new ConnAbog().CreateDataSet("SELECT MAX(NUMERO) FROM CABOGADOS3.dbo.FASIGNA").Tables[0].Rows[0][0]);
+            // Cancelar on the matter approves nothing.
+            Assert.IsType<FormCivilPenal>(Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d => d.DialogResult = d is FormCivilPenal ? DialogResult.Cancel : DialogResult.Yes)));
             List<Form> dialogos = ConDialogos(() => Control<SimpleButton>(f, "BtnAprobar").PerformClick(), d =>
             {
                 if (d is FormCivilPenal civilPenal) civilPenal.RadioMareria.SelectedIndex = 1;
