@@ -56,6 +56,7 @@ Public Class GuardiasTests
                     End Sub)
 
         Assert.Equal("D", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 3))
+        Assert.DoesNotContain(CType(guardias.DataGridView2.DataSource, DataTable).DefaultView.Cast(Of DataRowView)(), Function(r) CInt(r("CLAVEUNICA")) = 3)
         Assert.Contains("FUERA DE GUARDIA", CStr(Servidor("SELECT TEXTO FROM CABOGADOS.dbo.MENSAJESSALIDA WHERE DESTINO = 'pruiz@example.org' AND TEXTO LIKE 'Asistencia ' + CAST(@v AS varchar(10)) + '%'", 3)))
         guardias.Close()
     End Sub
