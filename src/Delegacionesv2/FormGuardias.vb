@@ -96,6 +96,7 @@ Public Class FormGuardias
                 ' The row is removed only on an "OK" reply, so any other reply leaves it on screen
                 ' to try again.
                 CType(Me.DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
+                DataGridView2_SelectionChanged(DataGridView2, EventArgs.Empty)
             Else
                 MsgBox("ERROR")
             End If
@@ -180,6 +181,7 @@ Public Class FormGuardias
                         Dim s As String = servicio.deniegaGuardias(claveunica, partidot, DataGridView2.CurrentRow.Cells("LETRADO").Value)
                         If s = "OK" Then
                             CType(Me.DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
+                            DataGridView2_SelectionChanged(DataGridView2, EventArgs.Empty)
                         Else
                             MsgBox("ERROR")
                         End If

@@ -443,6 +443,7 @@ Public Class FormPeticionesInternet
                         ' The row leaves the list only if the call, load and print all finished
                         ' without an exception.
                         CType(DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
+                        DataGridView2_SelectionChanged(DataGridView2, EventArgs.Empty)
                     Catch ex As Exception
                         MsgBox(ex.ToString)
                     End Try
@@ -509,6 +510,7 @@ Public Class FormPeticionesInternet
                     ' not throw.
                     Dim objeto2 As Byte() = servicio.BAJAdpeticiones(fasActual, causadenega, Letrado.Text, dnipersonal.Text)
                     CType(DataGridView2.CurrentRow.DataBoundItem, DataRowView).Delete()
+                    DataGridView2_SelectionChanged(DataGridView2, EventArgs.Empty)
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try

@@ -33,6 +33,8 @@ Public Class GuardiasTests
 
     <Fact>
     Public Sub Aprobar_la_asistencia_la_quita_de_las_pendientes()
+        Entrar()
+        Servidor("INSERT INTO CABOGADOS.dbo.FASISTENCIASINTERNETDETALLE (FASISTENCIASINTERNET, APELLIDO1) VALUES (@v, 'LOPEZ')", 3)
         Dim guardias As FormGuardias = Asistencia(1)
         Dim filas As Integer = guardias.DataGridView2.Rows.Count
 
@@ -42,6 +44,9 @@ Public Class GuardiasTests
         Assert.Equal("A", Servidor("SELECT APROBADODENEGADO FROM CABOGADOS.dbo.FASISTENCIASINTERNET WHERE CLAVEUNICA = @v", 1))
         Assert.Equal(filas - 1, guardias.DataGridView2.Rows.Count)
         Assert.DoesNotContain(guardias.DataGridView2.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("CLAVEUNICA").Value) = 1)
+        ' The detail is that of the assistance now current (2, nobody), not of 3.
+        Assert.Equal(2, CInt(guardias.DataGridView2.CurrentRow.Cells("CLAVEUNICA").Value))
+        Assert.Empty(guardias.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow))
         guardias.Close()
     End Sub
 

@@ -43,6 +43,8 @@ Public Class PeticionesTests
         Assert.Equal("P+5", Colegio("(SELECT MATERIA FROM CABOGADOS3.dbo.FASIGNA F WHERE F.REGISTRO = FPETICIONNIESINTERNET.REGISTRO)", 3))
         Assert.True(peticiones.Visor1.PdfViewer1.PageCount > 0)
         Assert.Equal(antes.Where(Function(c) c <> 3), Claves(peticiones))
+        ' The boxes show the request now current (4), not another one (5, under Mono).
+        Assert.Equal(CStr(peticiones.DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value), peticiones.Txtape1.Text)
         peticiones.Close()
     End Sub
 
