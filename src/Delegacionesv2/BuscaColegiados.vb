@@ -28,7 +28,7 @@ Public Class BuscaColegiados
 
         If dsbusquedacoelgido.Tables(0).Rows.Count > 0 Then
             ' One match fills the caller and closes without showing the grid. Several matches go
-            ' to the grid, and none leaves the form open.
+            ' to the grid, and none leaves the form open with the list emptied.
             If dsbusquedacoelgido.Tables(0).Rows.Count = 1 Then
                 FormContColegiados.Parent = Parent
                 FormContColegiados.Letrado.Text = CStr(dsbusquedacoelgido.Tables(0).Rows(0).Item("codigo"))
@@ -45,6 +45,8 @@ Public Class BuscaColegiados
                 DataGridView1.DataSource = dsbusquedacoelgido.Tables(0)
 
             End If
+        Else
+            DataGridView1.DataSource = dsbusquedacoelgido.Tables(0)
         End If
     End Sub
 

@@ -35,6 +35,19 @@ Public Class ColegiadosTests
     End Sub
 
     <Fact>
+    Public Sub Una_busqueda_sin_coincidencias_vacia_la_lista()
+        Dim filas As Integer = -1
+        Buscar("", Sub(tabla)
+                       Dim busca As BuscaColegiados = CType(tabla.FindForm(), BuscaColegiados)
+                       busca.TextBox1.Text = "NADIE"
+                       busca.BtnNuevoReg.PerformClick()
+                       filas = tabla.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)
+                   End Sub).Close()
+
+        Assert.Equal(0, filas)
+    End Sub
+
+    <Fact>
     Public Sub Un_solo_letrado_pasa_sin_lista()
         Dim colegiados As FormContColegiados = Buscar("RUIZ")
 
