@@ -311,13 +311,13 @@ Public Class Escanear
     End Sub
 
     ''' <summary>
-    ''' Either answer empties the viewer. Only Yes also clears the path and disables the buttons.
+    ''' Yes empties the viewer, clears the path and disables the buttons; No shows the file again.
     ''' </summary>
     Private Sub btnQuitar_Click_1(sender As Object, e As EventArgs) Handles btnQuitar.Click
         If MsgBox("¿Desea descartar el fichero que acaba de escanear?", MsgBoxStyle.Question + vbYesNo) = MsgBoxResult.Yes Then
             PdfViewer1.LoadDocument("c:\Delegaciones\datos\blank.pdf")
             quitarFichero()
-        Else : PdfViewer1.LoadDocument("c:\Delegaciones\datos\blank.pdf")
+        Else : PdfViewer1.LoadDocument(txtFichero.Text)
             Exit Sub
         End If
     End Sub

@@ -57,6 +57,9 @@ Public Class EscanearTests
         Escanea(Sub(esc)
                     escaneado = esc.txtFichero.Text
                     Assert.Equal(2, esc.PdfViewer1.PageCount)
+                    ' Quitar answered No keeps the scan, and shows it.
+                    ConDialogos(Sub() esc.btnQuitar.PerformClick(), Sub(d) d.DialogResult = DialogResult.No)
+                    Assert.Equal(2, esc.PdfViewer1.PageCount)
                     Assert.Throws(Of ComponentModel.LicenseException)(Sub() esc.tsbRegistrar.PerformClick())
                     Assert.Equal("", esc.txtNumeroRegistro.Text)
                     Assert.Equal(escaneado, esc.txtFichero.Text)
