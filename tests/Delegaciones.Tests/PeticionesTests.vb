@@ -45,6 +45,11 @@ Public Class PeticionesTests
         Assert.Equal(antes.Where(Function(c) c <> 3), Claves(peticiones))
         ' The boxes show the request now current (4), not another one (5, under Mono).
         Assert.Equal(CStr(peticiones.DataGridView2.CurrentRow.Cells("DEFENDIDOAPE1").Value), peticiones.Txtape1.Text)
+        ' Request 5's assistance was given NIE 03260000003: approving it fills that case in, as MelviNex does.
+        Elegir(peticiones, 5)
+        ConDialogos(Sub() peticiones.Aprobar.PerformClick(), AddressOf Responder)
+        Assert.Equal("03260000003", Colegio("REGISTRO", 5))
+        Assert.Equal("MORA", Servidor("SELECT DEFENDIDOAPE1 FROM FASIGNA WHERE REGISTRO = @v", "03260000003"))
         peticiones.Close()
     End Sub
 

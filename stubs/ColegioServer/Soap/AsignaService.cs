@@ -28,7 +28,7 @@ public class AsignaService
     [return: XmlElement("ficheropdfResult", DataType = "base64Binary")]
     public byte[] ficheropdf(string fileName) => SoapData.LoadFile(fileName);
 
-    /// <summary>Approves request CLAVEUNICA: its case gets a NIE (a new one, or the one it had) and the NIE's PDF is answered.
+    /// <summary>Approves request CLAVEUNICA: its case gets a NIE (a new one, the one reserved for its assistance, or the one it had) and the NIE's PDF is answered.
     /// Approving an approved request again passes its data on to its case again.</summary>
     [OperationContract(Action = Ns + "/ALTAdpeticiones")]
     [return: XmlElement("ALTAdpeticionesResult", DataType = "base64Binary")]
@@ -38,24 +38,30 @@ public class AsignaService
             ?? throw new ArgumentException("No existe la petición " + CLAVEUNICA);
         string nie = Convert.ToString(p["REGISTRO"]);
         bool aprobada = p["APROBADODENEGADO"] as string == "A" && SoapData.Row("CABOGADOS3", "SELECT NUMERO FROM FASIGNA WHERE REGISTRO = @p0", nie) != null;
+        // A first approval fills in the case reserved for the request's assistance, if it has one (PROCAC tblGuardiasAsistenciasNIE).
+        var reservado = aprobada ? null : SoapData.Row("PROCAC", "SELECT strNIE, Numero FROM tblGuardiasAsistenciasNIE WHERE idGuardiasAsistencias = @p0", p["FASINTENDEFCLAVEUNICA"]);
+        if (reservado != null) nie = Convert.ToString(reservado["strNIE"]);
         var values = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         foreach (DataColumn c in p.Table.Columns) values[c.ColumnName] = p[c];
         values["MATERIA"] = MATERIA;
         if (int.TryParse(LETRADO, out int letrado)) values["LETRADO1"] = letrado;
-        if (aprobada)
+        if (aprobada || reservado != null)
         {
             var columns = SoapData.Columns("CABOGADOS3", "FASIGNA");
             var names = values.Keys.Where(k => columns.Contains(k) && !new[] { "CLAVEUNICA", "NUMERO", "REGISTRO" }.Contains(k.ToUpperInvariant())).ToList();
             SoapData.Exec("CABOGADOS3", "UPDATE FASIGNA SET " + string.Join(", ", names.Select((n, i) => n + " = @p" + i)) + " WHERE REGISTRO = @p" + names.Count,
                 names.Select(n => values[n]).Append(nie).ToArray());
         }
-        else
+        if (!aprobada)
         {
-            var (numero, nuevo) = SoapData.NewNie();
-            nie = nuevo;
-            values["NUMERO"] = numero;
-            values["REGISTRO"] = nie;
-            SoapData.Insert("CABOGADOS3", "FASIGNA", values);
+            int numero = reservado == null ? 0 : Convert.ToInt32(reservado["Numero"]);
+            if (reservado == null)
+            {
+                (numero, nie) = SoapData.NewNie();
+                values["NUMERO"] = numero;
+                values["REGISTRO"] = nie;
+                SoapData.Insert("CABOGADOS3", "FASIGNA", values);
+            }
             if (p["MENOR"] as string == "S")
                 SoapData.Exec("CABOGADOS3", "INSERT INTO FASIGNAREPRESENTANTELEGAL (NUMERO, TDNI, DNI, APE1, APE2, NOMBRE, PARENTESCO, AUTORIZACION) "
                     + "SELECT @p0, TDNI, DNI, APE1, APE2, NOMBRE, PARENTESCO, AUTORIZACION FROM FASIGNAREPRESENTANTELEGALINTERNET WHERE NUMERO = @p1", numero, CLAVEUNICA);
