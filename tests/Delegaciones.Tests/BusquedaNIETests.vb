@@ -22,6 +22,9 @@ Public Class BusquedaNIETests
     <Fact>
     Public Sub Cambiar_el_apellido_lo_actualiza_en_el_colegio()
         Dim avisos As New List(Of Form)
+        ' The regime as MelviNex's Alta de NIE stores it when unknown.
+        ActualizarTablas(Entrar())
+        Servidor("UPDATE FASIGNA SET REGIMENECONOMICO = 'D' WHERE REGISTRO = @v", "03260000002")
         Abrir("03260000002", Sub(nie)
                                  nie.Txtape1.Focus()
                                  nie.Txtape1.Text = "LOBO"
@@ -35,14 +38,14 @@ Public Class BusquedaNIETests
 
         Assert.Equal("Registro Actualizado", Mensaje(Assert.Single(avisos)))
         Using cn As New SqlConnection(My.MySettings.Default.CABOGADOS3ConnectionString),
-              cmd As New SqlCommand("SELECT DEFENDIDOAPE1, DEFENDIDO, OBSERVA, DEFENDIDOMOVIL, DEFENEMAIL, NUMEROPROC, DEFENDIDOD, PISO FROM FASIGNA WHERE REGISTRO = '03260000002'", cn)
+              cmd As New SqlCommand("SELECT DEFENDIDOAPE1, DEFENDIDO, OBSERVA, DEFENDIDOMOVIL, DEFENEMAIL, NUMEROPROC, DEFENDIDOD, PISO, REGIMENECONOMICO FROM FASIGNA WHERE REGISTRO = '03260000002'", cn)
             cn.Open()
             Using r As SqlDataReader = cmd.ExecuteReader()
                 r.Read()
                 Assert.Equal("LOBO", r.GetString(0))
                 Assert.StartsWith("LOBO", r.GetString(1))
                 Assert.Equal("NOTA", r.GetString(2))
-                Assert.Equal(New Object() {"600111222", "maria@example.org", "45/2026", "AV ESPAÑA 10", DBNull.Value}, {r(3), r(4), r(5), r(6), r(7)})
+                Assert.Equal(New Object() {"600111222", "maria@example.org", "45/2026", "AV ESPAÑA 10", DBNull.Value, "D"}, {r(3), r(4), r(5), r(6), r(7), r(8)})
             End Using
         End Using
     End Sub
