@@ -354,6 +354,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         DataGridView dgv;
         bool autoColumns, inEvent, rebuilding;
         int lastFocused = GridControl.InvalidRowHandle, dirtyRow = -1;
+        object selected;
         TextEdit activeEditor;
         Control editingControl;
 
@@ -392,7 +393,10 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (dgv != null || GridControl == null) return;
             dgv = GridControl.Grid;
             dgv.CurrentCellChanged += (s, e) => CheckFocusedRow();
-            dgv.SelectionChanged += (s, e) => { if (!rebuilding) RaiseSelectionChanged(); };
+            // While a focused row is being removed the DataGridView focuses rows by their old places, past the
+            // list's end or on the row after the one it then focuses: once it is removed, the focused row is told.
+            dgv.SelectionChanged += (s, e) => { if (!rebuilding && FocusedRowHandle < RowCount) RaiseSelectionChanged(); };
+            dgv.RowsRemoved += (s, e) => { CheckFocusedRow(); if (!rebuilding && ValidRow(FocusedRowHandle) && GetRow(FocusedRowHandle) != selected) RaiseSelectionChanged(); };
             dgv.CellMouseClick += (s, e) => OnCellMouse(e, 1);
             dgv.CellMouseDoubleClick += (s, e) => OnCellMouse(e, 2);
             dgv.CellBeginEdit += OnCellBeginEdit;
@@ -412,13 +416,12 @@ namespace DevExpress.XtraGrid.Views.Grid
                 dirtyRow = h;
                 Raise(() => InitNewRow?.Invoke(this, new InitNewRowEventArgs(h)));
             };
-            dgv.UserDeletingRow += (s, e) => { if (OptionsBehavior.AllowDeleteRows == DefaultBoolean.False || !OptionsBehavior.Editable) e.Cancel = true; };
             dgv.DataBindingComplete += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.Enter += (s, e) => { if (GridControl.MainView == this) ApplyOptions(); };
             dgv.DataError += (s, e) => { e.ThrowException = false; dgv.Rows[e.RowIndex].ErrorText = e.Exception?.Message; };
         }
 
-        void RaiseSelectionChanged() => Raise(() => SelectionChanged?.Invoke(this, new DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, -1)));
+        void RaiseSelectionChanged() => Raise(() => { selected = GetRow(FocusedRowHandle); SelectionChanged?.Invoke(this, new DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, -1)); });
 
         void Raise(Action a)
         {
@@ -593,8 +596,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (dgv.ReadOnly != readOnly) dgv.ReadOnly = readOnly;
             bool add = !readOnly && OptionsBehavior.AllowAddRows == DefaultBoolean.True;
             if (dgv.AllowUserToAddRows != add) dgv.AllowUserToAddRows = add;
-            bool delete = !readOnly && OptionsBehavior.AllowDeleteRows == DefaultBoolean.True;
-            if (dgv.AllowUserToDeleteRows != delete) dgv.AllowUserToDeleteRows = delete;
+            // AllowDeleteRows enables the navigator's Delete button: the Delete key deletes no row by itself.
             if (dgv.MultiSelect != OptionsSelection.MultiSelect) dgv.MultiSelect = OptionsSelection.MultiSelect;
             GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow;
             var rows = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;

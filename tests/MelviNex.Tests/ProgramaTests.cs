@@ -405,6 +405,16 @@ namespace MelviNex.Tests
             });
             Assert.Equal(antes + 1, lista.Rows.Count);
             Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+            // Supr takes out only the focused duty (the first, then the last): duty 2, focused after it, shows its assistance.
+            foreach (int fila in new[] { 0, 1 })
+            {
+                lista.CurrentCell = lista.Rows[fila].Cells[0];
+                Message tecla = Message.Create(lista.Handle, 0x100, (IntPtr)Keys.Delete, IntPtr.Zero);
+                lista.PreProcessControlMessage(ref tecla);
+                typeof(Control).GetMethod("WndProc", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(lista, new object[] { tecla });
+                Assert.Equal(antes - fila, lista.Rows.Count);
+                Assert.Equal(new object[] { "MORA" }, ((DataTable)Control<GridControl>(f, "gridControlAsis").DataSource).Rows.Cast<DataRow>().Select(r => r["strApellido1"]));
+            }
         }
 
         [Fact]
