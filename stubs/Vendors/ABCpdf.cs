@@ -9,15 +9,11 @@ namespace WebSupergoo.ABCpdf10
     public static class XSettings
     {
         public static bool InstallLicense(string license) => false;
-        public static bool LicenseValid => false;
     }
 
     public class Doc : IDisposable
     {
-        public Doc()
-        {
-            if (!XSettings.LicenseValid) throw new LicenseException(typeof(Doc), this, "ABCpdf: no valid licence is installed.");
-        }
+        public Doc() => throw new LicenseException(typeof(Doc), this, "ABCpdf: no valid licence is installed.");
         public void Read(string path) { }
         public void Save(string path) { }
         public void Clear() { }

@@ -70,48 +70,36 @@ Public Class EscanearTests
 
     ''' <summary>
     ''' Registered through Button1 ("Ver", hidden in the designer; Registrar stops at ABCpdf's
-    ''' refusal), the stamp that Sello offers to print bears the registration's date and time.
+    ''' refusal), with the register number set as Registrar shows it: the stamp that Sello offers
+    ''' to print bears the number and the registration's date and time, and the label that
+    ''' Etiqueta offers bears the number, the registration's date and time and the summary.
     ''' </summary>
     <Fact>
-    Public Sub El_sello_lleva_la_fecha_y_la_hora_del_registro()
-        Dim sello As Byte() = Nothing, esperado As Byte() = Nothing
-        Escanea(Sub(esc)
-                    esc.Button1.Visible = True
-                    esc.Button1.PerformClick()
-                    ConDialogos(Sub() esc.tsbSello.PerformClick(), Sub(d) sello = Pagina(esc.PrintDialog2.Document))
-                    Dim fecha As Date = CDate(esc.txtFechaRegistro.Text)
-                    esperado = Pagina(Sub(g)
-                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
-                                          g.DrawImage(Drawing.Image.FromFile("c:/delegaciones/escudo.png"), 475, 130)
-                                          g.DrawString(fecha.ToString("dd/MM/yyyy"), letra, Drawing.Brushes.Black, 495, 250)
-                                          g.DrawString(fecha.ToString("HH:mm:ss"), letra, Drawing.Brushes.Black, 625, 250)
-                                      End Sub)
-                End Sub)
-
-        Assert.Equal(esperado, sello)
-    End Sub
-
-    ''' <summary>
-    ''' The label that Etiqueta offers to print bears the register number (set as Registrar shows
-    ''' it, which stops at ABCpdf's refusal), the registration's date and time and the summary.
-    ''' </summary>
-    <Fact>
-    Public Sub La_etiqueta_lleva_el_numero_la_fecha_y_el_resumen_del_registro()
-        Dim etiqueta As Byte() = Nothing, esperado As Byte() = Nothing
+    Public Sub El_sello_y_la_etiqueta_llevan_los_datos_del_registro()
+        Dim sello As Byte() = Nothing, etiqueta As Byte() = Nothing
+        Dim selloEsperado As Byte() = Nothing, etiquetaEsperada As Byte() = Nothing
         Escanea(Sub(esc)
                     esc.Button1.Visible = True
                     esc.Button1.PerformClick()
                     esc.txtNumeroRegistro.Text = "E-2026-000123"
+                    ConDialogos(Sub() esc.tsbSello.PerformClick(), Sub(d) sello = Pagina(esc.PrintDialog2.Document))
                     ConDialogos(Sub() esc.tsbEtiqueta.PerformClick(), Sub(d) etiqueta = Pagina(esc.PrintDialog1.Document))
-                    Dim fecha As String = esc.txtFechaRegistro.Text
-                    esperado = Pagina(Sub(g)
-                                          Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
-                                          g.DrawString("E-2026-000123", letra, Drawing.Brushes.Black, 100, 100)
-                                          g.DrawString(fecha, letra, Drawing.Brushes.Black, 100, 125)
-                                          g.DrawString("Contrato letrado - 101", letra, Drawing.Brushes.Black, 100, 150)
-                                      End Sub)
+                    Dim fecha As Date = CDate(esc.txtFechaRegistro.Text)
+                    Dim letra As New Drawing.Font("Microsoft Sans Serif", 12)
+                    selloEsperado = Pagina(Sub(g)
+                                               g.DrawImage(Drawing.Image.FromFile("c:/delegaciones/escudo.png"), 475, 130)
+                                               g.DrawString("E-2026-000123", letra, Drawing.Brushes.Black, 600, 202)
+                                               g.DrawString(fecha.ToString("dd/MM/yyyy"), letra, Drawing.Brushes.Black, 495, 250)
+                                               g.DrawString(fecha.ToString("HH:mm:ss"), letra, Drawing.Brushes.Black, 625, 250)
+                                           End Sub)
+                    etiquetaEsperada = Pagina(Sub(g)
+                                                  g.DrawString("E-2026-000123", letra, Drawing.Brushes.Black, 100, 100)
+                                                  g.DrawString(esc.txtFechaRegistro.Text, letra, Drawing.Brushes.Black, 100, 125)
+                                                  g.DrawString("Contrato letrado - 101", letra, Drawing.Brushes.Black, 100, 150)
+                                              End Sub)
                 End Sub)
 
-        Assert.Equal(esperado, etiqueta)
+        Assert.Equal(selloEsperado, sello)
+        Assert.Equal(etiquetaEsperada, etiqueta)
     End Sub
 End Class

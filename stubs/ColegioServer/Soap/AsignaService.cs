@@ -54,8 +54,9 @@ public class AsignaService
         }
         if (!aprobada)
         {
-            int numero = reservado == null ? 0 : Convert.ToInt32(reservado["Numero"]);
-            if (reservado == null)
+            int numero;
+            if (reservado != null) numero = Convert.ToInt32(reservado["Numero"]);
+            else
             {
                 (numero, nie) = SoapData.NewNie();
                 values["NUMERO"] = numero;
