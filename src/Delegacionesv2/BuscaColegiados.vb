@@ -23,6 +23,7 @@ Public Class BuscaColegiados
             dsbusquedacoelgido = serv_busqueda_colegiado.colegiadosbusca(TextBox1.Text)
         Catch Exp As Exception
             MsgBox("Error Certificado")
+            Exit Sub
         End Try
 
 
