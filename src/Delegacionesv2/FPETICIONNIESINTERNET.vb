@@ -771,7 +771,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.CLAVEUNICA = Integer.Parse("0" + value)
                 Catch
-                    Me.CLAVEUNICA = Integer.Parse("0")
+                    Me.CLAVEUNICA = Integer.Parse(value)
                 End Try
             ElseIf index = 1 Then
                 Try
@@ -1214,7 +1214,7 @@ Public Class FPETICIONNIESINTERNET
         Try
             c.FECHA = DateTime.Parse(r("FECHA").ToString())
         Catch
-            c.FECHA = DateTime.Now
+            c.FECHA = DateTime.MinValue
         End Try
         c.CIVILPENAL = r("CIVILPENAL").ToString()
         c.SITUACION = r("SITUACION").ToString()
@@ -1224,7 +1224,7 @@ Public Class FPETICIONNIESINTERNET
         Try
             c.FECHASITUACION = DateTime.Parse(r("FECHASITUACION").ToString())
         Catch
-            c.FECHASITUACION = DateTime.Now
+            c.FECHASITUACION = DateTime.MinValue
         End Try
         c.PARTIDO = r("PARTIDO").ToString()
         c.VIOLENCIA = r("VIOLENCIA").ToString()
@@ -1233,7 +1233,7 @@ Public Class FPETICIONNIESINTERNET
         Try
             c.FECHADESIGNA = DateTime.Parse(r("FECHADESIGNA").ToString())
         Catch
-            c.FECHADESIGNA = DateTime.Now
+            c.FECHADESIGNA = DateTime.MinValue
         End Try
         c.PROCEDIMIE = r("PROCEDIMIE").ToString()
         c.SEXO = r("SEXO").ToString()
@@ -1257,7 +1257,7 @@ Public Class FPETICIONNIESINTERNET
         Try
             c.FECHAAPRUEBADENIEGA = DateTime.Parse(r("FECHAAPRUEBADENIEGA").ToString())
         Catch
-            c.FECHAAPRUEBADENIEGA = DateTime.Now
+            c.FECHAAPRUEBADENIEGA = DateTime.MinValue
         End Try
         c.FASIGNANUMERO = Integer.Parse("0" + r("FASIGNANUMERO").ToString())
         c.CAUSADENEGACION = r("CAUSADENEGACION").ToString()
@@ -1287,18 +1287,18 @@ Public Class FPETICIONNIESINTERNET
 
     ' Rellenar fila con los datos de un objeto de esta clase
     Private Shared Sub FPETICIONNIESINTERNET2Row(ByVal oFPETICIONNIESINTERNET As FPETICIONNIESINTERNET, ByVal r As DataRow)
-        r("FECHA") = oFPETICIONNIESINTERNET.FECHA
+        r("FECHA") = If(oFPETICIONNIESINTERNET.FECHA = DateTime.MinValue, CObj(DBNull.Value), oFPETICIONNIESINTERNET.FECHA)
         r("CIVILPENAL") = oFPETICIONNIESINTERNET.CIVILPENAL
         r("SITUACION") = oFPETICIONNIESINTERNET.SITUACION
         r("REGISTRO") = oFPETICIONNIESINTERNET.REGISTRO
         r("TRIBUNAL") = oFPETICIONNIESINTERNET.TRIBUNAL
         r("NIG") = oFPETICIONNIESINTERNET.NIG
-        r("FECHASITUACION") = oFPETICIONNIESINTERNET.FECHASITUACION
+        r("FECHASITUACION") = If(oFPETICIONNIESINTERNET.FECHASITUACION = DateTime.MinValue, CObj(DBNull.Value), oFPETICIONNIESINTERNET.FECHASITUACION)
         r("PARTIDO") = oFPETICIONNIESINTERNET.PARTIDO
         r("VIOLENCIA") = oFPETICIONNIESINTERNET.VIOLENCIA
         r("MATERIA") = oFPETICIONNIESINTERNET.MATERIA
         r("LETRADO1") = oFPETICIONNIESINTERNET.LETRADO1
-        r("FECHADESIGNA") = oFPETICIONNIESINTERNET.FECHADESIGNA
+        r("FECHADESIGNA") = If(oFPETICIONNIESINTERNET.FECHADESIGNA = DateTime.MinValue, CObj(DBNull.Value), oFPETICIONNIESINTERNET.FECHADESIGNA)
         r("PROCEDIMIE") = oFPETICIONNIESINTERNET.PROCEDIMIE
         r("SEXO") = oFPETICIONNIESINTERNET.SEXO
         r("DEMANDANTE") = oFPETICIONNIESINTERNET.DEMANDANTE
@@ -1318,7 +1318,7 @@ Public Class FPETICIONNIESINTERNET
         r("MENOR") = oFPETICIONNIESINTERNET.MENOR
         r("PDF") = oFPETICIONNIESINTERNET.PDF
         r("APROBADODENEGADO") = oFPETICIONNIESINTERNET.APROBADODENEGADO
-        r("FECHAAPRUEBADENIEGA") = oFPETICIONNIESINTERNET.FECHAAPRUEBADENIEGA
+        r("FECHAAPRUEBADENIEGA") = If(oFPETICIONNIESINTERNET.FECHAAPRUEBADENIEGA = DateTime.MinValue, CObj(DBNull.Value), oFPETICIONNIESINTERNET.FECHAAPRUEBADENIEGA)
         r("FASIGNANUMERO") = oFPETICIONNIESINTERNET.FASIGNANUMERO
         r("CAUSADENEGACION") = oFPETICIONNIESINTERNET.CAUSADENEGACION
         r("NUMEROAUTOS") = oFPETICIONNIESINTERNET.NUMEROAUTOS
@@ -1667,7 +1667,7 @@ Public Class FPETICIONNIESINTERNET
         Dim del As String = "DELETE FROM FPETICIONNIESINTERNET WHERE (CLAVEUNICA = @p1)"
         da.DeleteCommand = New SqlCommand(del, conn)
         da.DeleteCommand.Parameters.Add("@p1", SqlDbType.Int, 0, "CLAVEUNICA")
-        da.DeleteCommand.Parameters.Add("@p2", SqlDbType.Int, 0, "")
+        da.DeleteCommand.Parameters.Add("@p2", SqlDbType.Int, 0, "CLAVEUNICA")
         da.Fill(dt)
         If dt.Rows.Count = 0 Then
             Return "ERROR: No hay datos"
