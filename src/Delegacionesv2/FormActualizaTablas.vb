@@ -10,7 +10,7 @@ Public Class FormActualizaTablas
     Private Sub CtSkinetButton1_Click(sender As Object, e As EventArgs) Handles CtSkinetButton1.Click
         Dim dtsdelegaciones As DataSet
         Dim clienteSerDelegaciones As New ServDelegaciones.Delegaciones
-        Dim errores As String
+        Dim errores As String = ""
         Dim conxiones As New connabog
         ' The certificate comes from the text of the hidden label lbldniper, so that label must be
         ' filled before the button is clicked. It is attached once and used for every call made by
@@ -43,14 +43,14 @@ Public Class FormActualizaTablas
             ' result leaves the existing rows untouched.
             If dtsdelegaciones.Tables(0).Rows.Count > 0 Then
                 ProgressBar1.Value = 1
-                ' The delete must come before the inserts. If the delete fails, addregistros still
-                ' runs and adds the new rows on top of the old ones.
+                ' The delete must come before the inserts. If the delete fails, it throws and
+                ' addregistros is skipped.
                 borrartabla("EXTTIPO")
                 addregistros(dtsdelegaciones, "EXTTIPO")
             End If
 
         Catch ex As Exception
-            errores = "Error en Tipo de Expediente "
+            errores += "Error en Tipo de Expediente " + ex.Message + vbCrLf
         End Try
 
         Try
@@ -77,6 +77,7 @@ Public Class FormActualizaTablas
             End If
 
         Catch ex As Exception
+            errores += "Error en Tipos de Estado Civil " + ex.Message + vbCrLf
         End Try
 
         Try
@@ -97,6 +98,7 @@ Public Class FormActualizaTablas
             End If
 
         Catch ex As Exception
+            errores += "Error en Tipos de Parentesco " + ex.Message + vbCrLf
         End Try
         Try
             LblNombre.Visible = True
@@ -116,6 +118,7 @@ Public Class FormActualizaTablas
             End If
 
         Catch ex As Exception
+            errores += "Error en Tipos de regimen Económico " + ex.Message + vbCrLf
         End Try
         Try
             LblNombre.Visible = True
@@ -134,6 +137,7 @@ Public Class FormActualizaTablas
                 addregistros(dtsdelegaciones, "FTRIBUNA")
             End If
         Catch ex As Exception
+            errores += "Error en Tribunales/Juzgados " + ex.Message + vbCrLf
         End Try
         Try
             LblNombre.Visible = True
@@ -154,6 +158,7 @@ Public Class FormActualizaTablas
 
 
         Catch ex As Exception
+            errores += "Error en Tipo Documentos " + ex.Message + vbCrLf
         End Try
 
         Try
@@ -176,6 +181,7 @@ Public Class FormActualizaTablas
 
 
         Catch ex As Exception
+            errores += "Error en Códigos Postales / Poblaciones " + ex.Message + vbCrLf
         End Try
 
         Try
@@ -197,6 +203,7 @@ Public Class FormActualizaTablas
 
 
         Catch ex As Exception
+            errores += "Error en Tipos de Prestaciones " + ex.Message + vbCrLf
         End Try
         Try
             LblNombre.Visible = True
@@ -217,11 +224,12 @@ Public Class FormActualizaTablas
 
 
         Catch ex As Exception
+            errores += "Error en Tipos de Vias " + ex.Message + vbCrLf
         End Try
 
-        ' Shown whatever happened: every error above has already been caught, so this message does
-        ' not mean every table was loaded.
-        MsgBox("Proceso Terminado")
+        ' Shown once every table has been tried. The errors caught above are listed after it, so
+        ' a message with no errors listed means no table failed.
+        MsgBox("Proceso Terminado" + vbCrLf + errores)
     End Sub
 
     ''' <summary>
@@ -232,6 +240,7 @@ Public Class FormActualizaTablas
     Private Function addregistros(ByRef datos As DataSet, ByVal tabla As String) As String
         Dim conxiones As New connabog
         Dim cn As New OleDbConnection(conxiones.StrConexiondeleg)
+        Dim fallidos As Integer = 0
         ProgressBar2.Visible = True
         ProgressBar2.Refresh()
         ProgressBar2.Value = 0
@@ -264,9 +273,10 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     ' Closing here lets the next row's Open succeed after a failed insert. A
-                    ' failed row is skipped silently, so the table can end up with fewer rows than
-                    ' LblNRegistros showed.
+                    ' failed row is skipped and counted, and the count is reported once all rows
+                    ' have been tried.
                     cn.Close()
+                    fallidos += 1
                 End Try
                 ' Only this branch moves the bar after the insert; the other branches move it
                 ' before.
@@ -291,6 +301,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -312,6 +323,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -333,6 +345,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -387,6 +400,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
 
@@ -409,6 +423,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -436,6 +451,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -456,6 +472,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -478,6 +495,7 @@ Public Class FormActualizaTablas
                     cn.Close()
                 Catch ex As Exception
                     cn.Close()
+                    fallidos += 1
                 End Try
 
             Next registro
@@ -485,19 +503,22 @@ Public Class FormActualizaTablas
         ' Closing a connection that is already closed is allowed in ADO.NET, so this is harmless
         ' when the last row already closed it.
         cn.Close()
+        If fallidos > 0 Then
+            Throw New Exception(fallidos.ToString + " registros no insertados")
+        End If
     End Function
 
     ''' <summary>
     ''' Uses My.Settings.DelegacionesConnectionString, while addregistros uses
     ''' conxiones.StrConexiondeleg. Both must point to the same database, or the delete and the
-    ''' reload hit different tables. Errors are swallowed, so the caller cannot tell whether
-    ''' anything was deleted.
+    ''' reload hit different tables. Errors are passed on to the caller, which then skips the
+    ''' reload.
     ''' </summary>
     Private Function borrartabla(ByRef tabla As String) As String
         Try
             Dim da As New OleDbDataAdapter
             ' An unknown key leaves strsql empty. Executing an empty command throws, the Catch
-            ' swallows it, and nothing is deleted.
+            ' passes it on, and nothing is deleted.
             Dim strsql As String = ""
             Dim conxiones As New connabog
             Dim cnl As New OleDbConnection(My.Settings.DelegacionesConnectionString)
@@ -537,11 +558,14 @@ Public Class FormActualizaTablas
             End If
 
             Dim cmd As New OleDbCommand(strsql, cnl)
-            cmd.Connection.Open()
-            cmd.ExecuteNonQuery()
-
-            cnl.Close()
+            Try
+                cmd.Connection.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                cnl.Close()
+            End Try
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
