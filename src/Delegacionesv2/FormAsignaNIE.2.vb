@@ -171,21 +171,9 @@ Partial Public Class FormAsignaNIE
         End If
 
 
-        Dim strsql3 As String
-        ' The last number in FASIGNA_ENVIO goes into Numeroant, and guardar treats it as the
-        ' record to replace. An empty table or a failed read leaves 1.
-        strsql3 = "SELECT TOP 1 * FROM FASIGNA_ENVIO order by numero desc"
-        Dim dset3 As DataSet
-        dset3 = lcconeccion.createdatasetdeleg(strsql3)
-
-        Try
-            If dset3.Tables(0).Rows.Count > 0 Then
-                Numeroant.Text = dset3.Tables(0).Rows(0)("numero")
-            Else Numeroant.Text = 1
-            End If
-        Catch ex As Exception
-            Numeroant.Text = 1
-        End Try
+        ' A new entry starts with 0 in Numeroant, so guardar gives it a new number instead of
+        ' replacing an existing record.
+        Numeroant.Text = 0
         ' Nationality starts as Spain's ISO code and the user can change it.
         naciniso.SelectedValue = "ESP"
 
@@ -226,6 +214,9 @@ Partial Public Class FormAsignaNIE
         ' The main FASIGNA row is written first. The three child tables below reuse the same
         ' numero as their only link to it.
         altareg(numero)
+        If numero = 0 Then
+            Exit Sub
+        End If
 
         ' Every row in the grid table becomes one child row, and null cells are stored as empty
         ' text. If the table is empty, no rows are written.
@@ -508,7 +499,8 @@ Partial Public Class FormAsignaNIE
             Tconection.ExecSqldeleg(Strsql1)
             Dim cadena = "OK"
         Catch ex As Exception
-            Dim cadena = "OK"
+            XtraMessageBox.Show(ex.Message)
+            numero = 0
         End Try
 
     End Sub
