@@ -74,6 +74,8 @@ Partial Public Class FormAsignaNIE
 
         Catch ex As Exception
 
+        Finally
+            Frm9.Dispose()
         End Try
 
 
@@ -100,7 +102,7 @@ Partial Public Class FormAsignaNIE
                 Frm9.fichareg.NEXPNIE = txtRegistro.Text
                 Frm9.fichareg.OficinaEnt = lbldeleg.Text
                 Frm9.fichareg.Origen = 2
-                Frm9.fichareg.ProgEntrada = "REG Deleg.-N"
+                Frm9.fichareg.ProgEntrada = "REG Deleg.N"
                 ' Both this button and the sentence button use TipoDocumento 1. Only the Resumen
                 ' prefix tells them apart.
                 Frm9.fichareg.Resumen = "Otros - " & txtRegistro.Text
@@ -118,6 +120,8 @@ Partial Public Class FormAsignaNIE
 
         Catch ex As Exception
 
+        Finally
+            Frm9.Dispose()
         End Try
     End Sub
 
@@ -159,6 +163,8 @@ Partial Public Class FormAsignaNIE
 
         Catch ex As Exception
 
+        Finally
+            Frm9.Dispose()
         End Try
     End Sub
 
