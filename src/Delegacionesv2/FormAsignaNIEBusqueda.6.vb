@@ -154,7 +154,7 @@ Partial Public Class FormAsignaNIEBusqueda
 
     ''' <summary>
     ''' Searches by registration number using the logged-in user's certificate. The service call
-    ''' runs before the Try, so only the load and the messages after it are covered by the handler.
+    ''' runs inside the Try, so its errors are covered by the handler as well.
     ''' </summary>
     Private Sub CtSkinetButtonRound1_Click(sender As Object, e As EventArgs) Handles CtSkinetButtonRound1.Click
 
@@ -170,8 +170,8 @@ Partial Public Class FormAsignaNIEBusqueda
         Dim codigodeleg As String
         codigodeleg = DelegacionesUSer.NumDelegacion
         Dim otro As Integer
-        otro = lista.exitenie(txtRegistro.Text)
         Try
+            otro = lista.exitenie(txtRegistro.Text)
             ' A positive result means the number exists. It is shown in Numeroant before carga()
             ' runs.
             If otro > 0 Then
@@ -240,12 +240,13 @@ Partial Public Class FormAsignaNIEBusqueda
     End Sub
 
     ''' <summary>
-    ''' Needs a selected judicial district. With none, SelectedItem is Nothing and ToString throws.
+    ''' Needs a selected judicial district. With none, the search is not opened.
     ''' </summary>
     Private Sub Buttonjuzga_Click(sender As Object, e As EventArgs) Handles Buttonjuzga.Click
         Dim juz As New buscaJuzgado7
         Dim partido As String
         Dim sale As String
+        If CBpartido.SelectedItem Is Nothing Then Exit Sub
         partido = CBpartido.SelectedItem.ToString
         ' Keeps the text after the first comma, e.g. "[7, NAME]" gives " NAME]". The closing
         ' bracket is then removed, and the leading space is kept.
@@ -354,7 +355,7 @@ Partial Public Class FormAsignaNIEBusqueda
                 MsgBox("Se debe perdi NIE Primero")
             End If
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
         End Try
 
     End Sub
@@ -500,7 +501,8 @@ Partial Public Class FormAsignaNIEBusqueda
         End If
     End Sub
 
-    Private Sub CBpartido_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBpartido.SelectedIndexChanged
+    Private Sub CBpartido_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CBpartido.SelectionChangeCommitted
+        If CBpartido.SelectedItem IsNot Nothing Then CBpartido_DragOver(sender, Nothing)
     End Sub
 
     ''' <summary>
