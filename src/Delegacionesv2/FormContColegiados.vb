@@ -94,6 +94,11 @@ Public Class FormContColegiados
 
                         MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                     End If
+                Else
+                    nombrefichero = System.IO.Path.GetTempPath & conn.nombreFicheroAleatorio & ".pdf"
+                    numPagina = 0
+
+                    VSTwain1.Acquire()
                 End If
             End If
         Catch ex As TwainException
@@ -117,6 +122,8 @@ Public Class FormContColegiados
         ' With PdfMultiPage on, each acquired page is saved into the same PDF.
         VSTwain1.SaveImage(0, nombrefichero)
         myBitmap.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
+        ms.Dispose()
+        myBitmap.Dispose()
     End Sub
 
     ''' <summary>
@@ -156,6 +163,9 @@ Public Class FormContColegiados
             fr.ShowDialog()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            fr.Dispose()
         End Try
     End Sub
     Sub verFichero(nombreFichero As String)
@@ -210,6 +220,7 @@ Public Class FormContColegiados
         Letrado.Text = frm.ncoleg.Text
         Textletrado.Refresh()
         Letrado.Refresh()
+        frm.Dispose()
 
     End Sub
 
@@ -225,7 +236,7 @@ Public Class FormContColegiados
     End Sub
 
     ''' <summary>
-    ''' Lookup failures are swallowed, so the previous name stays shown.
+    ''' Lookup failures are swallowed and the shown name is cleared.
     ''' </summary>
     Private Sub Letrado_LostFocus(sender As Object, e As System.EventArgs) Handles Letrado.LostFocus
         Dim servdel As New ServDelegaciones.Delegaciones
@@ -239,6 +250,8 @@ Public Class FormContColegiados
             Textletrado.Text = nombre
             Textletrado.Refresh()
         Catch ex As Exception
+            Textletrado.Text = ""
+            Textletrado.Refresh()
         End Try
 
     End Sub
@@ -272,6 +285,7 @@ Public Class FormContColegiados
         PdfViewer1.LoadDocument(doc1)
         txtFichero.Text = doc1
         theDoc.Clear()
+        theDoc.Dispose()
         txtFechaRegistro.Text = DateTime.Now.ToString
         Dim bytesArchivo() As Byte = File.ReadAllBytes(doc1)
         Dim servproc As New CYROBEXProc
