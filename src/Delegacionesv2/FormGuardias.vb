@@ -58,6 +58,9 @@ Public Class FormGuardias
         Dim claveunica, claveunicasub As Integer
         Dim Textaprar As String
         ' apruebaGuardias receives CLAVEUNICA, the same key that deniegaGuardias receives.
+        If DataGridView2.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         claveunica = DataGridView2.CurrentRow.Cells("FASISTENCLAVEUNICA").Value
         claveunicasub = DataGridView2.CurrentRow.Cells("CLAVEUNICA").Value
         Try
@@ -193,6 +196,8 @@ Public Class FormGuardias
 
             End If
         Catch ex As Exception
+        Finally
+            Aprobar.Enabled = True
         End Try
 
     End Sub
