@@ -9,11 +9,12 @@ Public Class FormbusquedaNIE
         Dim certi As System.Security.Cryptography.X509Certificates.X509Certificate2 = con.certificado(DelegacionesUSer.DNIUsusaio)
         ws.ClientCertificates.Add(certi)
         Dim TDE00 As String = DelegacionesUSer.NumDelegacion
-        ' This call sits outside the Try, so a service or certificate failure escapes the handler
-        ' instead of showing "Error NIE".
-        Dim numero As Integer = ws.exitenie(TextBox1.Text)
+        ' This call sits inside the Try, so a service or certificate failure
+        ' shows "Error NIE".
+        Dim numero As Integer
 
         Try
+            numero = ws.exitenie(TextBox1.Text)
             ' Only a positive result counts as found. It is passed to the next form in Numeroant.
             If numero > 0 Then
                 Dim formulario As New FormAsignaNIEBusqueda
@@ -22,6 +23,7 @@ Public Class FormbusquedaNIE
                 formulario.Numeroant.Text = numero
                 formulario.txtRegistro.Text = TextBox1.Text
                 formulario.ShowDialog()
+                formulario.Dispose()
 
             Else
                 MsgBox("NIE no Existe")
