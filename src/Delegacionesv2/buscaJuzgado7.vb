@@ -29,6 +29,7 @@ Public Class buscaJuzgado7
     ''' Only a double-click picks a court here, and only the code is written to FormAsignaNIE.
     ''' </summary>
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
+        If DataGridView1.CurrentRow Is Nothing Then Return
         FormAsignaNIE.Parent = Me.Parent
         codigo = DataGridView1.CurrentRow.Cells(0).Value
         Me.Close()
