@@ -44,13 +44,14 @@ Public Class connabog
 
         connection.Open()
 
-        ' A failing statement is not rethrown, so the caller gets no signal; the connection is
+        ' A failing statement is rethrown to the caller; the connection is
         ' closed either way.
         Try
             command.ExecuteNonQuery()
         Catch ex As Exception
 
             connection.Close()
+            Throw
         End Try
 
         connection.Close()
@@ -102,6 +103,8 @@ Public Class connabog
 
         Next
 
+        store.Close()
+
         Return certificadovalido
 
 
@@ -124,7 +127,7 @@ Public Class connabog
         Dim nifCodificado As String = nif.Trim().ToUpper()
         Dim letra As Char
         ' Por no ser un nie no puede tener más de 9 caracteres
-        If nifCodificado.Length > 9 Then
+        If nifCodificado.Length = 0 OrElse nifCodificado.Length > 9 Then
             Return False
         End If
 
