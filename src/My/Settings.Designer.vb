@@ -63,7 +63,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10;Initial Catalog=CABOGADOS3;User ID=sa;Password=<password>")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10;Initial Catalog=CABOGADOS3")>  _
         Public ReadOnly Property CABOGADOS3ConnectionString() As String
             Get
                 Return CType(Me("CABOGADOS3ConnectionString"),String)
