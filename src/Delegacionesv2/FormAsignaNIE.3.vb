@@ -73,7 +73,7 @@ Partial Public Class FormAsignaNIE
             End If
 
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
         Finally
             Frm9.Dispose()
         End Try
@@ -119,7 +119,7 @@ Partial Public Class FormAsignaNIE
             End If
 
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
         Finally
             Frm9.Dispose()
         End Try
@@ -162,7 +162,7 @@ Partial Public Class FormAsignaNIE
             End If
 
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
         Finally
             Frm9.Dispose()
         End Try

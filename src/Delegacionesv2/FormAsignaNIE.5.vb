@@ -594,7 +594,7 @@ Namespace Delegacionesv2
                     dnif.fichareg.FechaCaptura = CDate(Date.Now())
 
                     ' Val accepts leading digits, so "12x" gives 12, but CInt then throws. The
-                    ' empty catch swallows it and no dialog opens. When a number is given, Destino
+                    ' catch shows it and no dialog opens. When a number is given, Destino
                     ' changes from "T. Oficio" to 3.
                     If Val(Me.Letrado.Text) > 0 Then
                         dnif.fichareg.Ncoleg = CInt(Me.Letrado.Text)
@@ -634,7 +634,9 @@ Namespace Delegacionesv2
                 End If
 
             Catch ex As Exception
-
+                MsgBox("Error" & "-" & ex.ToString)
+            Finally
+                dnif.Dispose()
             End Try
 
 
@@ -735,7 +737,9 @@ Namespace Delegacionesv2
                 End If
 
             Catch ex As Exception
-
+                MsgBox("Error" & "-" & ex.ToString)
+            Finally
+                dnif.Dispose()
             End Try
 
         End Sub

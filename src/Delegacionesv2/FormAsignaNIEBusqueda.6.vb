@@ -356,6 +356,8 @@ Partial Public Class FormAsignaNIEBusqueda
             End If
         Catch ex As Exception
             MsgBox("Error" & "-" & ex.ToString)
+        Finally
+            enviaescaneo.Dispose()
         End Try
 
     End Sub
@@ -397,7 +399,9 @@ Partial Public Class FormAsignaNIEBusqueda
                 MsgBox("Se debe perdi NIE Primero")
             End If
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
+        Finally
+            enviaescaneo.Dispose()
         End Try
 
     End Sub
@@ -439,7 +443,9 @@ Partial Public Class FormAsignaNIEBusqueda
                 MsgBox("Se debe perdi NIE Primero")
             End If
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
+        Finally
+            enviaescaneo.Dispose()
         End Try
 
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class FormAsignaNIEBusqueda
                 esc.fichareg.Fecha = Date.Now.Date
                 esc.fichareg.FechaCaptura = DateTime.Now
                 ' Val reads leading digits, so "12x" passes this test but CInt then throws. The
-                ' empty Catch swallows that, and no dialog opens.
+                ' Catch shows that, and no dialog opens.
                 If Val(Letrado.Text) > 0 Then
                     esc.fichareg.Ncoleg = CInt(Letrado.Text)
                     ' A positive member number replaces the "T. Oficio" destination with "3".
@@ -51,7 +51,9 @@ Partial Public Class FormAsignaNIEBusqueda
                 MsgBox("Se debe perdi NIE Primero")
             End If
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
+        Finally
+            esc.Dispose()
         End Try
     End Sub
 
@@ -92,7 +94,9 @@ Partial Public Class FormAsignaNIEBusqueda
                 MsgBox("Se debe perdi NIE Primero")
             End If
         Catch ex As Exception
-
+            MsgBox("Error" & "-" & ex.ToString)
+        Finally
+            esc.Dispose()
         End Try
 
     End Sub
