@@ -85,7 +85,7 @@ Public Class Escanear
                 VSTwain1.PixelType = Vintasoft.Twain.PixelType.Gray
                 VSTwain1.Resolution = 100
                 VSTwain1.DuplexEnabled = False
-                ' Without a feeder nothing is acquired and no message is shown.
+                ' Without a feeder the glass is scanned.
                 If VSTwain1.FeederPresent Then
                     ' -1 asks the source for any number of transfers, so the whole feeder stack is
                     ' scanned.
@@ -101,6 +101,10 @@ Public Class Escanear
                     Else
                         MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                     End If
+                Else
+                    nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
+                    numPagina = 0
+                    VSTwain1.Acquire()
                 End If
             End If
         Catch ex As TwainException
@@ -119,6 +123,8 @@ Public Class Escanear
         ' loads.
         VSTwain1.SaveImage(0, nombrefichero)
         pImagen.Save(Stream, Imaging.ImageFormat.Bmp)
+        Stream.Dispose()
+        pImagen.Dispose()
     End Sub
 
 
@@ -401,6 +407,10 @@ Public Class Escanear
                     Else
                         MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                     End If
+                Else
+                    nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
+                    numPagina = 0
+                    VSTwain1.Acquire()
                 End If
             End If
         Catch ex As TwainException
