@@ -369,6 +369,7 @@ Public Class FormPeticionesInternet
         Dim texto As String = ""
         Dim conexion As New connabog
         Dim relent As String
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         ' These checks only warn; the approval carries on after the message.
         If String.IsNullOrEmpty(txtfecha.Text) Then MsgBox("La fecha de la petición está vacia")
         If String.IsNullOrEmpty(Letrado.Text) Then MsgBox("No existe el letrado ")
@@ -462,6 +463,7 @@ Public Class FormPeticionesInternet
     Private Sub Denegar_Click(sender As Object, e As EventArgs) Handles Denegar.Click
         Dim texto As String = ""
         Dim conexion As New connabog
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(txtfecha.Text) Then MsgBox("La fecha de la petición está vacia")
         If String.IsNullOrEmpty(Letrado.Text) Then MsgBox("No existe el letrado ")
         Dim fasinidef As Integer = DataGridView2.CurrentRow.Cells("FASINTENDEFCLAVEUNICA").Value
@@ -487,9 +489,10 @@ Public Class FormPeticionesInternet
 
         If rellent2 = "S" Then
             Dim texto1 As String = DatosaMostrarEnPreguntas()
-            ' Aprobar is disabled as soon as this point is reached, even if the user then cancels
-            ' the reason dialog.
+            ' Aprobar is disabled while the denial is under way, and enabled again when it ends,
+            ' also when the user cancels it.
             Aprobar.Enabled = False
+            Try
             Dim causadenega As String = ""
             Using fpregun As New FormPreguntaDeniega
                 fpregun.Textcausadenegacion.Text = causadenega
@@ -515,6 +518,9 @@ Public Class FormPeticionesInternet
                     MsgBox(ex.ToString)
                 End Try
             End If
+            Finally
+                Aprobar.Enabled = True
+            End Try
         End If
     End Sub
 
@@ -548,6 +554,7 @@ Public Class FormPeticionesInternet
         Dim conexion As New connabog
         Dim relent As String
 
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
 
         Dim fasActual As Integer = DataGridView2.CurrentRow.Cells("CLAVEUNICA").Value
 
