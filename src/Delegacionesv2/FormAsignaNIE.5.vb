@@ -264,6 +264,10 @@ Namespace Delegacionesv2
             End If
         End Sub
 
+        Private Sub CBpartido_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CBpartido.SelectionChangeCommitted
+            If CBpartido.SelectedItem IsNot Nothing Then CBpartido_DragOver(sender, Nothing)
+        End Sub
+
         Private Sub CBpartido_DragOver(sender As Object, e As DragEventArgs) Handles CBpartido.DragOver
             Dim LJ As String = CBpartido.SelectedItem.ToString
             ' The item text is read as "[code, name]": the part before the first comma, trimmed,
@@ -453,6 +457,7 @@ Namespace Delegacionesv2
             Dim nombrepartido As String
             Dim ljz As String
 
+            If CBpartido.SelectedItem Is Nothing Then Exit Sub
             ljz = CBpartido.SelectedItem.ToString
             ' The partido name is everything after the first comma, with "]" removed and
             ' upper-cased. For example, "[11,Foo]" gives "FOO". A space after the comma is kept.
