@@ -805,7 +805,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.LETRADO1 = Integer.Parse("0" + value)
                 Catch
-                    Me.LETRADO1 = Integer.Parse("0")
+                    Me.LETRADO1 = Integer.Parse(value)
                 End Try
             ElseIf index = 12 Then
                 Try
@@ -861,7 +861,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.FASIGNANUMERO = Integer.Parse("0" + value)
                 Catch
-                    Me.FASIGNANUMERO = Integer.Parse("0")
+                    Me.FASIGNANUMERO = Integer.Parse(value)
                 End Try
             ElseIf index = 34 Then
                 Me.CAUSADENEGACION = value
@@ -871,7 +871,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.FASINTENDEFCLAVEUNICA = Integer.Parse("0" + value)
                 Catch
-                    Me.FASINTENDEFCLAVEUNICA = Integer.Parse("0")
+                    Me.FASINTENDEFCLAVEUNICA = Integer.Parse(value)
                 End Try
             ElseIf index = 37 Then
                 Me.NUMEROPROC = value
@@ -891,7 +891,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.NUMEROCALLE = Integer.Parse("0" + value)
                 Catch
-                    Me.NUMEROCALLE = Integer.Parse("0")
+                    Me.NUMEROCALLE = Integer.Parse(value)
                 End Try
             ElseIf index = 45 Then
                 Me.LETRA = value
@@ -899,13 +899,13 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.ESCALERA = Integer.Parse("0" + value)
                 Catch
-                    Me.ESCALERA = Integer.Parse("0")
+                    Me.ESCALERA = Integer.Parse(value)
                 End Try
             ElseIf index = 47 Then
                 Try
                     Me.PISO = Integer.Parse("0" + value)
                 Catch
-                    Me.PISO = Integer.Parse("0")
+                    Me.PISO = Integer.Parse(value)
                 End Try
             ElseIf index = 48 Then
                 Me.PUERTA = value
@@ -1050,7 +1050,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.CLAVEUNICA = Integer.Parse("0" + value)
                 Catch
-                    Me.CLAVEUNICA = Integer.Parse("0")
+                    Me.CLAVEUNICA = Integer.Parse(value)
                 End Try
             ElseIf index = "FECHA" Then
                 Try
@@ -1084,7 +1084,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.LETRADO1 = Integer.Parse("0" + value)
                 Catch
-                    Me.LETRADO1 = Integer.Parse("0")
+                    Me.LETRADO1 = Integer.Parse(value)
                 End Try
             ElseIf index = "FECHADESIGNA" Then
                 Try
@@ -1140,7 +1140,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.FASIGNANUMERO = Integer.Parse("0" + value)
                 Catch
-                    Me.FASIGNANUMERO = Integer.Parse("0")
+                    Me.FASIGNANUMERO = Integer.Parse(value)
                 End Try
             ElseIf index = "CAUSADENEGACION" Then
                 Me.CAUSADENEGACION = value
@@ -1150,7 +1150,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.FASINTENDEFCLAVEUNICA = Integer.Parse("0" + value)
                 Catch
-                    Me.FASINTENDEFCLAVEUNICA = Integer.Parse("0")
+                    Me.FASINTENDEFCLAVEUNICA = Integer.Parse(value)
                 End Try
             ElseIf index = "NUMEROPROC" Then
                 Me.NUMEROPROC = value
@@ -1170,7 +1170,7 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.NUMEROCALLE = Integer.Parse("0" + value)
                 Catch
-                    Me.NUMEROCALLE = Integer.Parse("0")
+                    Me.NUMEROCALLE = Integer.Parse(value)
                 End Try
             ElseIf index = "LETRA" Then
                 Me.LETRA = value
@@ -1178,13 +1178,13 @@ Public Class FPETICIONNIESINTERNET
                 Try
                     Me.ESCALERA = Integer.Parse("0" + value)
                 Catch
-                    Me.ESCALERA = Integer.Parse("0")
+                    Me.ESCALERA = Integer.Parse(value)
                 End Try
             ElseIf index = "PISO" Then
                 Try
                     Me.PISO = Integer.Parse("0" + value)
                 Catch
-                    Me.PISO = Integer.Parse("0")
+                    Me.PISO = Integer.Parse(value)
                 End Try
             ElseIf index = "PUERTA" Then
                 Me.PUERTA = value
