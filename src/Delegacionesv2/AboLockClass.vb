@@ -7,7 +7,7 @@ Public Class AboLockClass
     ' -----------------------------------------
     ' CLASE DE BLOQUEO
     ' Tiene 3 propiedades que se deben poner antes de que para funcionar bien:
-    Public ConnectionString As String = "Provider=SQLOLEDB;Data Source=dbserver.example;Persist Security Info=True;Password=<password>;User ID=sa;Initial Catalog=CABOGADOS;Connect Timeout=30"
+    Public ConnectionString As String = "Provider=SQLOLEDB;Data Source=dbserver.example;Persist Security Info=True;Initial Catalog=CABOGADOS;Connect Timeout=30"
     Public TableName As String = ""
     Public TryLockNumber As Integer = 10
 
