@@ -73,7 +73,7 @@ namespace MelviNex
                         }
                     }
                 }
-
+                store.Close();
 
                 if (serial.Length == 9)
                 {
