@@ -28,6 +28,7 @@ Public Class GuardiasTests
         guardias.Histo.PerformClick()
         Assert.Equal(0, guardias.DataGridView2.Rows.Count)
         Assert.Empty(guardias.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow))
+        guardias.Aprobar.PerformClick()
         guardias.Close()
     End Sub
 
@@ -53,6 +54,8 @@ Public Class GuardiasTests
     <Fact>
     Public Sub Denegar_la_asistencia_avisa_al_letrado_de_la_causa()
         Dim guardias As FormGuardias = Asistencia(3)
+        ConDialogos(Sub() guardias.Denegar.PerformClick(), Sub(f) f.DialogResult = DialogResult.Cancel)
+        Assert.True(guardias.Aprobar.Enabled)
 
         ConDialogos(Sub() guardias.Denegar.PerformClick(),
                     Sub(f)

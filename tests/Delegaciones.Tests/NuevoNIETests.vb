@@ -140,6 +140,10 @@ Public Class NuevoNIETests
     Public Sub El_juzgado_se_elige_entre_los_del_partido()
         Dim nie As FormAsignaNIE = NuevoNIE()
         Dim nombres As New List(Of String)
+        nie.CBpartido.SelectedIndex = 1
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nie.CBpartido, {EventArgs.Empty})
+        Assert.Equal("V111", nie.Tribunal.Text)
+        nie.CBpartido.SelectedIndex = 0
 
         ConDialogos(Sub() nie.Buttonjuzga.PerformClick(),
                     Sub(f)

@@ -75,7 +75,7 @@ Public Class PeticionesTests
         Assert.Equal("D", Colegio("APROBADODENEGADO", 4))
         Assert.Equal("PETICION DUPLICADA", Colegio("CAUSADENEGACION", 4))
         Assert.DoesNotContain(4, Claves(peticiones))
-        Assert.False(peticiones.Aprobar.Enabled)
+        Assert.True(peticiones.Aprobar.Enabled)
         peticiones.Close()
     End Sub
 
