@@ -3,7 +3,7 @@
 -- of the service's seleccionar (unprefixed FMPPOB, FTRIBUNA, FABOGADO, FPETICIONNIESINTERNET).
 -- Used by: MelviNex/BusquedaAsigna.cs, BusquedaColegiado.cs, CYROBEXProc.cs, FormColegiadosBusca.cs,
 -- FormDesigna.cs, FormListasGuardias.cs, FormListasLetradosPartido.Designer.cs,
--- FormListasTrimestre.3.cs, ListasGuardiasTodos.cs, FormNies*.cs, FormPeticionesNIEInternet*.cs,
+-- FormListasTrimestre.Busqueda.cs, ListasGuardiasTodos.cs, FormNies*.cs, FormPeticionesNIEInternet*.cs,
 -- PeticionesNIEInternet*.cs, Delegacionesv2/FPETICIONNIESINTERNET.vb, AboLockClass.vb,
 -- CYROBEXProc.vb, the typed data sets DataSetBradetor (FABOGADO, FMATERIA), DataSetCabogados
 -- (FTRIBUNA, FTIPOVIA, FMATERIA) and CAbogadosDataSet (FProcedimientoAbre) and the SOAP services

@@ -1,6 +1,6 @@
 -- CABOGADOS3 (also reached as BRADETOR3): legal-aid files (FASIGNA), their persons, requests.
 -- Used by: src/FASIGNAClase.cs, MelviNex/BusquedaAsigna.cs, FormNies*.cs, FormDesigna.cs,
--- FormColegiadosBusca.cs, FormRepresentante.cs, FormPeticionesNIEInternet.2.cs,
+-- FormColegiadosBusca.cs, FormRepresentante.cs, FormPeticionesNIEInternet.Aprobacion.cs,
 -- PeticionesNIEInternet*.cs, Delegacionesv2/FormAsignaNIEBusqueda.5.vb, the typed data sets
 -- (CABOGADOS3DataSet: FPAIS_ISO, FTIPOPROCEDIMIENTO) and the SOAP services (AltaFasigna,
 -- datosfasigna, recupera*). An "integer PRIMARY KEY" column is an identity column.

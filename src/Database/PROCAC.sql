@@ -1,7 +1,7 @@
 -- PROCAC: duty rosters (guardias), their lawyers and assistances.
 -- Used by: MelviNex/FormListasGuardias.cs, FormListasLetradosPartido.Designer.cs,
--- FormListasTrimestre.3.cs, ListasGuardiasTodos.cs, FormColegiadosBusca.cs, FormAltaAsist.cs,
--- FormAltaAsistWeb.cs, FormPeticionesNIEInternet.2.cs, PeticionesNIEInternet.2.cs, the typed data
+-- FormListasTrimestre.Busqueda.cs, ListasGuardiasTodos.cs, FormColegiadosBusca.cs, FormAltaAsist.cs,
+-- FormAltaAsistWeb.cs, FormPeticionesNIEInternet.Aprobacion.cs, PeticionesNIEInternet.Aprobacion.cs, the typed data
 -- set DataSetProcac (tblPartidos, tblJurisdiccion) and the service's ExecSqlWs (unprefixed tables).
 -- An "integer PRIMARY KEY" column is an identity column.
 CREATE TABLE tblPartidos (idPartidos integer PRIMARY KEY, strPartidos varchar(5),

@@ -1,6 +1,6 @@
 -- REGES: the entry and exit register (documents scanned and sent), its offices and departments.
--- Used by: MelviNex/FormNies.2.cs, FormDesigna.cs, FormPeticionesNIEInternet.2.cs,
--- PeticionesNIEInternet.2.cs, ConnReeges.cs, CYROBEXProc.cs, Delegacionesv2/CYROBEXProc.vb and
+-- Used by: MelviNex/FormNies.Carga.cs, FormDesigna.cs, FormPeticionesNIEInternet.Aprobacion.cs,
+-- PeticionesNIEInternet.Aprobacion.cs, ConnReeges.cs, CYROBEXProc.cs, Delegacionesv2/CYROBEXProc.vb and
 -- the SOAP services (UploadFileEnt*, EnviarArichivoPdf, ActualizaTablas EXTTIPO).
 -- An "integer PRIMARY KEY" column is an identity column.
 CREATE TABLE RegistroEntradaFicha (CLAVEUNICA integer PRIMARY KEY, NumeroRegistro varchar(20),

@@ -1,5 +1,5 @@
 -- TEMISA: look-up tables of the courts' data exchange (document types, procedural parts, ...).
--- Used by: MelviNex/FormNies.2.cs (FTIPOIDENTIFICACION) and the typed data set DataSetTEMISA
+-- Used by: MelviNex/FormNies.Carga.cs (FTIPOIDENTIFICACION) and the typed data set DataSetTEMISA
 -- (FTIPOIDENTIFICACION, FPARTEPROCESAL, FTIPOVIA, FPAIS, FNACIONALIDAD) bound in FormNies,
 -- FormAltaAsist, FormAltaAsistWeb, FormRepresentante, PeticionesNIEInternet.
 CREATE TABLE FTIPOIDENTIFICACION (codigo varchar(5) PRIMARY KEY, descripcion varchar(100),
