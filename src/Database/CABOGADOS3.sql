@@ -1,9 +1,9 @@
 -- CABOGADOS3 (also reached as BRADETOR3): legal-aid files (FASIGNA), their persons, requests.
 -- Used by: src/FASIGNAClase.cs, MelviNex/BusquedaAsigna.cs, FormNies*.cs, FormDesigna.cs,
 -- FormColegiadosBusca.cs, FormRepresentante.cs, FormPeticionesNIEInternet.2.cs,
--- PeticionesNIEInternet*.cs, Delegacionesv2/FormAsignaNIEBusqueda.5.vb, the typed data sets
--- (CABOGADOS3DataSet: FPAIS_ISO, FTIPOPROCEDIMIENTO) and the SOAP services (AltaFasigna,
--- datosfasigna, recupera*). An "integer PRIMARY KEY" column is an identity column.
+-- PeticionesNIEInternet*.cs, Delegacionesv2/FormAsignaNIEBusqueda.Actualizacion.vb, the typed
+-- data sets (CABOGADOS3DataSet: FPAIS_ISO, FTIPOPROCEDIMIENTO) and the SOAP services
+-- (AltaFasigna, datosfasigna, recupera*). An "integer PRIMARY KEY" column is an identity column.
 CREATE TABLE FASIGNA (
   CLAVEUNICA integer PRIMARY KEY, NUMERO int, FECHA datetime, PARTIDO varchar(5), MATERIA varchar(5),
   TRIBUNAL varchar(5), NUMEROPROC varchar(15), LETRADO1 int, LETRADO2 int, CODIGOPROC varchar(4),

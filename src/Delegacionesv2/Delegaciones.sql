@@ -1,7 +1,8 @@
 -- The VB part's local database (Delegaciones.mdb, Access in the original), run by SQLite through
 -- the OLE DB stand-in (stubs/OleDb), which creates the file from this script when it is absent.
 -- Used by: connabog.vb, FormActualizaTablas.vb (fills the look-up tables from the service),
--- FormAsignaNIE.2.vb, FormAsignaNIE.4.vb, FormAsignaNIE.5.vb, FormAsignaNIEBusqueda.4/5/6.vb,
+-- FormAsignaNIE.CargaYGuardado.vb, FormAsignaNIE.PeticionNIE.vb,
+-- FormAsignaNIE.ComprobacionYEventos.vb, FormAsignaNIEBusqueda.Carga/Actualizacion/Eventos.vb,
 -- Escanear.vb, Representante.vb, buscaCP.vb, buscaJuzgado7.vb.
 -- "integer PRIMARY KEY" is an autonumber column. Dates the program writes as text are kept as text.
 CREATE TABLE EXPTipo (codigo integer PRIMARY KEY, codigoTipo varchar(10), descripcion varchar(100),
