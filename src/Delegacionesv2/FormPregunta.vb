@@ -77,8 +77,8 @@ Public Class FormPregunta
 
 
     Private Sub FormPregunta_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        Dim kkk As Keys = e.KeyCode
-        Select Case kkk
+        Dim tecla As Keys = e.KeyCode
+        Select Case tecla
             Case System.Windows.Forms.Keys.Escape
                 ' KeyPreview lets the form see Escape before the focused button.
                 Me.DialogResult = DialogResult.No
