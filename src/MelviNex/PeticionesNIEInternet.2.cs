@@ -62,7 +62,7 @@ namespace MelviNex
             int row = view.FocusedRowHandle;
 
             // Obtener el valor de una celda específica
-            string that;
+            string aprobadoDenegado;
             string nuevo = view.GetFocusedRowCellValue("FASINTENDEFCLAVEUNICA").ToString();
             string strClave = view.GetFocusedRowCellValue("CLAVEUNICA").ToString();
             string crearnie = "N";
@@ -101,14 +101,14 @@ namespace MelviNex
 
             try
             {
-                that = view.GetFocusedRowCellValue("APROBADODENEGADO").ToString();
+                aprobadoDenegado = view.GetFocusedRowCellValue("APROBADODENEGADO").ToString();
             }
             catch (Exception)
             {
 
-                that = "";
+                aprobadoDenegado = "";
             }
-            if (that == "D")
+            if (aprobadoDenegado == "D")
             {
                 if (MessageBox.Show("Esta Petición estaba DENEGADA, ¿está seguro de APROBARLA ? ", "APROBAR PETICION",
                     MessageBoxButtons.YesNo) == DialogResult.Yes)
@@ -120,7 +120,7 @@ namespace MelviNex
                     crearnie = "N";
                 }
             }
-            else if (that == "A")
+            else if (aprobadoDenegado == "A")
             {
                 if (MessageBox.Show("Esta Petición ya estaba APROBADA, ¿está seguro de APROBAR de nuevo?", "APROBAR PETICION",
                     MessageBoxButtons.YesNo) == DialogResult.Yes)
