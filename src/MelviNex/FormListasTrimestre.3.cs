@@ -61,12 +61,12 @@ namespace MelviNex
                 
                 // Each index is -1 when the code lacks that text; the chain below only tests for
                 // presence.
-                int ememegeIndex = idpartido.IndexOf("PG");
-                int doscuatroIndex = idpartido.IndexOf("14");
+                int pgIndex = idpartido.IndexOf("PG");
+                int catorceIndex = idpartido.IndexOf("14");
                 int siete = idpartido.IndexOf("7");//buscar si es siete 
                 int nueve = idpartido.IndexOf("9");
-                int gta = idpartido.IndexOf("PV");
-                int ppvv=idpartido.IndexOf("PGD");
+                int pv = idpartido.IndexOf("PV");
+                int pgd=idpartido.IndexOf("PGD");
                 int pmed = idpartido.IndexOf("PM");
                 
                 var idlet = datos.Tables[0].Rows[i]["idLetrado"].ToString();
@@ -89,16 +89,16 @@ namespace MelviNex
                 SqlWindows = "";
 
                 // '&' is the non-short-circuit AND on bools; the result is the same as '&&' here.
-                if (siete > -1 & ememegeIndex > -1 )
+                if (siete > -1 & pgIndex > -1 )
                 { SqlWindows = " (strPartidoCyrobex = '14PG') "; }
 
                 // Codes where "PG" starts past position 0 or is absent get the related-type
                 // search; a code starting with "PG" keeps only what was set above.
-                if (ememegeIndex < 1)
+                if (pgIndex < 1)
                 {
-                    if (gta > -1)
+                    if (pv > -1)
                     {
-                        if (doscuatroIndex > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG') "; }
+                        if (catorceIndex > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG') "; }
                         if (siete > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG') "; }
                         // Checks run in order and the last match wins, e.g. a code holding both
                         // "14" and "9" ends with the '9PG' filter.
@@ -106,9 +106,9 @@ namespace MelviNex
 
                     }
 
-                    if (ppvv > -1)
+                    if (pgd > -1)
                     {
-                        if (doscuatroIndex > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG' or strPartidoCyrobex = '14PV' or strPartidoCyrobex = '7PV') "; }
+                        if (catorceIndex > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG' or strPartidoCyrobex = '14PV' or strPartidoCyrobex = '7PV') "; }
                         if (siete > -1) { SqlWindows = " (strPartidoCyrobex = '14PG' or strPartidoCyrobex = '7PG' or strPartidoCyrobex = '14PV' or strPartidoCyrobex = '7PV') ";}
 
                     }
