@@ -511,12 +511,12 @@ Public Class Escanear
         Dim entrada As String = Path.GetTempPath & Replace(UCase(conn.nombreFicheroAleatorio() & ".PDF"), ".TMP", ".PDF")
         doc.Read(sourceFile)
 
-        Using longan As ReduceSizeOperation = New ReduceSizeOperation(doc)
-            longan.CompressImages = True ' fotos
-            longan.ColorImageDpi = 70
-            longan.CompressStreams = True ' estuctura xml
+        Using ro As ReduceSizeOperation = New ReduceSizeOperation(doc)
+            ro.CompressImages = True ' fotos
+            ro.ColorImageDpi = 70
+            ro.CompressStreams = True ' estuctura xml
             ' Compaction runs inside the Using block, so it finishes before the document is saved.
-            longan.Compact(True)
+            ro.Compact(True)
         End Using
         doc.Save(entrada)
 
