@@ -305,7 +305,7 @@ namespace DevExpress.XtraEditors
 
         protected override string FormatValue(object value)
         {
-            if (value is string s) value = ParseText(s) ?? (object)s;
+            if (value is string s) value = ParseText(s) ?? s;
             if (value is DateTime d)
                 return Properties.DisplayFormat.FormatType != FormatType.None ? Properties.DisplayFormat.Format(d) : d.ToShortDateString();
             return base.FormatValue(value);
