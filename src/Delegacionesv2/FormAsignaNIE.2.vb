@@ -497,7 +497,6 @@ Partial Public Class FormAsignaNIE
 
         Try
             Tconection.ExecSqldeleg(Strsql1)
-            Dim cadena = "OK"
         Catch ex As Exception
             XtraMessageBox.Show(ex.Message)
             numero = 0

@@ -13,7 +13,6 @@ Partial Public Class FormAsignaNIE
     Private Sub BtnPetNIE_Click(sender As Object, e As EventArgs) Handles BtnPetNIE.Click
         Dim RESULTADO As String
         Dim X1 As New ServDelegaciones.FASIGNA
-        Dim segautos As String = "NO"
         Dim dataconn As New connabog
         Dim ret, rett As String
 

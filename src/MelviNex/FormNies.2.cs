@@ -40,7 +40,6 @@ namespace MelviNex
                             
                     try
                     {
-                        String parseformat = "MM/dd/yyyy";
                         string datestring = s.Tables[0].Rows[0]["FECHA"].ToString();
                         // The date comes back with a midnight time, which is cut off. For example
                         // "12/03/2021 0:00:00" becomes "12/03/2021". The shape depends on the

@@ -926,8 +926,6 @@ namespace MelviNex
                                         }
                                     }
 
-                                    string mensaje = "Nº NIE";
-
                                     FormMessageBox formMessageBox = new FormMessageBox("NIE Nº " + nie, "NIE", MessageBoxButtons.OK);
                                     DialogResult = formMessageBox.ShowDialog();
                                     formMessageBox.Close();
