@@ -463,8 +463,7 @@ namespace MelviNex
         private void BtnBuscarNIE_Click(object sender, EventArgs e)
         {
             ConnAbog connAbog = new ConnAbog();
-            bool flag = TextBusNIE.Text.Length == 11;
-            if (flag)
+            if (TextBusNIE.Text.Length == 11)
             {
                 // Single quotes are doubled so that the typed number stays inside the SQL string
                 // literal. Without this, a quote would end the literal and break the query.
@@ -472,8 +471,7 @@ namespace MelviNex
                 DataSet dataSet = connAbog.CreateDataSetremoto(cmdText);
                 // Only the first matching row is used. If the registry holds more than one row for
                 // the number, the rest are ignored.
-                bool flag2 = dataSet.Tables[0].Rows.Count > 0;
-                if (flag2)
+                if (dataSet.Tables[0].Rows.Count > 0)
                 {
                     TextNumero.Text = dataSet.Tables[0].Rows[0]["NUMERO"].ToString();
                     TextNumero.Refresh();
@@ -527,8 +525,7 @@ namespace MelviNex
             this.RadioSExo.ReadOnly = e;
             this.RadioEnvio.ReadOnly = e;
             this.RadioRegeco.ReadOnly = e;
-            bool flag = e;
-            if (flag)
+            if (e)
             {
                 this.comboJuris1.Enabled = false;
                 this.comboPArtePRoc.Enabled = false;
@@ -553,8 +550,7 @@ namespace MelviNex
             string text = "";
             try
             {
-                bool flag = this.TextApellido1.Text.Length > 0;
-                if (flag)
+                if (this.TextApellido1.Text.Length > 0)
                 {
                     text = this.TextApellido1.Text;
                 }
@@ -564,8 +560,7 @@ namespace MelviNex
             }
             try
             {
-                bool flag2 = this.TextApellido2.Text.Length > 0;
-                if (flag2)
+                if (this.TextApellido2.Text.Length > 0)
                 {
                     text = text + " " + this.TextApellido2.Text;
                 }
@@ -575,8 +570,7 @@ namespace MelviNex
             }
             try
             {
-                bool flag3 = this.TextNombre.Text.Length > 0;
-                if (flag3)
+                if (this.TextNombre.Text.Length > 0)
                 {
                     // When both surnames are empty the text starts with ", ". Trim() below removes
                     // only the leading space, so LblDefendido shows ",C" in that case.
@@ -653,57 +647,47 @@ namespace MelviNex
             // This header is the baseline. The final check strips it out and tests whether
             // anything else was appended.
             string text = "Datos Obligatorios";
-            bool flag = estado != "ALTA";
-            if (flag)
+            if (estado != "ALTA")
             {
-                bool flag2 = TextNIE.Text.Length > 11 & TextNIE.Text.Length < 11;
-                if (flag2)
+                if (TextNIE.Text.Length > 11 & TextNIE.Text.Length < 11)
                 {
                     // This branch assigns instead of appending, so it would replace the header.
                     // The later fragments are still appended after it.
                     text = " - Error NIE ";
                 }
             }
-            bool flag3 = string.IsNullOrEmpty(textFEcha.Text);
-            if (flag3)
+            if (string.IsNullOrEmpty(textFEcha.Text))
             {
                 text += " - Error Fecha Solicitud";
             }
-            bool flag4 = comboMateria.Text.Length == 0;
-            if (flag4)
+            if (comboMateria.Text.Length == 0)
             {
                 text += " - Error Materia";
             }
-            bool flag5 = Combotipodoc.Text.Length == 0;
-            if (flag5)
+            if (Combotipodoc.Text.Length == 0)
             {
                 text += " - Error Tipo Documento";
             }
-            bool flag6 = TextNombre.Text.Length == 0;
-            if (flag6)
+            if (TextNombre.Text.Length == 0)
             {
                 text += " - Error Nombre Defendido";
             }
-            bool flag7 = TextApellido1.Text.Length == 0;
-            if (flag7)
+            if (TextApellido1.Text.Length == 0)
             {
                 text += " - Error Apellido1 Defendido";
             }
             // A missing sex adds two fragments, this one and " SEXO OBLIGATORIO" further down.
-            bool flag8 = RadioSExo.SelectedIndex < 0;
-            if (flag8)
+            if (RadioSExo.SelectedIndex < 0)
             {
                 text += " - Error Sexo";
             }
-            bool flag9 = texNunintFam.Text.Length == 0;
-            if (flag9)
+            if (texNunintFam.Text.Length == 0)
             {
                 text += " - Error Numero Miembros Unidad Familiar";
             }
             try
             {
-                bool flag10 = combotEstcivil.SelectionLength < 0;
-                if (flag10)
+                if (combotEstcivil.SelectionLength < 0)
                 {
                     text += " - Error Estado Civil";
                 }
@@ -712,8 +696,7 @@ namespace MelviNex
             {
                 text += " - Error Estado Civil";
             }
-            bool flag11 = TextPais.Text.Length == 0;
-            if (flag11)
+            if (TextPais.Text.Length == 0)
             {
                 text += " - Error PAIS";
             }
@@ -724,8 +707,7 @@ namespace MelviNex
             {
                 // Non-short-circuit & is used, so both sides are always evaluated. Materia "E"
                 // together with país "ESP" is reported as an error.
-                bool flag12 = comboMateria.EditValue.ToString() == "E" & TextPais.Text == "ESP";
-                if (flag12)
+                if (comboMateria.EditValue.ToString() == "E" & TextPais.Text == "ESP")
                 {
                     text += " MAATERIA EXTRANJERIA - Error PAIS NO Puede se ESPAÑA";
                 }
@@ -735,13 +717,11 @@ namespace MelviNex
             }
             try
             {
-                bool flag13 = RadioSExo.SelectedIndex < 0;
-                if (flag13)
+                if (RadioSExo.SelectedIndex < 0)
                 {
                     text += " SEXO OBLIGATORIO";
                 }
-                bool flag14 = TextPretension.Text.Length == 0;
-                if (flag14)
+                if (TextPretension.Text.Length == 0)
                 {
                     text += " PRETENSION  OBLIGATORIA";
                 }
@@ -753,8 +733,7 @@ namespace MelviNex
             // is reported as missing in either case.
             try
             {
-                bool flag15 = RadioRegeco.SelectedIndex < 0;
-                if (flag15)
+                if (RadioRegeco.SelectedIndex < 0)
                 {
                     text += " REGIMEN ECONOMICO OBLIGATORIO";
                 }
@@ -767,9 +746,8 @@ namespace MelviNex
             // is missing, text2 is " - Error Apellido1 Defendido", its length is not 0, and the
             // full text is returned.
             string text2 = text.Replace("Datos Obligatorios", "");
-            bool flag16 = text2.Length == 0;
             string result;
-            if (flag16)
+            if (text2.Length == 0)
             {
                 result = "NO";
             }
