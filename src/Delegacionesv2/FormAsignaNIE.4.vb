@@ -35,11 +35,11 @@ Partial Public Class FormAsignaNIE
                 If ret = False Then MsgBox("Error CIF/NIF") : controlcif = "SI" Else controlcif = "NO"
             End If
         End If
-        ' This is asked only when the ID passed. MsgBox style 4 shows Yes/No and 6 is the Yes
-        ' answer, so any other answer blocks the request through controlcif.
+        ' This is asked only when the ID passed. Any answer other than Yes blocks the request
+        ' through controlcif.
         If Checkaut.Checked = False And controlcif = "NO" Then
-            Dim respuesta As String = MsgBox("AUTORIZACION NO MARCADA, Continuar?", 4)
-            If respuesta = "6" Then controlcif = "NO" Else controlcif = "SI"
+            Dim respuesta As MsgBoxResult = MsgBox("AUTORIZACION NO MARCADA, Continuar?", MsgBoxStyle.YesNo)
+            If respuesta = MsgBoxResult.Yes Then controlcif = "NO" Else controlcif = "SI"
         End If
 
 
@@ -444,12 +444,11 @@ Partial Public Class FormAsignaNIE
 
                     End Try
                 End If
-                ' Authorisation is asked again when unchecked. A reply of 1 (OK) or 6 (Yes)
-                ' continues.
+                ' Authorisation is asked again when unchecked. A reply of OK or Yes continues.
                 Dim RESAUTO As String : RESAUTO = "KO"
                 If Checkaut.Checked = False Then
-                    Dim Mcheck As String = MsgBox("Autorización NO marcado, Continuar?", 4)
-                    If Mcheck = "1" Or Mcheck = "6" Then RESAUTO = "OK"
+                    Dim Mcheck As MsgBoxResult = MsgBox("Autorización NO marcado, Continuar?", MsgBoxStyle.YesNo)
+                    If Mcheck = MsgBoxResult.Ok Or Mcheck = MsgBoxResult.Yes Then RESAUTO = "OK"
                 Else
                     RESAUTO = "OK"
                 End If
