@@ -139,8 +139,8 @@ Namespace Delegacionesv2
             End If
 
             ' obligar a que se introduce cif o nif
-            If String.IsNullOrEmpty(txtcif.TextLength) Then
-                txtcif.Text = Text.Substring(0, 9)
+            If String.IsNullOrEmpty(txtcif.Text) Then
+                mensajerror = mensajerror & " CIF/NIF Obligatorio "
             End If
 
             Try

@@ -56,7 +56,7 @@ Partial Public Class FormAsignaNIE
                 ' through, and any text is shown as the error.
                 RESULTADO = comprobacion()
             Catch ex As Exception
-                MsgBox("Error Certificado")
+                MsgBox("Error Certificado") : Exit Sub
             End Try
             Dim VIOLENCIANN As String : VIOLENCIANN = "0"
 

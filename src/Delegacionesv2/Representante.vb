@@ -92,7 +92,7 @@ Public Class PedirDatos
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Only authorised entries go to the service. The row below is still added to dt and handed
-        ' back either way.
+        ' back either way, unless an authorised entry's number is invalid.
         If CheckBox1.Checked = True Then
             Dim params(9) As String
             ' "#" is the field separator in paramsn, so it is replaced with a space in any typed
@@ -139,13 +139,13 @@ Public Class PedirDatos
 
             Dim niedeleg = lbldniper.Text
             Dim coddeleg = lbldeleg.Text
-            ' If the number fails ValidateNif, nothing is sent and only a message is shown. The
-            ' form still records the row and closes.
+            ' If the number fails ValidateNif, nothing is sent, a message is shown and the form
+            ' stays open for the number to be corrected.
             If myobj.ValidateNif(DNI.Text) Then
                 pass = Servicios.altapeticion(paramsn, txtNumeroRegistro.Text, lbldniper.Text, lbldeleg.Text)
                 MsgBox(pass)
             Else
-                MsgBox("Error DNI")
+                MsgBox("Error DNI") : Exit Sub
             End If
 
         End If

@@ -1,3 +1,4 @@
+Imports System.Security.Cryptography.X509Certificates
 Imports Delegacionesv2
 
 ''' <summary>
@@ -80,6 +81,38 @@ Public Class NuevoNIETests
     End Sub
 
     <Fact>
+    Public Sub Sin_CIF_ni_NIF_no_se_envia()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        nie.combotipodoc.SelectedValue = "P"
+        nie.txtcif.Text = ""
+        nie.Checkaut.Checked = False
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() nie.BtnPetNIE.PerformClick(),
+                                                  Sub(f) If Mensaje(f).StartsWith("AUTORIZACION") Then f.DialogResult = DialogResult.Yes)
+
+        Assert.Equal("", nie.txtRegistro.Text)
+        Assert.Contains("CIF/NIF Obligatorio", Mensaje(avisos.Last()))
+        nie.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Sin_el_certificado_del_usuario_no_se_envia()
+        Dim nie As FormAsignaNIE = NuevoNIE()
+        Dim store As New X509Store(StoreName.My, StoreLocation.CurrentUser)
+        store.Open(OpenFlags.ReadWrite)
+        For Each cer As String In Certificados
+            store.Remove(Certificado(cer))
+        Next
+        store.Close()
+
+        Dim avisos As List(Of Form) = ConDialogos(Sub() nie.BtnPetNIE.PerformClick())
+
+        Assert.Equal("", nie.txtRegistro.Text)
+        Assert.Equal("Error Certificado", Mensaje(Assert.Single(avisos)))
+        nie.Close()
+    End Sub
+
+    <Fact>
     Public Sub Extranjeria_con_nacionalidad_espanola_no_se_envia()
         Dim nie As FormAsignaNIE = NuevoNIE()
         nie.RadioGroup1.EditValue = "E"
@@ -105,10 +138,13 @@ Public Class NuevoNIETests
         ConDialogos(Sub() nie.Butpareja.PerformClick(),
                     Sub(f)
                         Dim pareja As PedirDatos = CType(f, PedirDatos)
-                        pareja.DNI.Text = "11111111H"
+                        pareja.DNI.Text = "11111111A"
                         pareja.ape1.Text = "ROSA"
                         pareja.nom.Text = "EVA"
                         pareja.CheckBox1.Checked = True
+                        ' A number with a wrong letter is not sent nor kept: the form waits for it corrected.
+                        Assert.Equal("Error DNI", Mensaje(Assert.Single(ConDialogos(Sub() pareja.Button1.PerformClick()))))
+                        pareja.DNI.Text = "11111111H"
                         avisos = ConDialogos(Sub() pareja.Button1.PerformClick())
                     End Sub)
 
