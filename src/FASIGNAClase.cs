@@ -3058,7 +3058,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHASITUACION = System.DateTime.Now;
+			o.FECHASITUACION = System.DateTime.MinValue;
 		}
 		try 
 		{
@@ -3066,7 +3066,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHADESIGNA = System.DateTime.Now;
+			o.FECHADESIGNA = System.DateTime.MinValue;
 		}
 		try 
 		{
@@ -3074,7 +3074,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHAEXPORTAJUNTA = System.DateTime.Now;
+			o.FECHAEXPORTAJUNTA = System.DateTime.MinValue;
 		}
 		o.ARCHIVADO=r["ARCHIVADO"].ToString();
 		try 
@@ -3083,7 +3083,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHAIMPORTACIONJUNTA = System.DateTime.Now;
+			o.FECHAIMPORTACIONJUNTA = System.DateTime.MinValue;
 		}
 		o.APROBADO=r["APROBADO"].ToString();
 		o.RESOLUCION=r["RESOLUCION"].ToString();
@@ -3093,7 +3093,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHARESOLUCION = System.DateTime.Now;
+			o.FECHARESOLUCION = System.DateTime.MinValue;
 		}
 		o.LISTADO = int.Parse("0"+r["LISTADO"].ToString());
 		o.DEFENDIDONIF=r["DEFENDIDONIF"].ToString();

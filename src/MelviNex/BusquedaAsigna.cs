@@ -307,19 +307,19 @@ namespace MelviNex
                     llenacombobox(selcamponint, "NOMBRE");
                     break;
                 case "SITUACIONAC":
-                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE Twhere BOTON='A' and (CUAL='C' or CUAL='A') order by NOMBRE";
+                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE BOTON='A' and (CUAL='C' or CUAL='A') order by NOMBRE";
                     llenacombobox(selcamponint, "NOMBRE");
                     break;
                 case "SITUACIONAP":
-                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE Twhere BOTON='A' and (CUAL='P' or CUAL='A') order by NOMBRE";
+                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE BOTON='A' and (CUAL='P' or CUAL='A') order by NOMBRE";
                     llenacombobox(selcamponint, "NOMBRE");
                     break;
                 case "SITUACIONDC":
-                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE Twhere BOTON='D' and (CUAL='C' or CUAL='D') order by NOMBRE";
+                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE BOTON='D' and (CUAL='C' or CUAL='D') order by NOMBRE";
                     llenacombobox(selcamponint, "NOMBRE");
                     break;
                 case "SITUACIONDP":
-                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE Twhere BOTON='D' and (CUAL='P' or CUAL='D') order by NOMBRE";
+                    selROW = "SELECT [CLAVEUNICA],[CODIGO],[NOMBRE],[TIPOPROPUESTA] FROM [CAbogados].[dbo].[FTURNOSITUACION] WHERE BOTON='D' and (CUAL='P' or CUAL='D') order by NOMBRE";
                     llenacombobox(selcamponint, "NOMBRE");
                     break;
                 case "PRESTACIONES":

@@ -47,6 +47,9 @@ namespace MelviNex
 
         private void gridControl1_Click(object sender, EventArgs e)
         {
+            // A click on a column header or on empty space picks no member.
+            if (!gridView1.CalcHitInfo(((MouseEventArgs)e).Location).InRow)
+                return;
             var selectedRows = gridView1.GetSelectedRows();
             if (selectedRows == null || selectedRows.Length == 0)
                 return;

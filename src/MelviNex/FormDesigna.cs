@@ -118,7 +118,7 @@ public class FormDesigna : DevExpress.XtraEditors.XtraForm
                      "FROM bradetor3.dbo.FASIGNA LEFT JOIN bradetor.dbo.FTRIBUNA ON bradetor3.dbo.FASIGNA.TRIBUNAL = bradetor.dbo.FTRIBUNA.CODIGO\r\n" +
                      "LEFT JOIN bradetor.dbo.FTURNOSITUACION ON bradetor3.dbo.FASIGNA.SITUACION = bradetor.dbo.FTURNOSITUACION.CODIGO " +
                      "\r\n" +
-                     "where(bradetor3.dbo.FASIGNA.FECHASITUACION Between '" + dateEditIni.EditValue.ToString() + "' and '" + dateEditFin.EditValue.ToString() + "') " +
+                     "where(bradetor3.dbo.FASIGNA.FECHASITUACION Between '" + Convert.ToString(dateEditIni.EditValue) + "' and '" + Convert.ToString(dateEditFin.EditValue) + "') " +
                      " and(bradetor3.dbo.FASIGNA.civilpenal = '" + civpenal + "' " +
                      "and  (bradetor3.dbo.FASIGNA.partido = '" + deleg + "' or bradetor.dbo.FTRIBUNA.PARTIDO = '" + deleg + "') " +
                      " AND(bradetor3.dbo.FASIGNA.SITUACION <> '' " +
@@ -217,6 +217,7 @@ public class FormDesigna : DevExpress.XtraEditors.XtraForm
                     byte[] m = ws.Concatena(t.ToArray());
                     System.IO.MemoryStream output = new System.IO.MemoryStream();
                     output.Write(m, 0, m.Length);
+                    output.Position = 0;
                     AbrirPdf(output);
                 }
             }

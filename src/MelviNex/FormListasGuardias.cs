@@ -28,7 +28,7 @@ namespace MelviNex
         }
         private void rellenabuscar()
         {
-            string año = comboBoxEditAno.SelectedText;
+            string año = comboBoxEditAno.Text;
             int mes = comboBoxEditMes.SelectedIndex + 1;
             string añomes;
             if (mes.ToString().Length == 1)
@@ -41,8 +41,9 @@ namespace MelviNex
             }
             ConnAbog DS = new ConnAbog();
 
-            string sql = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + gridLookUpEditPartido.EditValue.ToString() + "'";
+            string sql = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + Convert.ToString(gridLookUpEditPartido.EditValue) + "'";
             DataSet DataSet = DS.CreateDataSet(sql);
+            if (DataSet.Tables[0].Rows.Count == 0) return;
 
             paga = Convert.ToBoolean(DataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 
@@ -250,7 +251,7 @@ namespace MelviNex
             DevExpress.XtraGrid.Views.Grid.GridView View = sender as DevExpress.XtraGrid.Views.Grid.GridView;
 
             Nuevo = "S";
-            string año = comboBoxEditAno.SelectedText;
+            string año = comboBoxEditAno.Text;
             int mes = comboBoxEditMes.SelectedIndex + 1;
             string añomes = año + mes.ToString().PadLeft(2, Convert.ToChar("0"));
 
@@ -272,7 +273,7 @@ namespace MelviNex
             {
 
 
-                string año = comboBoxEditAno.SelectedText;
+                string año = comboBoxEditAno.Text;
                 int mes = comboBoxEditMes.SelectedIndex + 1;
                 string añomes = año + mes.ToString().PadLeft(2, Convert.ToChar("0"));
 
@@ -396,12 +397,13 @@ namespace MelviNex
         private void BtnImprimir_Click(object sender, EventArgs e)
         {
             ConnAbog DS = new ConnAbog();
-            string año = comboBoxEditAno.SelectedText;
+            string año = comboBoxEditAno.Text;
             int mes = comboBoxEditMes.SelectedIndex + 1;
             string añomes = año + mes.ToString().PadLeft(2, Convert.ToChar("0"));
 
-            string sql = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + gridLookUpEditPartido.EditValue.ToString() + "'";
+            string sql = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + Convert.ToString(gridLookUpEditPartido.EditValue) + "'";
             DataSet DataSet = DS.CreateDataSet(sql);
+            if (DataSet.Tables[0].Rows.Count == 0) return;
 
             paga = Convert.ToBoolean(DataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 

@@ -125,6 +125,7 @@ namespace MelviNex
 			ConnAbog connAbog = new ConnAbog();
 			string arg = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
 			DataSet dataSet = connAbog.CreateDataSet(arg);
+			if (dataSet.Tables[0].Rows.Count == 0) return;
 			paga = Convert.ToBoolean(dataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 			particac = dataSet.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
 			string cReDetalle = "SELECT [strPartidoCyrobex],[intSecuencia],[idLetrado],NOMBRE,[strTelefono],[strMovil]\r\n   FROM[PROCAC].[dbo].[tblGuardiasLetrados]  inner join CAbogados.dbo.Fabogado on idLetrado = CODIGO where strPartidoCyrobex = '" + EscapeSql(particac) + "'";
@@ -143,6 +144,7 @@ namespace MelviNex
 			ConnAbog connAbog = new ConnAbog();
 			string arg = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
 			DataSet dataSet = connAbog.CreateDataSet(arg);
+			if (dataSet.Tables[0].Rows.Count == 0) return;
 			paga = Convert.ToBoolean(dataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 			particac = dataSet.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
 			string cReDetalle = "SELECT tblPartidosCyrobex.strPartidoCyrobex, tblGuardiasLetrados.intSecuencia, tblGuardiasLetrados.idLetrado, CAbogados.dbo.FABOGADO.NOMBRE, tblGuardiasLetrados.strTelefono, tblGuardiasLetrados.strMovil, tblPartidosCyrobex.strNombre\r\nFROM   PROCAC.dbo.tblGuardiasLetrados INNER JOIN CAbogados.dbo.FABOGADO ON tblGuardiasLetrados.idLetrado = CAbogados.dbo.FABOGADO.CODIGO INNER JOIN\r\n             PROCAC.dbo.tblPartidosCyrobex ON tblGuardiasLetrados.strPartidoCyrobex = tblPartidosCyrobex.strPartidoCyrobex\r\nWHERE tblGuardiasLetrados.strPartidoCyrobex='" + EscapeSql(particac) + "'";

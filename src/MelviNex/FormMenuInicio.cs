@@ -35,6 +35,7 @@ namespace MelviNex
             }
 
             store.Close();
+            if (comboBoxEditCert.Properties.Items.Count == 0) return;
             comboBoxEditCert.SelectedIndex = 0;
             BtnAceptar.Text = "Elegir Certificado"; 
         }
@@ -104,6 +105,7 @@ namespace MelviNex
                     comboBoxEditCert.Properties.Items.Add(cert.GetNameInfo(X509NameType.SimpleName, false));
                 }
                 store.Close();
+                if (comboBoxEditCert.Properties.Items.Count == 0) return;
                 comboBoxEditCert.SelectedIndex = 0;
                 BtnAceptar.Text = "Elegir Certificado"; 
             }

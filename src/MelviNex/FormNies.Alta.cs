@@ -998,6 +998,7 @@ namespace MelviNex
                 if (DialogResult.Yes == dialogResult)
                 {
                     string ret = actualizaalta("A");
+                    if (ret != "OK") return;
                     BtnRepresentante.Enabled = true;
                     BtnPareja.Enabled = true;
                     BtnFamiliares.Enabled = true;
@@ -1006,6 +1007,7 @@ namespace MelviNex
             else
             {
                 string ret = actualizaalta("A");
+                if (ret != "OK") return;
                 BtnRepresentante.Enabled = true;
                 BtnPareja.Enabled = true;
                 BtnFamiliares.Enabled = true;

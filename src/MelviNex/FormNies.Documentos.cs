@@ -463,6 +463,7 @@ namespace MelviNex
 
                     MemoryStream msresultado = new MemoryStream();
                     msresultado.Write(resultadoarchivo, 0, resultadoarchivo.Length);
+                    msresultado.Position = 0;
 
                     return msresultado;
             }
@@ -606,6 +607,7 @@ namespace MelviNex
                 {
                     MemoryStream msresultado = new MemoryStream();
                     msresultado.Write(ress,0,ress.Length);
+                    msresultado.Position = 0;
                     AbriPdfasp(msresultado);
                 }
 

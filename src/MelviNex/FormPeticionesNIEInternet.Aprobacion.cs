@@ -283,11 +283,11 @@ namespace MelviNex
                                 sqlMismoDni = "SELECT [idGuardias],[strApellido1],[strApellido2],[strNombre],[strEspecialidad],[strSexo],[strLugar],[strTDNI],[strDNI] FROM[PROCAC].[dbo].[tblGuardiasAsistencias] where   CONCAT([strApellido1], [strNombre])='" + Comillas(nombreCompleto) + "' AND idGuardias='" + idGuardias + "'";
                             }
                             dsMismoNombre = connAbog.CreateDataSet(sqlMismoDni);
-                            if (dsMismoDni.Tables[0].Rows.Count == 1)
+                            if (dsMismoNombre.Tables[0].Rows.Count == 1)
                             {
                                 sql = "UPDATE [PROCAC].[dbo].[tblGuardiasAsistencias] set strNIE='" + Comillas(nie) + "',strPDFNIE='" + Comillas(pdf) + "' where idGuardiasAsistencias='" + Comillas(clave) + "'";
                             }
-                            if (dsMismoDni.Tables[0].Rows.Count > 1)
+                            if (dsMismoNombre.Tables[0].Rows.Count > 1)
                             {
                                 if (strLugar == "J")
                                 {

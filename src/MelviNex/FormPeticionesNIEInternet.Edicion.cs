@@ -32,11 +32,11 @@ namespace MelviNex
                     sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + " " + System.Text.RegularExpressions.Regex.Replace(TxtApe2.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "");
                 else
                     sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "");
-                sqlnomb = sqlnomb + ", DEFENDIDOD='" + sqlape + "' ";
+                sqlnomb = sqlnomb + ", DEFENDIDO='" + sqlape + "' ";
                 ActualizaBBDD(sqlnomb);
                 gridControlWeb.RefreshDataSource();
                 gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDONOMBRE1", TxtNom.Text);
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOD", sqlape);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDO", sqlape);
             };
         }
 
@@ -175,13 +175,13 @@ namespace MelviNex
             string dire;
             if (e.KeyCode == Keys.Enter)
             {
-                string nombrevia = TxtNombreVia.Text;
-                sqlcommand = "NOMBREVIA='" + EscapeSql(nombrevia) + "'";
+                string numerocalle = TxtNcalle.Text;
+                sqlcommand = "NUMEROCALLE='" + EscapeSql(numerocalle) + "'";
                 dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
-                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "NOMBREVIA", TxtNombreVia.Text);
+                gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "NUMEROCALLE", TxtNcalle.Text);
             }
         }
 

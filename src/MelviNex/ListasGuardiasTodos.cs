@@ -29,9 +29,9 @@ namespace MelviNex
         }
         private void rellenabuscar()
         {
-            // The year is read from the combo's selected text; strAnoMes is year followed by a
+            // The year is read from the combo's text; strAnoMes is year followed by a
             // two-digit month, e.g. 2024 and March give "202403".
-            string auno = comboBoxEditAno.SelectedText;
+            string auno = comboBoxEditAno.Text;
             // SelectedIndex is 0-based, so January maps to 1; with no month picked it is -1 and
             // the month becomes 0.
             int amess = comboBoxEditMes.SelectedIndex + 1;
@@ -45,10 +45,10 @@ namespace MelviNex
                 amesss = auno + amess.ToString();
             }
             ConnAbog sql = new ConnAbog();
-            string sql2 = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + gridLookUpEditPartido.EditValue.ToString().Replace("'", "''") + "'";
+            string sql2 = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + Convert.ToString(gridLookUpEditPartido.EditValue).Replace("'", "''") + "'";
             DataSet dpaga = sql.CreateDataSet(sql2);
-            // Rows[0] assumes the selected district exists in tblPartidosCyrobex; with no district
-            // picked, EditValue is null and ToString throws before any query runs.
+            // With no district picked the query finds no row, and nothing is searched.
+            if (dpaga.Tables[0].Rows.Count == 0) return;
             paga = Convert.ToBoolean(dpaga.Tables[0].Rows[0]["blnPagaGuardia"]);
             particac = dpaga.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
             string condi;
@@ -131,11 +131,12 @@ namespace MelviNex
 
 
 
-            string auno = comboBoxEditAno.SelectedText;
+            string auno = comboBoxEditAno.Text;
             int amess = comboBoxEditMes.SelectedIndex + 1;
             string amesss = auno + amess.ToString().PadLeft(2, Convert.ToChar("0"));
-            string sql2 = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + gridLookUpEditPartido.EditValue.ToString().Replace("'", "''") + "'";
+            string sql2 = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + Convert.ToString(gridLookUpEditPartido.EditValue).Replace("'", "''") + "'";
             DataSet dpaga = sql.CreateDataSet(sql2);
+            if (dpaga.Tables[0].Rows.Count == 0) return;
             paga = Convert.ToBoolean(dpaga.Tables[0].Rows[0]["blnPagaGuardia"]);
             particac = dpaga.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
 

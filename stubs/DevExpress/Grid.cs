@@ -687,6 +687,13 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) { if (column != null) SetRowCellValue(rowHandle, column.FieldName, value); }
 
+        /// <summary>What lies under a point of the grid control: InRow for a data row's cells or indicator.</summary>
+        public DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo CalcHitInfo(Point pt)
+        {
+            var hit = dgv?.HitTest(pt.X - dgv.Left, pt.Y - dgv.Top);
+            return new DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo { InRow = hit != null && ValidRow(hit.RowIndex) };
+        }
+
         public int[] GetSelectedRows()
         {
             if (dgv == null) return RowCount > 0 ? new[] { 0 } : new int[0];
@@ -810,6 +817,7 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
     public class GridHitInfo
     {
+        public bool InRow { get; set; }
     }
 }
 

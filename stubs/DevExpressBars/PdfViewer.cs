@@ -60,10 +60,10 @@ namespace DevExpress.XtraPdfViewer
             DocumentFilePath = path;
         }
 
+        /// <summary>Reads the document from the stream's current position on.</summary>
         public void LoadDocument(Stream stream)
         {
             var copy = new MemoryStream();
-            if (stream.CanSeek) stream.Position = 0;
             stream.CopyTo(copy);
             Read(copy.ToArray());
             DocumentFilePath = null;

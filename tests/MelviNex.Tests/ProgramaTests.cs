@@ -173,9 +173,9 @@ namespace MelviNex.Tests
         }
 
         // Raises a mouse event (OnClick, OnDoubleClick) of a control as a click of the user does.
-        static void Raton(Control c, string evento)
+        static void Raton(Control c, string evento, EventArgs e = null)
         {
-            c.GetType().GetMethod(evento, System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { EventArgs.Empty });
+            c.GetType().GetMethod(evento, System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, new object[] { e ?? EventArgs.Empty });
         }
 
         [Fact]
@@ -185,6 +185,10 @@ namespace MelviNex.Tests
             ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d => d.DialogResult = DialogResult.Yes);
             Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
             Control<TextEdit>(f, "texNunintFam").Text = "3";
+            // Without its pretension the new case is not saved, and its people wait until it is.
+            ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick(), d => d.DialogResult = DialogResult.Yes);
+            Assert.Equal("", Control<TextEdit>(f, "TextNIE").Text);
+            Assert.False(Control<SimpleButton>(f, "BtnRepresentante").Enabled);
             Control<TextBox>(f, "TextPretension").Text = "MODIFICACION DE MEDIDAS";
             Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 0;
             ConDialogos(() => Control<SimpleButton>(f, "BtnNienuevo").PerformClick(), d => d.DialogResult = DialogResult.Yes);
@@ -391,10 +395,19 @@ namespace MelviNex.Tests
             return f;
         }
 
+        // The user clicks in the year after choosing it: the caret stands after it and nothing is highlighted.
+        static void SinResaltarElAno(Form f)
+        {
+            ComboBoxEdit ano = Control<ComboBoxEdit>(f, "comboBoxEditAno");
+            Assert.True(ano.Focus());
+            ano.Select(ano.Text.Length, 0);
+        }
+
         [Fact]
         public void ListasDeGuardiasAnadeUnaGuardiaEImprimeElMes()
         {
             Form f = Guardias("Listas de guardias", "9", 12);
+            SinResaltarElAno(f);
             DataGridView lista = Control<GridControl>(f, "gridControl1").Controls.OfType<DataGridView>().Single();
             int antes = lista.Rows.Count;
             ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
@@ -492,6 +505,8 @@ namespace MelviNex.Tests
         public void TodasLasGuardiasBuscaElMesEImprime()
         {
             Form f = Guardias("Listas de guardias (todas)", "9", 12);
+            SinResaltarElAno(f);
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.Contains(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>(), r => r["NOMBRE"].ToString() == "MARTIN DIAZ, LUCIA");
             Control<SimpleButton>(f, "BtnImprimir").PerformClick();
         }
@@ -530,13 +545,19 @@ namespace MelviNex.Tests
         public void ColegiadosBuscaAlLetradoPorSuNombre()
         {
             Form f = Abre("Colegiados");
+            int claveTrasLaCabecera = -1;
             ConDialogos(() => Control<SimpleButton>(f, "BtnNombre").PerformClick(), d =>
             {
                 GridControl lista = Control<GridControl>(d, "gridControl1");
                 DevExpress.XtraGrid.Views.Grid.GridView vista = (DevExpress.XtraGrid.Views.Grid.GridView)lista.MainView;
                 vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CODIGO").ToString() == "103");
-                Raton(lista, "OnClick");
+                // A click on a column header picks nobody; one on the row picks its member.
+                Raton(lista, "OnClick", new MouseEventArgs(MouseButtons.Left, 1, lista.Grid.Left + 40, lista.Grid.Top + lista.Grid.ColumnHeadersHeight / 2, 0));
+                claveTrasLaCabecera = ((FormColegiadosBusca)f).clave;
+                System.Drawing.Rectangle fila = lista.Grid.GetRowDisplayRectangle(vista.FocusedRowHandle, false);
+                Raton(lista, "OnClick", new MouseEventArgs(MouseButtons.Left, 1, lista.Grid.Left + fila.X + 40, lista.Grid.Top + fila.Y + fila.Height / 2, 0));
             });
+            Assert.Equal(0, claveTrasLaCabecera);
             Assert.Equal("RUIZ MORENO, PEDRO", Control<TextEdit>(f, "textEditNomComp").Text);
         }
 
@@ -646,6 +667,33 @@ namespace MelviNex.Tests
         }
 
         [Fact]
+        public void SinCertificadosElInicioLosBuscaDeNuevoAlAceptar()
+        {
+            X509Store store = new X509Store(StoreName.My, StoreLocation.CurrentUser);
+            store.Open(OpenFlags.ReadWrite);
+            X509Certificate2Collection instalados = new X509Certificate2Collection(store.Certificates);
+            store.RemoveRange(instalados);
+            try
+            {
+                FormMenuInicio inicio = new FormMenuInicio();
+                inicio.Show();
+                Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                Assert.Empty(Application.OpenForms.OfType<FormMenuP>());
+                ConCertificado(() =>
+                {
+                    Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                    Control<SimpleButton>(inicio, "BtnAceptar").PerformClick();
+                });
+                Assert.Single(Application.OpenForms.OfType<FormMenuP>());
+            }
+            finally
+            {
+                store.AddRange(instalados);
+                store.Close();
+            }
+        }
+
+        [Fact]
         public void AltaDeNieCargaSusListas()
         {
             Form f = Abre("Alta de NIE");
@@ -676,6 +724,8 @@ namespace MelviNex.Tests
             }, "prueba-algeciras.cer");
             Assert.Single(Application.OpenForms.OfType<FormMenuP>()).Controls.OfType<SimpleButton>().Single(b => b.Text == "Designaciones").PerformClick();
             Form f = Assert.Single(Application.OpenForms.OfType<FormDesigna>());
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Assert.Equal(0, Filas(Control<GridControl>(f, "gridControl1").DataSource));
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
             Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 1;
@@ -699,10 +749,15 @@ namespace MelviNex.Tests
         [InlineData("Listas de guardias")]
         [InlineData("Listas de guardias (todas)")]
         [InlineData("Letrados por partido")]
-        public void LasListasCarganLosPartidos(string opcion)
+        public void LasListasCarganLosPartidosYSinElegirUnoNoBuscanNiImprimen(string opcion)
         {
             Form f = Abre(opcion);
             Assert.NotEqual(0, Filas(Control<GridLookUpEdit>(f, "gridLookUpEditPartido").Properties.DataSource));
+            int abiertas = Application.OpenForms.Count;
+            Control<SimpleButton>(f, "BtnBuscar").PerformClick();
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
+            Assert.Null(Control<GridControl>(f, "gridControl1").DataSource);
+            Assert.Equal(abiertas, Application.OpenForms.Count);
         }
 
         [Fact]
@@ -795,6 +850,8 @@ namespace MelviNex.Tests
             fasigna.OBSERVA = observa;
             Assert.Equal("Actualizado correctamente", fasigna.Actualizar());
             Assert.Equal(observa, FASIGNAClase.Buscar("NUMERO = 1").OBSERVA);
+            // A date the case does not have is not written back.
+            Assert.Equal(DBNull.Value, Fasigna("03260000001")["FECHADESIGNA"]);
             Assert.Null(FASIGNAClase.Tabla("SELECT * FROM NOEXISTE"));
         }
     }
