@@ -335,22 +335,7 @@ namespace DevExpress.XtraEditors
                 if (i < 0) Text = value == null ? "" : value.ToString();
             }
         }
-        /// <summary>The selected part of the text; a chosen item stays wholly selected after the editor loses focus.</summary>
-        public new string SelectedText { get => Focused ? base.SelectedText : keptSelection; set => base.SelectedText = value; }
-        string keptSelection = "";
-        bool choosing;
-        protected override void OnSelectedIndexChanged(EventArgs e)
-        {
-            choosing = true;
-            try { base.OnSelectedIndexChanged(e); } finally { choosing = false; }
-            keptSelection = SelectedIndex >= 0 ? Text : "";
-        }
-        protected override void OnTextChanged(EventArgs e)
-        {
-            base.OnTextChanged(e);
-            if (!choosing) keptSelection = SelectedIndex >= 0 && Text == Convert.ToString(SelectedItem) ? Text : "";
-            EditValueChanged?.Invoke(this, e);
-        }
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); EditValueChanged?.Invoke(this, e); }
         public void BeginInit() { }
         public void EndInit() { }
     }
