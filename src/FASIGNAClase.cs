@@ -3124,7 +3124,7 @@ public class FASIGNAClase
 		} 
 		catch 
 		{
-			o.FECHANACIMIENTO = System.DateTime.Now;
+			o.FECHANACIMIENTO = System.DateTime.MinValue;
 		}
 		o.NACIONALIDAD=r["NACIONALIDAD"].ToString();
 		o.ESTADOCIVIL=r["ESTADOCIVIL"].ToString();

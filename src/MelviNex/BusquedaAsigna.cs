@@ -421,8 +421,9 @@ namespace MelviNex
         /// </summary>
         private void gridControl1_DoubleClick(object sender, EventArgs e)
         {
-            // Needs at least one selected row, so double-clicking an empty grid reaches index 0 of
-            // an empty array.
+            // An empty grid has no selected row, so a double click there picks nothing.
+            if (gridView1.GetSelectedRows().Length == 0)
+                return;
             DataRow row1 = gridView1.GetDataRow(gridView1.GetSelectedRows()[0]);
             FormNies fn = this.Owner as FormNies;
             // Position 0 is CLAVEUNICA in every query. The unboxing cast needs that column to be

@@ -69,9 +69,9 @@ namespace MelviNex
                 string snom = "";
 
                 // PASAMOS A MAYUSCULA TODO QUITAMOS TILDES Y CARACTERES EXTRAÑOS
-                sape1 = System.Text.RegularExpressions.Regex.Replace(this.TxtApe1.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 ]+", "");
-                sape2 = System.Text.RegularExpressions.Regex.Replace(this.TxtApe2.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 ]+", "");
-                snom = System.Text.RegularExpressions.Regex.Replace(this.Txtnombre.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 ]+", "");
+                sape1 = System.Text.RegularExpressions.Regex.Replace(this.TxtApe1.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC);
+                sape2 = System.Text.RegularExpressions.Regex.Replace(this.TxtApe2.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC);
+                snom = System.Text.RegularExpressions.Regex.Replace(this.Txtnombre.Text.ToUpper().Normalize(System.Text.NormalizationForm.FormD), "[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC);
 
         
         

@@ -99,9 +99,9 @@ namespace MelviNex
             if (error.Length == 0)
             {
                 string Ape1, Ape2, Nombr;
-                Ape1 = Regex.Replace(TxtApe1.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 ]+", "");
-                Ape2 = Regex.Replace(TxtApe2.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 ]+", "");
-                Nombr = Regex.Replace(Txtnombre.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 ]+", "");
+                Ape1 = Regex.Replace(TxtApe1.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
+                Ape2 = Regex.Replace(TxtApe2.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
+                Nombr = Regex.Replace(Txtnombre.Text.ToUpper().Normalize(NormalizationForm.FormD), @"[^a-zÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
                 string esPEc = "";
                 switch (comboBoxEditEspec.SelectedIndex)
                 {

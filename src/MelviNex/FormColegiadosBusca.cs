@@ -150,17 +150,22 @@ namespace MelviNex
             ConnAbog conexion = new ConnAbog();
             WsDelegacionesCs.Delegaciones servicio = new WsDelegacionesCs.Delegaciones();
             // The photo is requested before the number is parsed, so a non-numeric entry still
-            // triggers a service call. Only a missing image from the service stops the rest of the
-            // lookup from running.
-            byte[] foto = servicio.CargaFoto(numero);
-            // A reply of four bytes or fewer is not treated as an image. In that case pictureBox1
-            // keeps whatever photo the previous search showed.
-            if (foto.Length > 4)
+            // triggers a service call. A reply of four bytes or fewer, one that is not an image or
+            // a failed call shows no photo, and the rest of the lookup still runs.
+            pictureBox1.Image = null;
+            try
             {
-                // The stream is not disposed because Image.FromStream needs its source stream to
-                // stay open for as long as the image is in use.
-                MemoryStream flujo = new MemoryStream(foto);
-                pictureBox1.Image = Image.FromStream(flujo);
+                byte[] foto = servicio.CargaFoto(numero);
+                if (foto.Length > 4)
+                {
+                    // The stream is not disposed because Image.FromStream needs its source stream
+                    // to stay open for as long as the image is in use.
+                    MemoryStream flujo = new MemoryStream(foto);
+                    pictureBox1.Image = Image.FromStream(flujo);
+                }
+            }
+            catch (Exception)
+            {
             }
             try
             {

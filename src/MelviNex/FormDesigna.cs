@@ -122,8 +122,8 @@ public class FormDesigna : DevExpress.XtraEditors.XtraForm
                      " and(bradetor3.dbo.FASIGNA.civilpenal = '" + civpenal + "' " +
                      "and  (bradetor3.dbo.FASIGNA.partido = '" + deleg + "' or bradetor.dbo.FTRIBUNA.PARTIDO = '" + deleg + "') " +
                      " AND(bradetor3.dbo.FASIGNA.SITUACION <> '' " +
-                     "Or bradetor3.dbo.FASIGNA.SITUACION Is Not Null " +
-                     "or bradetor3.dbo.FASIGNA.SITUACION <>'INS') AND (SITUACION <> 'P' and SITUACION <> 'F')) order by defendido";
+                     "and bradetor3.dbo.FASIGNA.SITUACION Is Not Null " +
+                     "and bradetor3.dbo.FASIGNA.SITUACION <>'INS') AND (SITUACION <> 'P' and SITUACION <> 'F')) order by defendido";
             DataSet dsa = conn.CreateDataSet(sql1);
             gridControl1.DataSource = dsa.Tables[0];
         }

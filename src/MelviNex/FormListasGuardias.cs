@@ -425,6 +425,7 @@ WHERE(PROCAC.dbo.tblGuardias.strAnoMes = '" + añomes + "') AND(PROCAC.dbo.tblGu
                 orden = "ORDER BY PROCAC.dbo.tblGuardias.idGuardias desc";
             }
             DataSet dsBuscaGuardias = DS.CreateDataSet(sql1+orden);
+            if (dsBuscaGuardias.Tables[0].Rows.Count == 0) return;
             string fecha = "01/" + mes.ToString().PadLeft(2, '0') + "/" + año;
             DateTime parsedDate = DateTime.Parse(fecha);
 

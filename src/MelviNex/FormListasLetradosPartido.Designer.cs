@@ -154,6 +154,7 @@ namespace MelviNex
 				orden = " order by intSecuencia desc";
 			}
 			DataSet dataSet3 = connAbog.CreateDataSet(cReDetalle + orden);
+			if (dataSet3.Tables[0].Rows.Count == 0) return;
 			ListaLetradoPartidosReport1 listaLetradoPartidosReport = new ListaLetradoPartidosReport1();
 			listaLetradoPartidosReport.DataSource = dataSet3;
 			listaLetradoPartidosReport.lblNcoleg.DataBindings.Add("Text", listaLetradoPartidosReport.DataSource, "idLetrado");

@@ -92,9 +92,9 @@ namespace MelviNex
                 if (siete > -1 & pgIndex > -1 )
                 { SqlWindows = " (strPartidoCyrobex = '14PG') "; }
 
-                // Codes where "PG" starts past position 0 or is absent get the related-type
-                // search; a code starting with "PG" keeps only what was set above.
-                if (pgIndex < 1)
+                // Codes where "PG" is absent or at position 0, and "PGD" codes, get the
+                // related-type search; other "PG" codes keep only what was set above.
+                if (pgIndex < 1 || pgd > -1)
                 {
                     if (pv > -1)
                     {

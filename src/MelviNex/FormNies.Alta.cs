@@ -400,16 +400,16 @@ namespace MelviNex
 
                 }
                 consensql = consensql + ",DEFENDIDOAPE1";
-                consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextApellido1.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper() + "'";
-                fasig.DEFENDIDOAPE1 = Regex.Replace(TextApellido1.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper();
+                consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextApellido1.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper() + "'";
+                fasig.DEFENDIDOAPE1 = Regex.Replace(TextApellido1.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper();
 
                 try
                 {
                     if (TextApellido2.Text.Length > 0)
                     {
                         consensql = consensql + ",DEFENDIDOAPE2";
-                        consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextApellido2.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper() + "'";
-                        fasig.DEFENDIDOAPE2 = Regex.Replace(TextApellido2.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper();
+                        consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextApellido2.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper() + "'";
+                        fasig.DEFENDIDOAPE2 = Regex.Replace(TextApellido2.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper();
                     }
                 }
                 catch (Exception)
@@ -420,8 +420,8 @@ namespace MelviNex
                 try
                 {
                     consensql = consensql + ",DEFENDIDONOMBRE1";
-                    consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextNombre.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper() + "'";
-                    fasig.DEFENDIDONOMBRE1 = Regex.Replace(TextNombre.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 ]+", "").ToUpper();
+                    consensqlinsert = consensqlinsert + "," + "'" + Regex.Replace(TextNombre.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper() + "'";
+                    fasig.DEFENDIDONOMBRE1 = Regex.Replace(TextNombre.Text.ToUpper().Normalize(NormalizationForm.FormD), "[^a-zñÑA-z0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC).ToUpper();
 
                     consensql = consensql + ",DEFENDIDO";
                     consensqlinsert = consensqlinsert + "," + "'" + EscaparSql(LblDefendido.Text.ToUpper()) + "'";

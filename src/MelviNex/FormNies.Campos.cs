@@ -163,15 +163,15 @@ namespace MelviNex
                 }
                 if (!string.IsNullOrEmpty(TextCP.Text.ToUpper()))
                 {
-                    // Postal codes fill five one-character boxes in turn. The code must be at
-                    // least five characters long, or Substring throws and, since no caller catches
-                    // it, the whole fill fails. Example: "28013" gives cp1="2", cp2="8", cp3="0",
+                    // Postal codes fill five one-character boxes in turn; a shorter code leaves the
+                    // last boxes blank. Example: "28013" gives cp1="2", cp2="8", cp3="0",
                     // cp4="1", cp5="3".
-                    pdfStamper.AcroFields.SetField("cp1", TextCP.Text.Substring(0, 1));
-                    pdfStamper.AcroFields.SetField("cp2", TextCP.Text.Substring(1, 1));
-                    pdfStamper.AcroFields.SetField("cp3", TextCP.Text.Substring(2, 1));
-                    pdfStamper.AcroFields.SetField("cp4", TextCP.Text.Substring(3, 1));
-                    pdfStamper.AcroFields.SetField("cp5", TextCP.Text.Substring(4, 1));
+                    string cp = TextCP.Text.PadRight(5);
+                    pdfStamper.AcroFields.SetField("cp1", cp.Substring(0, 1));
+                    pdfStamper.AcroFields.SetField("cp2", cp.Substring(1, 1));
+                    pdfStamper.AcroFields.SetField("cp3", cp.Substring(2, 1));
+                    pdfStamper.AcroFields.SetField("cp4", cp.Substring(3, 1));
+                    pdfStamper.AcroFields.SetField("cp5", cp.Substring(4, 1));
                 }
                 if (!String.IsNullOrEmpty(Textfijo.Text.ToUpper()))
                 {

@@ -513,7 +513,7 @@ namespace MelviNex
         {
             try
             {
-                string idficha = (sender as DevExpress.XtraGrid.Views.Grid.GridView).GetFocusedRowCellValue("CLAVEUNICA").ToString();
+                string idficha = gridViewEnt.GetFocusedRowCellValue("CLAVEUNICA").ToString();
                 
                 Delegaciones wsdele = new Delegaciones();
                     string b64filedoc = wsdele.EnviarArichivoPdf(idficha, "E");

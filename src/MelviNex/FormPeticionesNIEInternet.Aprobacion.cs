@@ -433,9 +433,9 @@ namespace MelviNex
                     DataSet dataSetRegistro = connAbog.CreateDataSet(consultaRegistro);
                     try
                     {
-                        if (dataSet.Tables[0].Rows.Count > 0)
+                        if (dataSetRegistro.Tables[0].Rows.Count == 0)
                         {
-                            result = string.Format("{0},{1}", dataSet.Tables[0].Rows[0]["strNIE"].ToString(), dataSet.Tables[0].Rows[0]["Numero"].ToString());
+                            result = "N,N";
                         }
                     }
                     catch (Exception)

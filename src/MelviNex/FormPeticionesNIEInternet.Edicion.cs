@@ -26,12 +26,12 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 //Actualizamos nombre
-                string sqlnomb = "DEFENDIDONOMBRE1='" + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + "'";
+                string sqlnomb = "DEFENDIDONOMBRE1='" + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC) + "'";
                 string sqlape;
                 if (TxtApe2.Text.Length > 0)
-                    sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + " " + System.Text.RegularExpressions.Regex.Replace(TxtApe2.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "");
+                    sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC) + " " + System.Text.RegularExpressions.Regex.Replace(TxtApe2.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC) + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC);
                 else
-                    sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "") + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 ]+", "");
+                    sqlape = System.Text.RegularExpressions.Regex.Replace(txtApe1.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC) + ", " + System.Text.RegularExpressions.Regex.Replace(TxtNom.Text.Normalize(System.Text.NormalizationForm.FormD), @"[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(System.Text.NormalizationForm.FormC);
                 sqlnomb = sqlnomb + ", DEFENDIDO='" + sqlape + "' ";
                 ActualizaBBDD(sqlnomb);
                 gridControlWeb.RefreshDataSource();
@@ -294,7 +294,7 @@ namespace MelviNex
             }
         }
 
-        private void checkEditAuto_KeyDown(object sender, KeyEventArgs e)
+        private void checkEditAuto_Click(object sender, EventArgs e)
         {
             string aut;
             if (checkEditAuto.Checked)
@@ -312,7 +312,7 @@ namespace MelviNex
             gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "AUTORIZACION", aut);
         }
 
-        private void checkEditMenor_KeyDown(object sender, KeyEventArgs e)
+        private void checkEditMenor_Click(object sender, EventArgs e)
         {
             string aut;
             if (checkEditMenor.Checked)

@@ -158,6 +158,7 @@ namespace MelviNex
                 orderby = " ORDER BY PROCAC.dbo.tblGuardias.intSecuencia desc";
             }
             DataSet ds = sql.CreateDataSet(sql1+orderby);
+            if (ds.Tables[0].Rows.Count == 0) return;
 
             string dd;
             // Builds the first day of the month as dd/MM/yyyy; DateTime.Parse reads it with the
@@ -175,8 +176,6 @@ namespace MelviNex
             listasg.lblSecuencia.DataBindings.Add("Text", listasg.DataSource, "intSecuencia");
             listasg.lblObs.DataBindings.Add("Text", listasg.DataSource, "strTelefono");
             listasg.lblTelefono.DataBindings.Add("Text", listasg.DataSource, "strMovil");
-            // Rows[0] throws when the month has no duties, so printing needs at least one matching
-            // row.
             listasg.LblDeleg.Text = "GUARDIAS DEL MES DE " + mesess.ToUpper() + " DE " + auno;
             listasg.LblLinea2.Text = "PARTIDO DE " + ds.Tables[0].Rows[0]["strNombre"];
             listasg.CreateDocument();

@@ -619,16 +619,16 @@ INNER JOIN (
             {
 
            
-            string strsql = "DEFENDIDOAPE1='" + Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + "'";
+            string strsql = "DEFENDIDOAPE1='" + Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + "'";
 
             string nuevonombre;
             if (TxtApe2.Text.Length > 0)
             {
-                 nuevonombre = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                 nuevonombre = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
             }
             else
             {
-                 nuevonombre = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                 nuevonombre = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
             }
           
             strsql = strsql + ", DEFENDIDO='" + nuevonombre + "' ";

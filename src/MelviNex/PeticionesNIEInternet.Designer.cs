@@ -659,13 +659,13 @@ namespace MelviNex
             checkEditMenor.Properties.Caption = "Menor";
             checkEditMenor.Size = new Size(75, 20);
             checkEditMenor.TabIndex = 55;
-            checkEditMenor.KeyDown += checkEditMenor_KeyDown;
+            checkEditMenor.Click += checkEditMenor_Click;
             checkEditAuto.Location = new Point(165, 154);
             checkEditAuto.Name = "checkEditAuto";
             checkEditAuto.Properties.Caption = "Autorización";
             checkEditAuto.Size = new Size(83, 20);
             checkEditAuto.TabIndex = 54;
-            checkEditAuto.KeyDown += checkEditAuto_KeyDown;
+            checkEditAuto.Click += checkEditAuto_Click;
             TxtCP.Location = new Point(10, 151);
             TxtCP.Name = "TxtCP";
             TxtCP.Size = new Size(97, 20);

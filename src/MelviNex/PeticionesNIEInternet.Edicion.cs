@@ -20,20 +20,20 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 // The surname is split into base letters plus marks (FormD), and everything
-                // outside A–Z, digits, spaces and Ñ is stripped. So "Peña-Ruíz" becomes "PeaRuiz",
-                // because FormD splits Ñ into N plus a mark. No quote can survive, which is why
-                // this value needs no EscapaSql.
-                String cad="DEFENDIDOAPE2='" + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + "'";
+                // outside A–Z, digits, spaces and the tilde of Ñ is stripped, then Ñ is put back
+                // together (FormC). So "Peña-Ruíz" becomes "PeñaRuiz". No quote can survive, which
+                // is why this value needs no EscapaSql.
+                String cad="DEFENDIDOAPE2='" + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + "'";
                 string af;
                 // DEFENDIDO is rebuilt as "APE1 APE2, NOMBRE" or, with no second surname, "APE1,
                 // NOMBRE". It must stay in step with the name parts it is made from.
                 if (TxtApe2.Text.Length > 0)
                 {
-                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
                 }
                 else
                 {
-                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
                 }
                 cad = cad + ", DEFENDIDO='" + af + "' ";
                 ActualizaBBDD(cad);
@@ -47,17 +47,17 @@ namespace MelviNex
         {
             if (e.KeyCode == Keys.Enter)
             {
-                String cad = "DEFENDIDONOMBRE1='" + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + "'";
+                String cad = "DEFENDIDONOMBRE1='" + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + "'";
                 string af;
                 // The same rebuild as in TxtApe2_KeyDown, so either field updates the full name
                 // the same way.
                 if (TxtApe2.Text.Length > 0)
                 {
-                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + " " + Regex.Replace(TxtApe2.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
                 }
                 else
                 {
-                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "") + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 ]+", "");
+                    af = Regex.Replace(txtApe1.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC) + ", " + Regex.Replace(TxtNom.Text.Normalize(NormalizationForm.FormD), "[^a-zA-ZÑ0-9 \u0303]+|(?<![Nn])\u0303", "").Normalize(NormalizationForm.FormC);
                 }
                 cad = cad + ", DEFENDIDO='" + af + "' ";
                 ActualizaBBDD(cad);
@@ -339,11 +339,10 @@ namespace MelviNex
                 gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "DEFENDIDOCP", TxtCP.Text);
             }
         }
-        private void checkEditAuto_KeyDown(object sender, KeyEventArgs e)
+        private void checkEditAuto_Click(object sender, EventArgs e)
         {
             String valor;
-            // These handlers save on any key, not just Enter, and store the state before the key
-            // takes effect.
+            // A click or Space toggles the box first, so these handlers save its new state.
             if (checkEditAuto.Checked == true)
             {
                 valor = "S";
@@ -357,7 +356,7 @@ namespace MelviNex
             gridControlWeb.RefreshDataSource();
             gridViewWeb.SetRowCellValue(gridViewWeb.FocusedRowHandle, "AUTORIZACION", valor);
         }
-        private void checkEditMenor_KeyDown(object sender, KeyEventArgs e)
+        private void checkEditMenor_Click(object sender, EventArgs e)
         {
             String valor;
             if (checkEditMenor.Checked == true)

@@ -54,6 +54,10 @@ namespace MelviNex.Tests
             Assert.Contains("(" + nies.TextNombre.Text.ToUpper() + ")", texto);
             Assert.Contains("(" + nies.TextApellido1.Text.ToUpper() + ")", texto);
             Assert.Contains("(" + nies.TextCP.Text.Substring(4, 1) + ")", texto);
+            // A postal code shorter than its five boxes is printed too.
+            nies.TextCP.Text = "112";
+            nies.BtnImpform.PerformClick();
+            Assert.Equal(2, Application.OpenForms.OfType<VisorPDF2>().Count());
         }
     }
 }

@@ -347,7 +347,12 @@ namespace MelviNex.Tests
             Control<TextEdit>(f, "TxtCP").Text = "11201";
             foreach (string campo in new[] { "TxtApe2", "TxtNcalle", "gridLookUpEditTvia", "TxtCP" })
                 typeof(Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(Control<Control>(f, campo), new object[] { new KeyEventArgs(Keys.Enter) });
+            // A click on the authorisation box saves its new state.
+            CheckEdit autorizacion = Control<CheckEdit>(f, "checkEditAuto");
+            string autorizada = autorizacion.Checked ? "N" : "S";
+            Raton(autorizacion, "OnClick");
             DataRow peticion = new ConnAbog().CreateDataSet("SELECT * FROM FPETICIONNIESINTERNET WHERE CLAVEUNICA = 4").Tables[0].Rows[0];
+            Assert.Equal(autorizada, peticion["AUTORIZACION"]);
             Assert.Equal("DIAZ SANZ, ROSA", peticion["DEFENDIDO"]);
             Assert.Equal("9", peticion["NUMEROCALLE"].ToString());
             Assert.Equal("AV", peticion["TIPOVIA"]);
@@ -364,6 +369,11 @@ namespace MelviNex.Tests
             Control<SimpleButton>(f, "BtnHisto").PerformClick();
             DataTable lista = (DataTable)Control<GridControl>(f, "gridControlWeb").DataSource;
             Assert.Equal(new[] { "DIAZ", "MORA", "RUIZ", "VEGA" }, lista.Rows.Cast<DataRow>().Select(r => r["DEFENDIDOAPE1"].ToString()).OrderBy(a => a));
+            // A period across two months takes the days of both.
+            Control<DateEdit>(f, "dateEditInit").EditValue = new DateTime(2026, 11, 30);
+            Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 3);
+            Control<SimpleButton>(f, "BtnHisto").PerformClick();
+            Assert.Equal(2, Filas(Control<GridControl>(f, "gridControlWeb").DataSource));
         }
 
         [Fact]
@@ -460,7 +470,7 @@ namespace MelviNex.Tests
                 Control<SimpleButton>(d, "simpleButton1").PerformClick();
             });
             DataTable asistencias = (DataTable)Control<GridControl>(f, "gridControlAsis").DataSource;
-            Assert.Contains(asistencias.Rows.Cast<DataRow>(), r => r["strApellido1"].ToString() == "PENA" && r["strEspecialidad"].ToString() == "G");
+            Assert.Contains(asistencias.Rows.Cast<DataRow>(), r => r["strApellido1"].ToString() == "PEÑA" && r["strEspecialidad"].ToString() == "G");
         }
 
         [Fact]
@@ -531,11 +541,13 @@ namespace MelviNex.Tests
             Control<ComboBoxEdit>(f, "comboBoxEditAno").Text = "2026";
             Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 3;
             Control<ComboBoxEdit>(f, "comboPartido").SelectedIndex = 1;
+            // A duty whose type follows the district's number and holds "PG" (14PGD) is checked too.
+            new ConnAbog().ExecSql("INSERT INTO PROCAC.dbo.tblGuardias (idGuardiasCabecera, idPartidos, strPartidoCyrobex, strAnoMes, dtmFecha, idLetrado, intSecuencia, intLetradoSustituido, intContadorAsistencias) VALUES (1, 14, '14PGD', '202612', '2026-12-04', 103, 1, 0, 0)");
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
-            DataRow repetida = Assert.Single(((DataTable)Control<GridControl>(f, "gridRepe").DataSource).Rows.Cast<DataRow>());
-            Assert.Equal("14PV", repetida["Partido_DUP"]);
-            Assert.Equal("14PG", repetida["Partido"]);
-            Assert.Equal("05/12/2026", repetida["FECHA"]);
+            DataRow[] repetidas = ((DataTable)Control<GridControl>(f, "gridRepe").DataSource).Rows.Cast<DataRow>().ToArray();
+            Assert.Equal(new[] { "14PGD", "14PV" }, repetidas.Select(r => r["Partido_DUP"].ToString()));
+            Assert.All(repetidas, r => Assert.Equal("14PG", r["Partido"]));
+            Assert.All(repetidas, r => Assert.Equal("05/12/2026", r["FECHA"]));
             Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 0;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.Equal(0, Filas(Control<GridControl>(f, "gridControlLista").DataSource));
@@ -567,6 +579,10 @@ namespace MelviNex.Tests
             Form f = Abre("Consulta de NIE");
             ConDialogos(() => Control<SimpleButton>(f, "BtnNIE").PerformClick(), d =>
             {
+                // A double click on an empty result picks nothing.
+                Control<TextEdit>(d, "textbusca").Text = "00000000T";
+                Control<SimpleButton>(d, "simpleButton1").PerformClick();
+                Raton(Control<GridControl>(d, "gridControl1"), "OnDoubleClick");
                 Control<TextEdit>(d, "textbusca").Text = "11111111H";
                 Control<SimpleButton>(d, "simpleButton1").PerformClick();
             });
@@ -729,6 +745,8 @@ namespace MelviNex.Tests
             Control<DateEdit>(f, "dateEditIni").EditValue = new DateTime(2026, 11, 1);
             Control<DateEdit>(f, "dateEditFin").EditValue = new DateTime(2026, 12, 31);
             Control<RadioGroup>(f, "radioGroup1").SelectedIndex = 1;
+            // A case whose situation is INS is not listed.
+            new ConnAbog().ExecSql("INSERT INTO CABOGADOS3.dbo.FASIGNA (NUMERO, FECHA, PARTIDO, CIVILPENAL, SITUACION, FECHASITUACION, REGISTRO) VALUES (0, '2026-11-21', '9', 'C', 'INS', '2026-11-21', '03260000090')");
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.Equal("03260000002", Assert.Single(((DataTable)Control<GridControl>(f, "gridControl1").DataSource).Rows.Cast<DataRow>())["REGISTRO"]);
             Control<SimpleButton>(f, "BtnPrintEj").PerformClick();
@@ -757,6 +775,12 @@ namespace MelviNex.Tests
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Control<SimpleButton>(f, "BtnImprimir").PerformClick();
             Assert.Null(Control<GridControl>(f, "gridControl1").DataSource);
+            Assert.Equal(abiertas, Application.OpenForms.Count);
+            // Nor does a district with no lawyers or duties print.
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = "9VG";
+            foreach (ComboBoxEdit c in f.Controls.Find("comboBoxEditAno", true).Concat(f.Controls.Find("comboBoxEditMes", true)))
+                c.SelectedIndex = 0;
+            Control<SimpleButton>(f, "BtnImprimir").PerformClick();
             Assert.Equal(abiertas, Application.OpenForms.Count);
         }
 
@@ -790,14 +814,29 @@ namespace MelviNex.Tests
         [Fact]
         public void ColegiadosMuestraLaFicha()
         {
+            System.IO.MemoryStream png = new System.IO.MemoryStream();
+            new System.Drawing.Bitmap(4, 4).Save(png, System.Drawing.Imaging.ImageFormat.Png);
+            ConnAbog c = new ConnAbog();
+            c.ExecSql("UPDATE CABOGADOS.dbo.FABOGADO SET FOTO = @foto WHERE CODIGO = 101", new System.Data.SqlClient.SqlParameter("@foto", png.ToArray()));
+            c.ExecSql("UPDATE CABOGADOS.dbo.FABOGADO SET FOTO = @foto WHERE CODIGO = 102", new System.Data.SqlClient.SqlParameter("@foto", System.Text.Encoding.ASCII.GetBytes("SIN IMAGEN")));
             Form f = Abre("Colegiados");
+            PictureBox foto = Control<PictureBox>(f, "pictureBox1");
             Control<TextEdit>(f, "TextBusCol").Text = "101";
             Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
             Assert.Equal("GOMEZ SANCHEZ, ANTONIO", Control<TextEdit>(f, "textEditNomComp").Text);
+            Assert.NotNull(foto.Image);
+            // A photo that is not an image shows none, and the member still loads.
+            Control<TextEdit>(f, "TextBusCol").Text = "102";
+            Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
+            Assert.Equal("MARTIN DIAZ, LUCIA", Control<TextEdit>(f, "textEditNomComp").Text);
+            Assert.Null(foto.Image);
+            Control<TextEdit>(f, "TextBusCol").Text = "101";
+            Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
             Control<TextEdit>(f, "TextBusCol").Text = "999";
             Control<SimpleButton>(f, "BtnBuscarNUM").PerformClick();
             Assert.Equal("", Control<TextEdit>(f, "textEditNomComp").Text);
             Assert.Null(Control<GridControl>(f, "gridControlTurno").DataSource);
+            Assert.Null(foto.Image);
         }
 
         [Fact]
@@ -852,6 +891,7 @@ namespace MelviNex.Tests
             Assert.Equal(observa, FASIGNAClase.Buscar("NUMERO = 1").OBSERVA);
             // A date the case does not have is not written back.
             Assert.Equal(DBNull.Value, Fasigna("03260000001")["FECHADESIGNA"]);
+            Assert.Equal(DBNull.Value, Fasigna("03260000001")["FECHANACIMIENTO"]);
             Assert.Null(FASIGNAClase.Tabla("SELECT * FROM NOEXISTE"));
         }
     }
