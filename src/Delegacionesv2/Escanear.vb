@@ -85,23 +85,20 @@ Public Class Escanear
                 VSTwain1.PixelType = Vintasoft.Twain.PixelType.Gray
                 VSTwain1.Resolution = 100
                 VSTwain1.DuplexEnabled = False
-                ' Without a feeder the glass is scanned.
-                If VSTwain1.FeederPresent Then
+                Dim alimentador As Boolean = VSTwain1.FeederPresent
+                If alimentador Then
                     ' -1 asks the source for any number of transfers, so the whole feeder stack is
                     ' scanned.
                     VSTwain1.XferCount = -1
                     VSTwain1.FeederEnabled = True
                     VSTwain1.AutoFeed = True
-                    If VSTwain1.FeederLoaded Then
-                        ' Each batch gets a new file, so its pages are not added to the previous
-                        ' scan.
-                        nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
-                        numPagina = 0
-                        VSTwain1.Acquire()
-                    Else
-                        MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
-                    End If
+                End If
+                ' Without a feeder the glass is scanned.
+                If alimentador AndAlso Not VSTwain1.FeederLoaded Then
+                    MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                 Else
+                    ' Each batch gets a new file, so its pages are not added to the previous
+                    ' scan.
                     nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
                     numPagina = 0
                     VSTwain1.Acquire()
@@ -396,17 +393,14 @@ Public Class Escanear
                 VSTwain1.Resolution = 100
                 ' This is the only setting that differs from comenzarEscaneado.
                 VSTwain1.DuplexEnabled = True
-                If VSTwain1.FeederPresent Then
+                Dim alimentador As Boolean = VSTwain1.FeederPresent
+                If alimentador Then
                     VSTwain1.XferCount = -1 'Permite mas de 30 docs en el ADF
                     VSTwain1.FeederEnabled = True
                     VSTwain1.AutoFeed = True
-                    If VSTwain1.FeederLoaded Then
-                        nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
-                        numPagina = 0
-                        VSTwain1.Acquire()
-                    Else
-                        MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
-                    End If
+                End If
+                If alimentador AndAlso Not VSTwain1.FeederLoaded Then
+                    MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                 Else
                     nombrefichero = Path.GetTempPath & conn.nombreFicheroAleatorio() & ".pdf"
                     numPagina = 0

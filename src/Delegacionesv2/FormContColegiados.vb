@@ -77,25 +77,22 @@ Public Class FormContColegiados
                 VSTwain1.PixelType = PixelType.Gray
                 VSTwain1.Resolution = 100
                 VSTwain1.DuplexEnabled = False
-                If VSTwain1.FeederPresent Then
+                Dim alimentador As Boolean = VSTwain1.FeederPresent
+                If alimentador Then
                     ' In TWAIN, -1 means keep transferring until the feeder is empty.
                     VSTwain1.XferCount = -1
                     VSTwain1.FeederEnabled = True
                     VSTwain1.AutoFeed = True
-                    If VSTwain1.FeederLoaded Then
-                        ' Each scan writes to a fresh file, so pages from an earlier scan are
-                        ' never appended.
-                        nombrefichero = System.IO.Path.GetTempPath & conn.nombreFicheroAleatorio & ".pdf"
-                        ' numPagina is a String. "0" + 1 converts to 1 and is stored back as "1".
-                        numPagina = 0
+                End If
+                ' Without a feeder the glass is scanned.
+                If alimentador AndAlso Not VSTwain1.FeederLoaded Then
 
-                        VSTwain1.Acquire()
-                    Else
-
-                        MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
-                    End If
+                    MsgBox("El escaner no tiene documentos", MsgBoxStyle.Information)
                 Else
+                    ' Each scan writes to a fresh file, so pages from an earlier scan are
+                    ' never appended.
                     nombrefichero = System.IO.Path.GetTempPath & conn.nombreFicheroAleatorio & ".pdf"
+                    ' numPagina is a String. "0" + 1 converts to 1 and is stored back as "1".
                     numPagina = 0
 
                     VSTwain1.Acquire()
