@@ -1310,7 +1310,7 @@ public class FASIGNAClase
 			}
 			else if (index==22)
 			{
-				return OBSERVA.ToString();
+				return OBSERVA ?? "";
 			}
 			else if (index==23)
 			{
@@ -1482,7 +1482,7 @@ public class FASIGNAClase
 			}
 			else if (index==65)
 			{
-				return OBSERVAINT.ToString();
+				return OBSERVAINT ?? "";
 			}
 			else if (index==66)
 			{
@@ -2204,7 +2204,7 @@ public class FASIGNAClase
 			}
 			else if (index=="OBSERVA")
 			{
-				return OBSERVA.ToString();
+				return OBSERVA ?? "";
 			}
 			else if (index=="SITUACION")
 			{
@@ -2376,7 +2376,7 @@ public class FASIGNAClase
 			}
 			else if (index=="OBSERVAINT")
 			{
-				return OBSERVAINT.ToString();
+				return OBSERVAINT ?? "";
 			}
 			else if (index=="DEFENEMAIL")
 			{
@@ -3014,8 +3014,9 @@ public class FASIGNAClase
 		FASIGNAClase o;
 				
 		o = new FASIGNAClase();
-		o.CLAVEUNICA = int.Parse("0"+r["CLAVEUNICA"].ToString());
-		o.NUMERO = int.Parse("0"+r["NUMERO"].ToString());
+		// A NULL number reads as 0; PadLeft leaves a negative one as it is.
+		o.CLAVEUNICA = int.Parse(r["CLAVEUNICA"].ToString().PadLeft(1, '0'));
+		o.NUMERO = int.Parse(r["NUMERO"].ToString().PadLeft(1, '0'));
 		try 
 		{
 			o.FECHA = System.DateTime.Parse(r["FECHA"].ToString());
@@ -3028,8 +3029,8 @@ public class FASIGNAClase
 		o.MATERIA=r["MATERIA"].ToString();
 		o.TRIBUNAL=r["TRIBUNAL"].ToString();
 		o.NUMEROPROC=r["NUMEROPROC"].ToString();
-		o.LETRADO1 = int.Parse("0"+r["LETRADO1"].ToString());
-		o.LETRADO2 = int.Parse("0"+r["LETRADO2"].ToString());
+		o.LETRADO1 = int.Parse(r["LETRADO1"].ToString().PadLeft(1, '0'));
+		o.LETRADO2 = int.Parse(r["LETRADO2"].ToString().PadLeft(1, '0'));
 		o.CODIGOPROC=r["CODIGOPROC"].ToString();
 		o.PROCEDIMIE=r["PROCEDIMIE"].ToString();
 		o.CONTRARIO=r["CONTRARIO"].ToString();
@@ -3038,7 +3039,7 @@ public class FASIGNAClase
 		o.DEFENDIDOCP=r["DEFENDIDOCP"].ToString();
 		o.DEFENDIDOP=r["DEFENDIDOP"].ToString();
 		o.PENASOLICI=r["PENASOLICI"].ToString();
-		o.TRASPASADO = short.Parse("0"+r["TRASPASADO"].ToString());
+		o.TRASPASADO = short.Parse(r["TRASPASADO"].ToString().PadLeft(1, '0'));
 		try 
 		{
 			o.FECHA_ENT = System.DateTime.Parse(r["FECHA_ENT"].ToString());
@@ -3095,13 +3096,13 @@ public class FASIGNAClase
 		{
 			o.FECHARESOLUCION = System.DateTime.MinValue;
 		}
-		o.LISTADO = int.Parse("0"+r["LISTADO"].ToString());
+		o.LISTADO = int.Parse(r["LISTADO"].ToString().PadLeft(1, '0'));
 		o.DEFENDIDONIF=r["DEFENDIDONIF"].ToString();
 		o.DEFENDIDOFIJO=r["DEFENDIDOFIJO"].ToString();
 		o.DEFENDIDOMOVIL=r["DEFENDIDOMOVIL"].ToString();
 		o.PAIS=r["PAIS"].ToString();
-		o.NLISTADO = int.Parse("0"+r["NLISTADO"].ToString());
-		o.IDEXP = int.Parse("0"+r["IDEXP"].ToString());
+		o.NLISTADO = int.Parse(r["NLISTADO"].ToString().PadLeft(1, '0'));
+		o.IDEXP = int.Parse(r["IDEXP"].ToString().PadLeft(1, '0'));
 		o.DEFENDIDONOMBRE1=r["DEFENDIDONOMBRE1"].ToString();
 		o.DEFENDIDOAPE1=r["DEFENDIDOAPE1"].ToString();
 		o.DEFENDIDOAPE2=r["DEFENDIDOAPE2"].ToString();
@@ -3138,13 +3139,13 @@ public class FASIGNAClase
 		o.OBSERVAINT=r["OBSERVAINT"].ToString();
 		o.DEFENEMAIL=r["DEFENEMAIL"].ToString();
 		o.TIPOENVIO=r["TIPOENVIO"].ToString();
-		o.FASINTENDEFCLAVEUNICA = int.Parse("0"+r["FASINTENDEFCLAVEUNICA"].ToString());
+		o.FASINTENDEFCLAVEUNICA = int.Parse(r["FASINTENDEFCLAVEUNICA"].ToString().PadLeft(1, '0'));
 		o.TIPOPROPUESTA=r["TIPOPROPUESTA"].ToString();
 		o.TIPOVIA=r["TIPOVIA"].ToString();
-		o.NUMEROCALLE = int.Parse("0"+r["NUMEROCALLE"].ToString());
+		o.NUMEROCALLE = int.Parse(r["NUMEROCALLE"].ToString().PadLeft(1, '0'));
 		o.LETRA=r["LETRA"].ToString();
 		o.ESCALERA=r["ESCALERA"].ToString();
-		o.PISO = int.Parse("0"+r["PISO"].ToString());
+		o.PISO = int.Parse(r["PISO"].ToString().PadLeft(1, '0'));
 		o.PUERTA=r["PUERTA"].ToString();
 		o.OTROS=r["OTROS"].ToString();
 		o.PROVINCIAINE=r["PROVINCIAINE"].ToString();
@@ -3153,13 +3154,13 @@ public class FASIGNAClase
 		o.NOMBREVIA=r["NOMBREVIA"].ToString();
 		o.PRESTACIONESTIPO=r["PRESTACIONESTIPO"].ToString();
 		o.PROPUESTAAJG=r["PROPUESTAAJG"].ToString();
-		o.INGRESOS = decimal.Parse("0"+r["INGRESOS"].ToString());
+		o.INGRESOS = decimal.Parse(r["INGRESOS"].ToString().PadLeft(1, '0'));
 		o.OBSERVAINGRESOS=r["OBSERVAINGRESOS"].ToString();
 		o.ESTADOEXPTE=r["ESTADOEXPTE"].ToString();
 		o.TURNOESPECIAL=r["TURNOESPECIAL"].ToString();
 		o.TIPOPROCADRIANO=r["TIPOPROCADRIANO"].ToString();
 		o.ORGANOJUDICIAL=r["ORGANOJUDICIAL"].ToString();
-		o.NINTFAM = int.Parse("0"+r["NINTFAM"].ToString());
+		o.NINTFAM = int.Parse(r["NINTFAM"].ToString().PadLeft(1, '0'));
 		o.PORTAL=r["PORTAL"].ToString();
 		o.BLOQUE=r["BLOQUE"].ToString();
 		return o;

@@ -43,6 +43,7 @@ Public Class FormPeticionesInternet
     End Sub
 
     Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim conexion As New connabog
         Dim pdf As String = DataGridView2.Rows(e.RowIndex).Cells("PDF").Value
         Dim servicio As New lormevo.Asigna

@@ -77,6 +77,8 @@ namespace MelviNex
                 }
             }
             idguardias = "";
+            lblcolidcabecera.Text = "";
+            lblidpartido.Text = "";
             gridControlAsis.DataSource = null;
             try
             {
@@ -388,8 +390,9 @@ namespace MelviNex
                 }
 
             }
-            catch (System.Exception)
+            catch (System.Exception ex)
             {
+                MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK);
             }
         }
 

@@ -220,8 +220,7 @@ namespace MelviNex
                 }
                 catch (Exception)
                 {
-
-
+                    validacionObligatorios = "Faltan dato NUMERO CALLE ";
                 }
 
                 try
@@ -249,8 +248,7 @@ namespace MelviNex
                 }
                 catch (Exception)
                 {
-
-
+                    validacionObligatorios = "Faltan dato PISO ";
                 }
                 try
                 {

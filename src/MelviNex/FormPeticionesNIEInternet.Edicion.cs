@@ -145,9 +145,9 @@ namespace MelviNex
         {
             if (e.KeyCode == Keys.Enter)
             {
-                var via = gridLookUpEditTvia.EditValue.ToString();
+                var via = Convert.ToString(gridLookUpEditTvia.EditValue);
                 string sqlcommand = "TIPOVIA='" + EscapeSql(via) + "'";
-                string dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                string dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -161,7 +161,7 @@ namespace MelviNex
             {
                 var nombrevia = TxtNombreVia.Text;
                 string sqlcommand = "NOMBREVIA='" + EscapeSql(nombrevia) + "'";
-                string dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                string dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -177,7 +177,7 @@ namespace MelviNex
             {
                 string numerocalle = TxtNcalle.Text;
                 sqlcommand = "NUMEROCALLE='" + EscapeSql(numerocalle) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -193,7 +193,7 @@ namespace MelviNex
             {
                 string nombreletra = TxtLetra.Text;
                 sqlcommand = "LETRA='" + EscapeSql(nombreletra) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -209,7 +209,7 @@ namespace MelviNex
             {
                 string nombreescalera = TxtEscalera.Text;
                 sqlcommand = "ESCALERA='" + EscapeSql(nombreescalera) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -225,7 +225,7 @@ namespace MelviNex
             {
                 string nombrepiso = TxtPiso.Text;
                 sqlcommand = "PISO='" + EscapeSql(nombrepiso) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -241,7 +241,7 @@ namespace MelviNex
             {
                 string nombrepuerta = TxtPta.Text;
                 sqlcommand = "PUERTA='" + EscapeSql(nombrepuerta) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();
@@ -257,7 +257,7 @@ namespace MelviNex
             {
                 string otros = TxtOtros.Text;
                 sqlcommand = "OTROS='" + EscapeSql(otros) + "'";
-                dire = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
+                dire = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " " + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 sqlcommand = sqlcommand + ", DEFENDIDOD='" + EscapeSql(dire) + "' ";
                 ActualizaBBDD(sqlcommand);
                 gridControlWeb.RefreshDataSource();

@@ -76,13 +76,14 @@ namespace MelviNex
 
         /// <summary>
         /// Saves the entered person under the current case, reloads the three grids and, if
-        /// Autorización is ticked, queues a data request. It does nothing while lblnumero is "0".
+        /// Autorización is ticked, queues a data request. It does nothing while lblnumero is "0" or a
+        /// lookup is empty.
         /// </summary>
         private void BtnAñadir_Click(object sender, EventArgs e)
         {
             string auto = "N";
             ConnAbog cnn = new ConnAbog();
-            if (lblnumero.Text != "0")
+            if (lblnumero.Text != "0" && gridLookUpEdittupodoc.EditValue != null && gridLookUpEditparent.EditValue != null)
             {
                 string command = "";
                 if (checkAuto.Checked == true)
@@ -94,8 +95,7 @@ namespace MelviNex
                 // FASIGNAPAREJA, not FASIGNAFAMILIARES.
                 if (LblTitulo.Text == "Familiares")
                 {
-                    // Both lookups must hold a value, because EditValue.ToString() is called on
-                    // each. Names are stored in upper case.
+                    // Names are stored in upper case.
                     command = " INSERT INTO BRADETOR3.[dbo].[FASIGNAFAMILIARES] ([NUMERO],[TDNI],[DNI],[APE1],[APE2],[NOMBRE],[PARENTESCO],[Autorizacion],[SEXO])" +
                         " VALUES(" + Convert.ToInt32(lblnumero.Text) + ",'" + comillas(gridLookUpEdittupodoc.EditValue.ToString()) + "','" + comillas(texDNI.Text) + "','" + comillas(texApe1.Text.ToUpper()) + "','" + comillas(textApe2.Text.ToUpper()) + "','" + comillas(textNom.Text.ToUpper()) + "','" + comillas(gridLookUpEditparent.EditValue.ToString()) + "','" + auto + "','" + comillas(Convert.ToString(RadioSExo.EditValue)) + "')";
                 }

@@ -190,10 +190,11 @@ namespace MelviNex
                         insertarFA(numero, niefa, civilp, tmateria, strClave);
 
                     }
-                    catch (Exception)
+                    catch (Exception ex)
                     {
                         crearnie = "N";
-
+                        MessageBox.Show(ex.Message, "APROBAR PETICION", MessageBoxButtons.OK);
+                        return;
                     }
 
                 }

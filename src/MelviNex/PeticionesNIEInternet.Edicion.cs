@@ -168,12 +168,12 @@ namespace MelviNex
         {
             if (e.KeyCode == Keys.Enter)
             {
-                String valor = gridLookUpEditTvia.EditValue.ToString();
+                String valor = Convert.ToString(gridLookUpEditTvia.EditValue);
                 String cad = "TIPOVIA='" + EscapaSql(valor) + "'";
                 // The full address is recomposed from every address field, so one change rewrites
                 // DEFENDIDOD. Note there is no space before "Nº", e.g. "CALLE MAYORNº 5 ESC A 2
-                // B". EditValue must not be null, or ToString throws.
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                // B". With no street type chosen the address starts with a space.
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 // The composed address is stored in DEFENDIDOD.
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
@@ -188,7 +188,7 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 String cad = "NOMBREVIA='" + EscapaSql(TxtNombreVia.Text)  + "'";
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
@@ -202,7 +202,7 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 cad = "NUMEROCALLE='" + EscapaSql(TxtNcalle.Text) + "'";
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
@@ -216,7 +216,7 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 cad = "LETRA='" + EscapaSql(TxtLetra.Text) + "'";
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
@@ -230,7 +230,7 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 cad = "ESCALERA='" + EscapaSql(TxtEscalera.Text) + "'";
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
@@ -244,7 +244,7 @@ namespace MelviNex
             if (e.KeyCode == Keys.Enter)
             {
                 cad = "PISO='" + EscapaSql(TxtPiso.Text) + "'";
-                String dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
+                String dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " ESC " + TxtEscalera.Text + " "
                     + TxtPiso.Text + " " + TxtPta.Text + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);
@@ -272,7 +272,7 @@ namespace MelviNex
                 }
                 // Example: Escalera "A", Piso "2", Pta "B" gives "CALLE MAYORNº 5  ESC A2  Pta B
                 // ", with the doubled spaces as built.
-                dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " "
+                dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + " "
                     + t1 + TxtPiso.Text + " " + t2 + " " + TxtOtros.Text;
 
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
@@ -299,7 +299,7 @@ namespace MelviNex
                 }
                 // Here the escalera part follows the number directly, and a space comes before the
                 // floor, so the spacing differs from TxtPta_KeyDown.
-                dir = gridLookUpEditTvia.EditValue.ToString() + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + t1
+                dir = Convert.ToString(gridLookUpEditTvia.EditValue) + " " + TxtNombreVia.Text.ToUpper() + "Nº " + TxtNcalle.Text + t1
                     + " " + TxtPiso.Text + " " + t2 + " " + TxtOtros.Text;
                 cad = cad + ", DEFENDIDOD='" + EscapaSql(dir) + "' ";
                 ActualizaBBDD(cad);

@@ -35,6 +35,8 @@ Public Class PeticionesTests
     Public Sub Aprobar_da_el_NIE_y_muestra_su_PDF()
         Dim peticiones As FormPeticionesInternet = Peticion(3)
         Dim antes As List(Of Integer) = Claves(peticiones)
+        ' A click on a column's title opens no request.
+        GetType(FormPeticionesInternet).GetMethod("DataGridView2_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(peticiones, {peticiones.DataGridView2, New DataGridViewCellEventArgs(0, -1)})
 
         Dim dialogos As List(Of Form) = ConDialogos(Sub() peticiones.Aprobar.PerformClick(), AddressOf Responder)
 

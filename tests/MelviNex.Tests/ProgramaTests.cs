@@ -143,12 +143,22 @@ namespace MelviNex.Tests
         [Fact]
         public void ConsultaDeNieGuardaLoModificado()
         {
+            new ConnAbog().ExecSql("UPDATE CABOGADOS3.dbo.FASIGNA SET PISO = 2 WHERE NUMERO = 1");
             Form f = Consulta("03260000001");
             Control<SimpleButton>(f, "BtnModificar").PerformClick();
             Control<TextEdit>(f, "texNunintFam").Text = "2";
             Control<TextBox>(f, "TextPretension").Text = "DEFENSA PENAL";
             Control<ComboBox>(f, "comboPArtePRoc").SelectedIndex = 1;
             Control<TextBox>(f, "TextObserva").Text = "CAMBIO DE DOMICILIO";
+            // A street number or floor that is not a number is refused, and nothing is written.
+            foreach (string campo in new[] { "TextNumvia", "TextPiso" })
+            {
+                string antes = Control<TextEdit>(f, campo).Text;
+                Control<TextEdit>(f, campo).Text = "1B";
+                Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
+                Control<TextEdit>(f, campo).Text = antes;
+            }
+            Assert.Equal(new[] { 1, 2 }, new[] { "NUMEROCALLE", "PISO" }.Select(c => Convert.ToInt32(Fasigna("03260000001")[c])));
             Assert.Single(ConDialogos(() => Control<SimpleButton>(f, "BtnAceptar").PerformClick()));
             Assert.Equal("CAMBIO DE DOMICILIO", Fasigna("03260000001")["OBSERVA"]);
             Assert.False(Control<SimpleButton>(f, "BtnAceptar").Enabled);
@@ -262,8 +272,8 @@ namespace MelviNex.Tests
                 Assert.Null(Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue);
                 Assert.Null(Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue);
                 Control<TextEdit>(d, "texApe1").Text = "sin parentesco";
-                // The program reads the relationship that is not chosen and stops there.
-                Record.Exception(() => Control<SimpleButton>(d, "BtnAñadir").PerformClick());
+                // Without a document type and relationship nothing is saved.
+                Control<SimpleButton>(d, "BtnAñadir").PerformClick();
                 Control<GridLookUpEdit>(d, "gridLookUpEdittupodoc").EditValue = "D";
                 Control<GridLookUpEdit>(d, "gridLookUpEditparent").EditValue = "T";
                 Control<TextEdit>(d, "texDNI").Text = "12345678Z";
@@ -343,10 +353,14 @@ namespace MelviNex.Tests
             vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).Single(i => vista.GetRowCellValue(i, "CLAVEUNICA").ToString() == "4");
             Control<TextEdit>(f, "TxtApe2").Text = "SANZ";
             Control<TextEdit>(f, "TxtNcalle").Text = "9";
-            Control<GridLookUpEdit>(f, "gridLookUpEditTvia").EditValue = "AV";
             Control<TextEdit>(f, "TxtCP").Text = "11201";
+            Action<string> intro = campo => typeof(Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(Control<Control>(f, campo), new object[] { new KeyEventArgs(Keys.Enter) });
+            // The street number is saved before a street type is chosen too.
+            Control<GridLookUpEdit>(f, "gridLookUpEditTvia").EditValue = null;
+            intro("TxtNcalle");
+            Control<GridLookUpEdit>(f, "gridLookUpEditTvia").EditValue = "AV";
             foreach (string campo in new[] { "TxtApe2", "TxtNcalle", "gridLookUpEditTvia", "TxtCP" })
-                typeof(Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(Control<Control>(f, campo), new object[] { new KeyEventArgs(Keys.Enter) });
+                intro(campo);
             // A click on the authorisation box saves its new state.
             CheckEdit autorizacion = Control<CheckEdit>(f, "checkEditAuto");
             string autorizada = autorizacion.Checked ? "N" : "S";
@@ -476,11 +490,20 @@ namespace MelviNex.Tests
         [Fact]
         public void UnMesSinGuardiasNoMuestraNiRecibeAsistencias()
         {
-            Form f = Guardias("Listas de guardias", "9", 12);
-            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 0;
+            Form f = Guardias("Listas de guardias", "14PG", 12);
+            Control<GridLookUpEdit>(f, "gridLookUpEditPartido").EditValue = "9";
+            Control<ComboBoxEdit>(f, "comboBoxEditMes").SelectedIndex = 9;
             Control<SimpleButton>(f, "BtnBuscar").PerformClick();
             Assert.Null(Control<GridControl>(f, "gridControlAsis").DataSource);
             Assert.Empty(ConDialogos(() => Control<SimpleButton>(f, "simpleButton2").PerformClick()));
+            // A duty added to it takes nothing of the district searched before.
+            ConDialogos(() => Control<SimpleButton>(f, "simpleButton1").PerformClick(), d =>
+            {
+                Control<DateEdit>(d, "dateEditFecha").EditValue = new DateTime(2026, 10, 20);
+                Control<TextEdit>(d, "textLetrado").Text = "101";
+                Control<SimpleButton>(d, "BtnAceptar").PerformClick();
+            });
+            Assert.Equal(DBNull.Value, new ConnAbog().CreateDataSet("SELECT idPartidos FROM PROCAC.dbo.tblGuardias WHERE strAnoMes = '202610'").Tables[0].Rows.Cast<DataRow>().Single()[0]);
         }
 
         [Fact]
@@ -892,6 +915,10 @@ namespace MelviNex.Tests
             // A date the case does not have is not written back.
             Assert.Equal(DBNull.Value, Fasigna("03260000001")["FECHADESIGNA"]);
             Assert.Equal(DBNull.Value, Fasigna("03260000001")["FECHANACIMIENTO"]);
+            // A negative income loads as it is stored, and a new case reads its notes as empty.
+            new ConnAbog().ExecSql("UPDATE CABOGADOS3.dbo.FASIGNA SET INGRESOS = -150 WHERE NUMERO = 2");
+            Assert.Equal(-150m, FASIGNAClase.Buscar("NUMERO = 2").INGRESOS);
+            Assert.Equal("", new FASIGNAClase()[22]);
             Assert.Null(FASIGNAClase.Tabla("SELECT * FROM NOEXISTE"));
         }
     }
