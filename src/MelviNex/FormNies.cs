@@ -479,13 +479,13 @@ namespace MelviNex
                     // poneracero() below clears TextNumero along with every other field. The
                     // number is saved here and written back after the reset, so carga() runs on a
                     // blank form that still carries the found number.
-                    string text = TextNumero.Text;
+                    string numeroEncontrado = TextNumero.Text;
                     TextNumero.Refresh();
                     claveunica = int.Parse(dataSet.Tables[0].Rows[0]["CLAVEUNICA"].ToString());
                     // poneracero() also clears TextBusNIE, so the search box is empty after every
                     // search, whether it found a record or not.
                     poneracero();
-                    TextNumero.Text = text;
+                    TextNumero.Text = numeroEncontrado;
                     TextNumero.Refresh();
                     carga("0");
                     // A loaded record opens locked. Fields become editable only through
@@ -547,12 +547,12 @@ namespace MelviNex
         /// </summary>
         private void Rellenapellidos()
         {
-            string text = "";
+            string nombreDefendido = "";
             try
             {
                 if (this.TextApellido1.Text.Length > 0)
                 {
-                    text = this.TextApellido1.Text;
+                    nombreDefendido = this.TextApellido1.Text;
                 }
             }
             catch (Exception)
@@ -562,7 +562,7 @@ namespace MelviNex
             {
                 if (this.TextApellido2.Text.Length > 0)
                 {
-                    text = text + " " + this.TextApellido2.Text;
+                    nombreDefendido = nombreDefendido + " " + this.TextApellido2.Text;
                 }
             }
             catch (Exception)
@@ -574,7 +574,7 @@ namespace MelviNex
                 {
                     // When both surnames are empty the text starts with ", ". Trim() below removes
                     // only the leading space, so LblDefendido shows ",C" in that case.
-                    text = text + ", " + this.TextNombre.Text;
+                    nombreDefendido = nombreDefendido + ", " + this.TextNombre.Text;
                 }
             }
             catch (Exception)
@@ -582,7 +582,7 @@ namespace MelviNex
             }
             try
             {
-                this.LblDefendido.Text = text.Trim();
+                this.LblDefendido.Text = nombreDefendido.Trim();
                 this.LblDefendido.Refresh();
             }
             catch (Exception)
@@ -646,59 +646,59 @@ namespace MelviNex
         {
             // This header is the baseline. The final check strips it out and tests whether
             // anything else was appended.
-            string text = "Datos Obligatorios";
+            string aviso = "Datos Obligatorios";
             if (estado != "ALTA")
             {
                 if (TextNIE.Text.Length > 11 & TextNIE.Text.Length < 11)
                 {
                     // This branch assigns instead of appending, so it would replace the header.
                     // The later fragments are still appended after it.
-                    text = " - Error NIE ";
+                    aviso = " - Error NIE ";
                 }
             }
             if (string.IsNullOrEmpty(textFEcha.Text))
             {
-                text += " - Error Fecha Solicitud";
+                aviso += " - Error Fecha Solicitud";
             }
             if (comboMateria.Text.Length == 0)
             {
-                text += " - Error Materia";
+                aviso += " - Error Materia";
             }
             if (Combotipodoc.Text.Length == 0)
             {
-                text += " - Error Tipo Documento";
+                aviso += " - Error Tipo Documento";
             }
             if (TextNombre.Text.Length == 0)
             {
-                text += " - Error Nombre Defendido";
+                aviso += " - Error Nombre Defendido";
             }
             if (TextApellido1.Text.Length == 0)
             {
-                text += " - Error Apellido1 Defendido";
+                aviso += " - Error Apellido1 Defendido";
             }
             // A missing sex adds two fragments, this one and " SEXO OBLIGATORIO" further down.
             if (RadioSExo.SelectedIndex < 0)
             {
-                text += " - Error Sexo";
+                aviso += " - Error Sexo";
             }
             if (texNunintFam.Text.Length == 0)
             {
-                text += " - Error Numero Miembros Unidad Familiar";
+                aviso += " - Error Numero Miembros Unidad Familiar";
             }
             try
             {
                 if (combotEstcivil.SelectionLength < 0)
                 {
-                    text += " - Error Estado Civil";
+                    aviso += " - Error Estado Civil";
                 }
             }
             catch (Exception)
             {
-                text += " - Error Estado Civil";
+                aviso += " - Error Estado Civil";
             }
             if (TextPais.Text.Length == 0)
             {
-                text += " - Error PAIS";
+                aviso += " - Error PAIS";
             }
             // The try blocks guard values that may be null, such as comboMateria.EditValue when
             // nothing is chosen. Here a null EditValue throws, and the check is skipped without
@@ -709,7 +709,7 @@ namespace MelviNex
                 // together with país "ESP" is reported as an error.
                 if (comboMateria.EditValue.ToString() == "E" & TextPais.Text == "ESP")
                 {
-                    text += " MAATERIA EXTRANJERIA - Error PAIS NO Puede se ESPAÑA";
+                    aviso += " MAATERIA EXTRANJERIA - Error PAIS NO Puede se ESPAÑA";
                 }
             }
             catch (Exception)
@@ -719,11 +719,11 @@ namespace MelviNex
             {
                 if (RadioSExo.SelectedIndex < 0)
                 {
-                    text += " SEXO OBLIGATORIO";
+                    aviso += " SEXO OBLIGATORIO";
                 }
                 if (TextPretension.Text.Length == 0)
                 {
-                    text += " PRETENSION  OBLIGATORIA";
+                    aviso += " PRETENSION  OBLIGATORIA";
                 }
             }
             catch (Exception)
@@ -735,27 +735,22 @@ namespace MelviNex
             {
                 if (RadioRegeco.SelectedIndex < 0)
                 {
-                    text += " REGIMEN ECONOMICO OBLIGATORIO";
+                    aviso += " REGIMEN ECONOMICO OBLIGATORIO";
                 }
             }
             catch (Exception)
             {
-                text += " REGIMEN ECONOMICO OBLIGATORIO";
+                aviso += " REGIMEN ECONOMICO OBLIGATORIO";
             }
             // Only the removal of the header decides the result. For example, if just the surname
-            // is missing, text2 is " - Error Apellido1 Defendido", its length is not 0, and the
+            // is missing, faltan is " - Error Apellido1 Defendido", its length is not 0, and the
             // full text is returned.
-            string text2 = text.Replace("Datos Obligatorios", "");
-            string result;
-            if (text2.Length == 0)
+            string faltan = aviso.Replace("Datos Obligatorios", "");
+            if (faltan.Length == 0)
             {
-                result = "NO";
+                return "NO";
             }
-            else
-            {
-                result = text;
-            }
-            return result;
+            return aviso;
         }
 
         /// <summary>
