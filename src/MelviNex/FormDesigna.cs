@@ -158,10 +158,10 @@ public class FormDesigna : DevExpress.XtraEditors.XtraForm
             {
                 for (int i = 0; i < row.Length; i++)
                 {
-                    var num = row[i];
-                    if (num < 0)
+                    var rowHandle = row[i];
+                    if (rowHandle < 0)
                         continue;
-                    arraynie.Add(gridView1.GetRowCellDisplayText(num, this.colREGISTRO));
+                    arraynie.Add(gridView1.GetRowCellDisplayText(rowHandle, this.colREGISTRO));
                 }
 
                 Delegaciones ws = new Delegaciones();
