@@ -123,8 +123,8 @@ namespace MelviNex
 		private void rellenabuscar()
 		{
 			ConnAbog connAbog = new ConnAbog();
-			string arg = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
-			DataSet dataSet = connAbog.CreateDataSet(arg);
+			string cmdText = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
+			DataSet dataSet = connAbog.CreateDataSet(cmdText);
 			if (dataSet.Tables[0].Rows.Count == 0) return;
 			paga = Convert.ToBoolean(dataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 			particac = dataSet.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
@@ -142,8 +142,8 @@ namespace MelviNex
 		private void BtnImprimir_Click(object sender, EventArgs e)
 		{
 			ConnAbog connAbog = new ConnAbog();
-			string arg = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
-			DataSet dataSet = connAbog.CreateDataSet(arg);
+			string cmdText = "SELECT [idPartidosCyrobex],[strPartidoCyrobex],[blnPagaGuardia] FROM [PROCAC].[dbo].[tblPartidosCyrobex] where  [strPartidoCyrobex]='" + EscapeSql(Convert.ToString(gridLookUpEditPartido.EditValue)) + "'";
+			DataSet dataSet = connAbog.CreateDataSet(cmdText);
 			if (dataSet.Tables[0].Rows.Count == 0) return;
 			paga = Convert.ToBoolean(dataSet.Tables[0].Rows[0]["blnPagaGuardia"]);
 			particac = dataSet.Tables[0].Rows[0]["strPartidoCyrobex"].ToString();
